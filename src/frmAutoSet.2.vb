@@ -1,0 +1,865 @@
+Option Strict Off
+Option Explicit On
+
+
+Imports VB = Microsoft.VisualBasic
+Partial Friend Class frmAutoSet
+	Inherits System.Windows.Forms.Form
+	
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+        Me._Label1_13.TabIndex = 104
+        Me._Label1_13.Text = "2"
+        Me._Label1_13.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_14.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_14.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_14.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_14.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_14, CType(14, Short))
+        Me._Label1_14.Location = New System.Drawing.Point(11, 59)
+        Me._Label1_14.Name = "_Label1_14"
+        Me._Label1_14.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_14.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_14.TabIndex = 105
+        Me._Label1_14.Text = "3"
+        Me._Label1_14.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_15.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_15.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_15.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_15.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_15, CType(15, Short))
+        Me._Label1_15.Location = New System.Drawing.Point(11, 79)
+        Me._Label1_15.Name = "_Label1_15"
+        Me._Label1_15.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_15.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_15.TabIndex = 106
+        Me._Label1_15.Text = "4"
+        Me._Label1_15.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_16.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_16.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_16.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_16, CType(16, Short))
+        Me._Label1_16.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_16.Name = "_Label1_16"
+        Me._Label1_16.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_16.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_16.TabIndex = 107
+        Me._Label1_16.Text = "1"
+        Me._Label1_16.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_17.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_17.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_17.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_17, CType(17, Short))
+        Me._Label1_17.Location = New System.Drawing.Point(11, 39)
+        Me._Label1_17.Name = "_Label1_17"
+        Me._Label1_17.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_17.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_17.TabIndex = 108
+        Me._Label1_17.Text = "2"
+        Me._Label1_17.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_18.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_18.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_18.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_18.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_18, CType(18, Short))
+        Me._Label1_18.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_18.Name = "_Label1_18"
+        Me._Label1_18.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_18.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_18.TabIndex = 109
+        Me._Label1_18.Text = "1"
+        Me._Label1_18.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_19.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_19.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_19.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_19.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_19, CType(19, Short))
+        Me._Label1_19.Location = New System.Drawing.Point(11, 40)
+        Me._Label1_19.Name = "_Label1_19"
+        Me._Label1_19.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_19.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_19.TabIndex = 110
+        Me._Label1_19.Text = "2"
+        Me._Label1_19.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_2.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_2.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_2.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_2.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_2, CType(2, Short))
+        Me._Label1_2.Location = New System.Drawing.Point(11, 55)
+        Me._Label1_2.Name = "_Label1_2"
+        Me._Label1_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_2.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_2.TabIndex = 94
+        Me._Label1_2.Text = "3"
+        Me._Label1_2.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_20.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_20.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_20.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_20.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_20, CType(20, Short))
+        Me._Label1_20.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_20.Name = "_Label1_20"
+        Me._Label1_20.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_20.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_20.TabIndex = 111
+        Me._Label1_20.Text = "1"
+        Me._Label1_20.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_21.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_21.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_21.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_21.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_21, CType(21, Short))
+        Me._Label1_21.Location = New System.Drawing.Point(11, 39)
+        Me._Label1_21.Name = "_Label1_21"
+        Me._Label1_21.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_21.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_21.TabIndex = 112
+        Me._Label1_21.Text = "2"
+        Me._Label1_21.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_22.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_22.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_22.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label1.SetIndex(Me._Label1_22, CType(22, Short))
+        Me._Label1_22.Location = New System.Drawing.Point(167, 134)
+        Me._Label1_22.Name = "_Label1_22"
+        Me._Label1_22.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_22.Size = New System.Drawing.Size(34, 18)
+        Me._Label1_22.TabIndex = 113
+        Me._Label1_22.Text = "MHz"
+        Me._Label1_23.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_23.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_23.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_23.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_23, CType(23, Short))
+        Me._Label1_23.Location = New System.Drawing.Point(11, 93)
+        Me._Label1_23.Name = "_Label1_23"
+        Me._Label1_23.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_23.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_23.TabIndex = 114
+        Me._Label1_23.Text = "5"
+        Me._Label1_23.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_24.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_24.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_24.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_24, CType(24, Short))
+        Me._Label1_24.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_24.Name = "_Label1_24"
+        Me._Label1_24.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_24.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_24.TabIndex = 116
+        Me._Label1_24.Text = "1"
+        Me._Label1_24.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_25.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_25.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_25.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_25, CType(25, Short))
+        Me._Label1_25.Location = New System.Drawing.Point(11, 39)
+        Me._Label1_25.Name = "_Label1_25"
+        Me._Label1_25.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_25.Size = New System.Drawing.Size(9, 15)
+        Me._Label1_25.TabIndex = 117
+        Me._Label1_25.Text = "2"
+        Me._Label1_25.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_3.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_3.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_3.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_3.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_3, CType(3, Short))
+        Me._Label1_3.Location = New System.Drawing.Point(11, 74)
+        Me._Label1_3.Name = "_Label1_3"
+        Me._Label1_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_3.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_3.TabIndex = 95
+        Me._Label1_3.Text = "4"
+        Me._Label1_3.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_4.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_4.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_4.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_4, CType(4, Short))
+        Me._Label1_4.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_4.Name = "_Label1_4"
+        Me._Label1_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_4.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_4.TabIndex = 96
+        Me._Label1_4.Text = "1"
+        Me._Label1_4.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_5.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_5.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_5.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_5.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_5, CType(5, Short))
+        Me._Label1_5.Location = New System.Drawing.Point(11, 39)
+        Me._Label1_5.Name = "_Label1_5"
+        Me._Label1_5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_5.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_5.TabIndex = 97
+        Me._Label1_5.Text = "2"
+        Me._Label1_5.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_6.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_6.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_6.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_6.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_6, CType(6, Short))
+        Me._Label1_6.Location = New System.Drawing.Point(11, 19)
+        Me._Label1_6.Name = "_Label1_6"
+        Me._Label1_6.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_6.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_6.TabIndex = 98
+        Me._Label1_6.Text = "1"
+        Me._Label1_6.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_7.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_7.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_7.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_7.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_7, CType(7, Short))
+        Me._Label1_7.Location = New System.Drawing.Point(11, 39)
+        Me._Label1_7.Name = "_Label1_7"
+        Me._Label1_7.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_7.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_7.TabIndex = 99
+        Me._Label1_7.Text = "2"
+        Me._Label1_7.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_8.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_8.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_8.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_8.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_8, CType(8, Short))
+        Me._Label1_8.Location = New System.Drawing.Point(11, 17)
+        Me._Label1_8.Name = "_Label1_8"
+        Me._Label1_8.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_8.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_8.TabIndex = 92
+        Me._Label1_8.Text = "1"
+        Me._Label1_8.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_8.Visible = False
+        Me._Label1_9.BackColor = System.Drawing.Color.Transparent
+        Me._Label1_9.Cursor = System.Windows.Forms.Cursors.Default
+        Me._Label1_9.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._Label1_9.ForeColor = System.Drawing.Color.White
+        Me.Label1.SetIndex(Me._Label1_9, CType(9, Short))
+        Me._Label1_9.Location = New System.Drawing.Point(11, 59)
+        Me._Label1_9.Name = "_Label1_9"
+        Me._Label1_9.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._Label1_9.Size = New System.Drawing.Size(9, 14)
+        Me._Label1_9.TabIndex = 100
+        Me._Label1_9.Text = "3"
+        Me._Label1_9.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me._Label1_9.Visible = False
+        Me._optINV_0.BackColor = System.Drawing.Color.Transparent
+        Me._optINV_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optINV_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optINV_0.ForeColor = System.Drawing.Color.White
+        Me.optINV.SetIndex(Me._optINV_0, CType(0, Short))
+        Me._optINV_0.Location = New System.Drawing.Point(23, 19)
+        Me._optINV_0.Name = "_optINV_0"
+        Me._optINV_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optINV_0.Size = New System.Drawing.Size(48, 15)
+        Me._optINV_0.TabIndex = 45
+        Me._optINV_0.TabStop = True
+        Me._optINV_0.Text = "ON"
+        Me._optINV_0.UseVisualStyleBackColor = False
+        Me._optINV_1.BackColor = System.Drawing.Color.Transparent
+        Me._optINV_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optINV_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optINV_1.ForeColor = System.Drawing.Color.White
+        Me.optINV.SetIndex(Me._optINV_1, CType(1, Short))
+        Me._optINV_1.Location = New System.Drawing.Point(23, 39)
+        Me._optINV_1.Name = "_optINV_1"
+        Me._optINV_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optINV_1.Size = New System.Drawing.Size(48, 15)
+        Me._optINV_1.TabIndex = 46
+        Me._optINV_1.TabStop = True
+        Me._optINV_1.Text = "OFF"
+        Me._optINV_1.UseVisualStyleBackColor = False
+        Me._optMode_0.BackColor = System.Drawing.Color.Transparent
+        Me._optMode_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optMode_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optMode_0.ForeColor = System.Drawing.Color.White
+        Me.optMode.SetIndex(Me._optMode_0, CType(0, Short))
+        Me._optMode_0.Location = New System.Drawing.Point(23, 19)
+        Me._optMode_0.Name = "_optMode_0"
+        Me._optMode_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optMode_0.Size = New System.Drawing.Size(86, 16)
+        Me._optMode_0.TabIndex = 51
+        Me._optMode_0.TabStop = True
+        Me._optMode_0.Text = "Simplex"
+        Me._optMode_0.UseVisualStyleBackColor = False
+        Me._optMode_1.BackColor = System.Drawing.Color.Transparent
+        Me._optMode_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optMode_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optMode_1.ForeColor = System.Drawing.Color.White
+        Me.optMode.SetIndex(Me._optMode_1, CType(1, Short))
+        Me._optMode_1.Location = New System.Drawing.Point(23, 39)
+        Me._optMode_1.Name = "_optMode_1"
+        Me._optMode_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optMode_1.Size = New System.Drawing.Size(89, 16)
+        Me._optMode_1.TabIndex = 48
+        Me._optMode_1.TabStop = True
+        Me._optMode_1.Text = "Semiduplex"
+        Me._optMode_1.UseVisualStyleBackColor = False
+        Me._optMode_2.BackColor = System.Drawing.Color.Transparent
+        Me._optMode_2.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optMode_2.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optMode_2.ForeColor = System.Drawing.Color.White
+        Me.optMode.SetIndex(Me._optMode_2, CType(2, Short))
+        Me._optMode_2.Location = New System.Drawing.Point(23, 59)
+        Me._optMode_2.Name = "_optMode_2"
+        Me._optMode_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optMode_2.Size = New System.Drawing.Size(86, 16)
+        Me._optMode_2.TabIndex = 49
+        Me._optMode_2.TabStop = True
+        Me._optMode_2.Text = "Duplex"
+        Me._optMode_2.UseVisualStyleBackColor = False
+        Me._optMode_3.BackColor = System.Drawing.Color.Transparent
+        Me._optMode_3.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optMode_3.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optMode_3.ForeColor = System.Drawing.Color.White
+        Me.optMode.SetIndex(Me._optMode_3, CType(3, Short))
+        Me._optMode_3.Location = New System.Drawing.Point(23, 79)
+        Me._optMode_3.Name = "_optMode_3"
+        Me._optMode_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optMode_3.Size = New System.Drawing.Size(86, 16)
+        Me._optMode_3.TabIndex = 50
+        Me._optMode_3.TabStop = True
+        Me._optMode_3.Text = "Repeater"
+        Me._optMode_3.UseVisualStyleBackColor = False
+        Me._optPMFM_0.BackColor = System.Drawing.Color.Transparent
+        Me._optPMFM_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optPMFM_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optPMFM_0.ForeColor = System.Drawing.Color.White
+        Me.optPMFM.SetIndex(Me._optPMFM_0, CType(0, Short))
+        Me._optPMFM_0.Location = New System.Drawing.Point(23, 19)
+        Me._optPMFM_0.Name = "_optPMFM_0"
+        Me._optPMFM_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optPMFM_0.Size = New System.Drawing.Size(47, 15)
+        Me._optPMFM_0.TabIndex = 69
+        Me._optPMFM_0.Text = "Norm"
+        Me._optPMFM_0.UseVisualStyleBackColor = False
+        Me._optPMFM_1.BackColor = System.Drawing.Color.Transparent
+        Me._optPMFM_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optPMFM_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optPMFM_1.ForeColor = System.Drawing.Color.White
+        Me.optPMFM.SetIndex(Me._optPMFM_1, CType(1, Short))
+        Me._optPMFM_1.Location = New System.Drawing.Point(23, 39)
+        Me._optPMFM_1.Name = "_optPMFM_1"
+        Me._optPMFM_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optPMFM_1.Size = New System.Drawing.Size(47, 15)
+        Me._optPMFM_1.TabIndex = 68
+        Me._optPMFM_1.Text = "Flat"
+        Me._optPMFM_1.UseVisualStyleBackColor = False
+        Me._optReference_0.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_0.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_0, CType(0, Short))
+        Me._optReference_0.Location = New System.Drawing.Point(23, 17)
+        Me._optReference_0.Name = "_optReference_0"
+        Me._optReference_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_0.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_0.TabIndex = 65
+        Me._optReference_0.TabStop = True
+        Me._optReference_0.Text = "2.50KHz"
+        Me._optReference_0.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_0.UseVisualStyleBackColor = False
+        Me._optReference_0.Visible = False
+        Me._optReference_1.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_1.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_1, CType(1, Short))
+        Me._optReference_1.Location = New System.Drawing.Point(23, 36)
+        Me._optReference_1.Name = "_optReference_1"
+        Me._optReference_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_1.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_1.TabIndex = 66
+        Me._optReference_1.TabStop = True
+        Me._optReference_1.Text = "5.00KHz"
+        Me._optReference_1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_1.UseVisualStyleBackColor = False
+        Me._optReference_2.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_2.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_2.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_2.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_2, CType(2, Short))
+        Me._optReference_2.Location = New System.Drawing.Point(23, 55)
+        Me._optReference_2.Name = "_optReference_2"
+        Me._optReference_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_2.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_2.TabIndex = 64
+        Me._optReference_2.TabStop = True
+        Me._optReference_2.Text = "6.25KHz"
+        Me._optReference_2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_2.UseVisualStyleBackColor = False
+        Me._optReference_3.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_3.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_3.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_3.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_3, CType(3, Short))
+        Me._optReference_3.Location = New System.Drawing.Point(23, 74)
+        Me._optReference_3.Name = "_optReference_3"
+        Me._optReference_3.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_3.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_3.TabIndex = 117
+        Me._optReference_3.TabStop = True
+        Me._optReference_3.Text = "7.50KHz"
+        Me._optReference_3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_3.UseVisualStyleBackColor = False
+        Me._optReference_4.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_4.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_4.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_4.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_4, CType(4, Short))
+        Me._optReference_4.Location = New System.Drawing.Point(23, 93)
+        Me._optReference_4.Name = "_optReference_4"
+        Me._optReference_4.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_4.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_4.TabIndex = 63
+        Me._optReference_4.TabStop = True
+        Me._optReference_4.Text = "10.00KHz"
+        Me._optReference_4.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_4.UseVisualStyleBackColor = False
+        Me._optReference_5.BackColor = System.Drawing.Color.Transparent
+        Me._optReference_5.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optReference_5.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optReference_5.ForeColor = System.Drawing.Color.White
+        Me.optReference.SetIndex(Me._optReference_5, CType(5, Short))
+        Me._optReference_5.Location = New System.Drawing.Point(23, 112)
+        Me._optReference_5.Name = "_optReference_5"
+        Me._optReference_5.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optReference_5.Size = New System.Drawing.Size(80, 18)
+        Me._optReference_5.TabIndex = 115
+        Me._optReference_5.TabStop = True
+        Me._optReference_5.Text = "12.50KHz"
+        Me._optReference_5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me._optReference_5.UseVisualStyleBackColor = False
+        Me._optScan_0.BackColor = System.Drawing.Color.Transparent
+        Me._optScan_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optScan_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optScan_0.ForeColor = System.Drawing.Color.White
+        Me.optScan.SetIndex(Me._optScan_0, CType(0, Short))
+        Me._optScan_0.Location = New System.Drawing.Point(23, 19)
+        Me._optScan_0.Name = "_optScan_0"
+        Me._optScan_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optScan_0.Size = New System.Drawing.Size(48, 15)
+        Me._optScan_0.TabIndex = 54
+        Me._optScan_0.TabStop = True
+        Me._optScan_0.Text = "ON"
+        Me._optScan_0.UseVisualStyleBackColor = False
+        Me._optScan_1.BackColor = System.Drawing.Color.Transparent
+        Me._optScan_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optScan_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optScan_1.ForeColor = System.Drawing.Color.White
+        Me.optScan.SetIndex(Me._optScan_1, CType(1, Short))
+        Me._optScan_1.Location = New System.Drawing.Point(23, 39)
+        Me._optScan_1.Name = "_optScan_1"
+        Me._optScan_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optScan_1.Size = New System.Drawing.Size(48, 15)
+        Me._optScan_1.TabIndex = 53
+        Me._optScan_1.TabStop = True
+        Me._optScan_1.Text = "OFF"
+        Me._optScan_1.UseVisualStyleBackColor = False
+        Me._optSH_0.BackColor = System.Drawing.Color.Transparent
+        Me._optSH_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optSH_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optSH_0.ForeColor = System.Drawing.Color.White
+        Me.optSH.SetIndex(Me._optSH_0, CType(0, Short))
+        Me._optSH_0.Location = New System.Drawing.Point(23, 19)
+        Me._optSH_0.Name = "_optSH_0"
+        Me._optSH_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optSH_0.Size = New System.Drawing.Size(48, 15)
+        Me._optSH_0.TabIndex = 42
+        Me._optSH_0.TabStop = True
+        Me._optSH_0.Text = "ON"
+        Me._optSH_0.UseVisualStyleBackColor = False
+        Me._optSH_1.BackColor = System.Drawing.Color.Transparent
+        Me._optSH_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optSH_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optSH_1.ForeColor = System.Drawing.Color.White
+        Me.optSH.SetIndex(Me._optSH_1, CType(1, Short))
+        Me._optSH_1.Location = New System.Drawing.Point(23, 40)
+        Me._optSH_1.Name = "_optSH_1"
+        Me._optSH_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optSH_1.Size = New System.Drawing.Size(48, 15)
+        Me._optSH_1.TabIndex = 43
+        Me._optSH_1.TabStop = True
+        Me._optSH_1.Text = "OFF"
+        Me._optSH_1.UseVisualStyleBackColor = False
+        Me._optSR_0.BackColor = System.Drawing.Color.Transparent
+        Me._optSR_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optSR_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optSR_0.ForeColor = System.Drawing.Color.White
+        Me.optSR.SetIndex(Me._optSR_0, CType(0, Short))
+        Me._optSR_0.Location = New System.Drawing.Point(22, 19)
+        Me._optSR_0.Name = "_optSR_0"
+        Me._optSR_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optSR_0.Size = New System.Drawing.Size(48, 15)
+        Me._optSR_0.TabIndex = 39
+        Me._optSR_0.TabStop = True
+        Me._optSR_0.Text = "ON"
+        Me._optSR_0.UseVisualStyleBackColor = False
+        Me._optSR_1.BackColor = System.Drawing.Color.Transparent
+        Me._optSR_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optSR_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optSR_1.ForeColor = System.Drawing.Color.White
+        Me.optSR.SetIndex(Me._optSR_1, CType(1, Short))
+        Me._optSR_1.Location = New System.Drawing.Point(22, 39)
+        Me._optSR_1.Name = "_optSR_1"
+        Me._optSR_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optSR_1.Size = New System.Drawing.Size(48, 15)
+        Me._optSR_1.TabIndex = 40
+        Me._optSR_1.TabStop = True
+        Me._optSR_1.Text = "OFF"
+        Me._optSR_1.UseVisualStyleBackColor = False
+        Me._optTxPower_0.BackColor = System.Drawing.Color.Transparent
+        Me._optTxPower_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optTxPower_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optTxPower_0.ForeColor = System.Drawing.Color.White
+        Me.optTxPower.SetIndex(Me._optTxPower_0, CType(0, Short))
+        Me._optTxPower_0.Location = New System.Drawing.Point(22, 20)
+        Me._optTxPower_0.Name = "_optTxPower_0"
+        Me._optTxPower_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optTxPower_0.Size = New System.Drawing.Size(51, 15)
+        Me._optTxPower_0.TabIndex = 60
+        Me._optTxPower_0.TabStop = True
+        Me._optTxPower_0.Text = "High"
+        Me._optTxPower_0.UseVisualStyleBackColor = False
+        Me._optTxPower_1.BackColor = System.Drawing.Color.Transparent
+        Me._optTxPower_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optTxPower_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optTxPower_1.ForeColor = System.Drawing.Color.White
+        Me.optTxPower.SetIndex(Me._optTxPower_1, CType(1, Short))
+        Me._optTxPower_1.Location = New System.Drawing.Point(22, 39)
+        Me._optTxPower_1.Name = "_optTxPower_1"
+        Me._optTxPower_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optTxPower_1.Size = New System.Drawing.Size(50, 15)
+        Me._optTxPower_1.TabIndex = 61
+        Me._optTxPower_1.TabStop = True
+        Me._optTxPower_1.Text = "Low"
+        Me._optTxPower_1.UseVisualStyleBackColor = False
+        Me._optWideNarrow_0.BackColor = System.Drawing.Color.Transparent
+        Me._optWideNarrow_0.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optWideNarrow_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optWideNarrow_0.ForeColor = System.Drawing.Color.White
+        Me.optWideNarrow.SetIndex(Me._optWideNarrow_0, CType(0, Short))
+        Me._optWideNarrow_0.Location = New System.Drawing.Point(23, 19)
+        Me._optWideNarrow_0.Name = "_optWideNarrow_0"
+        Me._optWideNarrow_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optWideNarrow_0.Size = New System.Drawing.Size(79, 15)
+        Me._optWideNarrow_0.TabIndex = 56
+        Me._optWideNarrow_0.TabStop = True
+        Me._optWideNarrow_0.Text = "Wide"
+        Me._optWideNarrow_0.UseVisualStyleBackColor = False
+        Me._optWideNarrow_1.BackColor = System.Drawing.Color.Transparent
+        Me._optWideNarrow_1.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optWideNarrow_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optWideNarrow_1.ForeColor = System.Drawing.Color.White
+        Me.optWideNarrow.SetIndex(Me._optWideNarrow_1, CType(1, Short))
+        Me._optWideNarrow_1.Location = New System.Drawing.Point(23, 39)
+        Me._optWideNarrow_1.Name = "_optWideNarrow_1"
+        Me._optWideNarrow_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optWideNarrow_1.Size = New System.Drawing.Size(79, 15)
+        Me._optWideNarrow_1.TabIndex = 57
+        Me._optWideNarrow_1.TabStop = True
+        Me._optWideNarrow_1.Text = "Narrow"
+        Me._optWideNarrow_1.UseVisualStyleBackColor = False
+        Me._optWideNarrow_2.BackColor = System.Drawing.Color.Transparent
+        Me._optWideNarrow_2.Cursor = System.Windows.Forms.Cursors.Default
+        Me._optWideNarrow_2.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._optWideNarrow_2.ForeColor = System.Drawing.Color.White
+        Me.optWideNarrow.SetIndex(Me._optWideNarrow_2, CType(2, Short))
+        Me._optWideNarrow_2.Location = New System.Drawing.Point(23, 59)
+        Me._optWideNarrow_2.Name = "_optWideNarrow_2"
+        Me._optWideNarrow_2.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._optWideNarrow_2.Size = New System.Drawing.Size(79, 15)
+        Me._optWideNarrow_2.TabIndex = 58
+        Me._optWideNarrow_2.TabStop = True
+        Me._optWideNarrow_2.Text = "4KHz"
+        Me._optWideNarrow_2.UseVisualStyleBackColor = False
+        Me._optWideNarrow_2.Visible = False
+        Me.txtALGID.SetIndex(Me._txtALGID_0, CType(0, Short))
+        Me._txtALGID_0.Location = New System.Drawing.Point(696, 215)
+        Me._txtALGID_0.Name = "_txtALGID_0"
+        Me._txtALGID_0.Size = New System.Drawing.Size(79, 18)
+        Me._txtALGID_0.TabIndex = 215
+        Me._txtALGID_0.Tag = "119"
+        Me._txtALGID_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtALGID_0.Visible = False
+        Me.txtALGID.SetIndex(Me._txtALGID_1, CType(1, Short))
+        Me._txtALGID_1.Location = New System.Drawing.Point(696, 233)
+        Me._txtALGID_1.Name = "_txtALGID_1"
+        Me._txtALGID_1.Size = New System.Drawing.Size(79, 18)
+        Me._txtALGID_1.TabIndex = 235
+        Me._txtALGID_1.Tag = "119"
+        Me._txtALGID_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtALGID_1.Visible = False
+        Me._txtCTCSS_0.AcceptsReturn = True
+        Me._txtCTCSS_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtCTCSS_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtCTCSS_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtCTCSS_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCTCSS.SetIndex(Me._txtCTCSS_0, CType(0, Short))
+        Me._txtCTCSS_0.Location = New System.Drawing.Point(160, 18)
+        Me._txtCTCSS_0.MaxLength = 5
+        Me._txtCTCSS_0.Name = "_txtCTCSS_0"
+        Me._txtCTCSS_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtCTCSS_0.Size = New System.Drawing.Size(40, 18)
+        Me._txtCTCSS_0.TabIndex = 204
+        Me._txtCTCSS_0.Tag = "8"
+        Me._txtCTCSS_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtCTCSS_1.AcceptsReturn = True
+        Me._txtCTCSS_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtCTCSS_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtCTCSS_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtCTCSS_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtCTCSS.SetIndex(Me._txtCTCSS_1, CType(1, Short))
+        Me._txtCTCSS_1.Location = New System.Drawing.Point(160, 36)
+        Me._txtCTCSS_1.MaxLength = 5
+        Me._txtCTCSS_1.Name = "_txtCTCSS_1"
+        Me._txtCTCSS_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtCTCSS_1.Size = New System.Drawing.Size(40, 18)
+        Me._txtCTCSS_1.TabIndex = 224
+        Me._txtCTCSS_1.Tag = "8"
+        Me._txtCTCSS_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtDCS_0.AcceptsReturn = True
+        Me._txtDCS_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtDCS_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtDCS_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtDCS_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtDCS.SetIndex(Me._txtDCS_0, CType(0, Short))
+        Me._txtDCS_0.Location = New System.Drawing.Point(240, 18)
+        Me._txtDCS_0.MaxLength = 3
+        Me._txtDCS_0.Name = "_txtDCS_0"
+        Me._txtDCS_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtDCS_0.Size = New System.Drawing.Size(40, 18)
+        Me._txtDCS_0.TabIndex = 205
+        Me._txtDCS_0.Tag = "9"
+        Me._txtDCS_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtDCS_1.AcceptsReturn = True
+        Me._txtDCS_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtDCS_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtDCS_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtDCS_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtDCS.SetIndex(Me._txtDCS_1, CType(1, Short))
+        Me._txtDCS_1.Location = New System.Drawing.Point(240, 36)
+        Me._txtDCS_1.MaxLength = 3
+        Me._txtDCS_1.Name = "_txtDCS_1"
+        Me._txtDCS_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtDCS_1.Size = New System.Drawing.Size(40, 18)
+        Me._txtDCS_1.TabIndex = 225
+        Me._txtDCS_1.Tag = "9"
+        Me._txtDCS_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txtDigiAna.SetIndex(Me._txtDigiAna_0, CType(0, Short))
+        Me._txtDigiAna_0.Location = New System.Drawing.Point(419, 18)
+        Me._txtDigiAna_0.Name = "_txtDigiAna_0"
+        Me._txtDigiAna_0.Size = New System.Drawing.Size(40, 18)
+        Me._txtDigiAna_0.TabIndex = 210
+        Me._txtDigiAna_0.Tag = "14"
+        Me._txtDigiAna_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txtDigiAna.SetIndex(Me._txtDigiAna_1, CType(1, Short))
+        Me._txtDigiAna_1.Location = New System.Drawing.Point(419, 36)
+        Me._txtDigiAna_1.Name = "_txtDigiAna_1"
+        Me._txtDigiAna_1.Size = New System.Drawing.Size(40, 18)
+        Me._txtDigiAna_1.TabIndex = 230
+        Me._txtDigiAna_1.Tag = "14"
+        Me._txtDigiAna_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtFrequency_0.AcceptsReturn = True
+        Me._txtFrequency_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtFrequency_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtFrequency_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtFrequency_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me._txtFrequency_0.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txtFrequency.SetIndex(Me._txtFrequency_0, CType(0, Short))
+        Me._txtFrequency_0.Location = New System.Drawing.Point(141, 66)
+        Me._txtFrequency_0.MaxLength = 9
+        Me._txtFrequency_0.Name = "_txtFrequency_0"
+        Me._txtFrequency_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtFrequency_0.Size = New System.Drawing.Size(61, 18)
+        Me._txtFrequency_0.TabIndex = 2
+        Me._txtFrequency_0.Tag = "2"
+        Me._txtFrequency_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me._txtFrequency_1.AcceptsReturn = True
+        Me._txtFrequency_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtFrequency_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtFrequency_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtFrequency_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me._txtFrequency_1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txtFrequency.SetIndex(Me._txtFrequency_1, CType(1, Short))
+        Me._txtFrequency_1.Location = New System.Drawing.Point(141, 84)
+        Me._txtFrequency_1.MaxLength = 9
+        Me._txtFrequency_1.Name = "_txtFrequency_1"
+        Me._txtFrequency_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtFrequency_1.Size = New System.Drawing.Size(61, 18)
+        Me._txtFrequency_1.TabIndex = 12
+        Me._txtFrequency_1.Tag = "2"
+        Me._txtFrequency_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me._txtINV_0.AcceptsReturn = True
+        Me._txtINV_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtINV_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtINV_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtINV_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtINV.SetIndex(Me._txtINV_0, CType(0, Short))
+        Me._txtINV_0.Location = New System.Drawing.Point(280, 18)
+        Me._txtINV_0.MaxLength = 1
+        Me._txtINV_0.Name = "_txtINV_0"
+        Me._txtINV_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtINV_0.Size = New System.Drawing.Size(33, 18)
+        Me._txtINV_0.TabIndex = 206
+        Me._txtINV_0.Tag = "10"
+        Me._txtINV_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtINV_0, "1:ON   2:OFF")
+        Me._txtINV_1.AcceptsReturn = True
+        Me._txtINV_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtINV_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtINV_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtINV_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtINV.SetIndex(Me._txtINV_1, CType(1, Short))
+        Me._txtINV_1.Location = New System.Drawing.Point(280, 36)
+        Me._txtINV_1.MaxLength = 1
+        Me._txtINV_1.Name = "_txtINV_1"
+        Me._txtINV_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtINV_1.Size = New System.Drawing.Size(33, 18)
+        Me._txtINV_1.TabIndex = 226
+        Me._txtINV_1.Tag = "10"
+        Me._txtINV_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtINV_1, "1:ON   2:OFF")
+        Me.txtKEYID.SetIndex(Me._txtKEYID_0, CType(0, Short))
+        Me._txtKEYID_0.Location = New System.Drawing.Point(775, 215)
+        Me._txtKEYID_0.MaxLength = 2
+        Me._txtKEYID_0.Name = "_txtKEYID_0"
+        Me._txtKEYID_0.Size = New System.Drawing.Size(41, 18)
+        Me._txtKEYID_0.TabIndex = 216
+        Me._txtKEYID_0.Tag = "120"
+        Me._txtKEYID_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtKEYID_0.Visible = False
+        Me.txtKEYID.SetIndex(Me._txtKEYID_1, CType(1, Short))
+        Me._txtKEYID_1.Location = New System.Drawing.Point(775, 233)
+        Me._txtKEYID_1.MaxLength = 2
+        Me._txtKEYID_1.Name = "_txtKEYID_1"
+        Me._txtKEYID_1.Size = New System.Drawing.Size(41, 18)
+        Me._txtKEYID_1.TabIndex = 236
+        Me._txtKEYID_1.Tag = "120"
+        Me._txtKEYID_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtKEYID_1.Visible = False
+        Me._txtMode_0.AcceptsReturn = True
+        Me._txtMode_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtMode_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtMode_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtMode_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtMode.SetIndex(Me._txtMode_0, CType(0, Short))
+        Me._txtMode_0.Location = New System.Drawing.Point(40, 18)
+        Me._txtMode_0.MaxLength = 4
+        Me._txtMode_0.Name = "_txtMode_0"
+        Me._txtMode_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtMode_0.Size = New System.Drawing.Size(40, 18)
+        Me._txtMode_0.TabIndex = 201
+        Me._txtMode_0.Tag = "5"
+        Me._txtMode_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtMode_0, "1:Simplex   2:Semiduplex   3:Duplex   4:Repeater")
+        Me._txtMode_1.AcceptsReturn = True
+        Me._txtMode_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtMode_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtMode_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtMode_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtMode.SetIndex(Me._txtMode_1, CType(1, Short))
+        Me._txtMode_1.Location = New System.Drawing.Point(40, 36)
+        Me._txtMode_1.MaxLength = 4
+        Me._txtMode_1.Name = "_txtMode_1"
+        Me._txtMode_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtMode_1.Size = New System.Drawing.Size(40, 18)
+        Me._txtMode_1.TabIndex = 221
+        Me._txtMode_1.Tag = "5"
+        Me._txtMode_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtMode_1, "1:Simplex   2:Semiduplex   3:Duplex   4:Repeater")
+        Me.txtNAC.SetIndex(Me._txtNAC_0, CType(0, Short))
+        Me._txtNAC_0.Location = New System.Drawing.Point(459, 18)
+        Me._txtNAC_0.MaxLength = 4
+        Me._txtNAC_0.Name = "_txtNAC_0"
+        Me._txtNAC_0.Size = New System.Drawing.Size(68, 18)
+        Me._txtNAC_0.TabIndex = 211
+        Me._txtNAC_0.Tag = "15"
+        Me._txtNAC_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtNAC.SetIndex(Me._txtNAC_1, CType(1, Short))
+        Me._txtNAC_1.Location = New System.Drawing.Point(459, 36)
+        Me._txtNAC_1.MaxLength = 4
+        Me._txtNAC_1.Name = "_txtNAC_1"
+        Me._txtNAC_1.Size = New System.Drawing.Size(68, 18)
+        Me._txtNAC_1.TabIndex = 231
+        Me._txtNAC_1.Tag = "15"
+        Me._txtNAC_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me._txtName_0.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtName_0.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txtName.SetIndex(Me._txtName_0, CType(0, Short))
+        Me._txtName_0.Location = New System.Drawing.Point(51, 66)
+        Me._txtName_0.MaxLength = 8
+        Me._txtName_0.Name = "_txtName_0"
+        Me._txtName_0.Size = New System.Drawing.Size(91, 18)
+        Me._txtName_0.TabIndex = 3
+        Me._txtName_0.Tag = "3"
+        Me._txtName_1.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtName_1.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txtName.SetIndex(Me._txtName_1, CType(1, Short))
+        Me._txtName_1.Location = New System.Drawing.Point(51, 84)
+        Me._txtName_1.MaxLength = 8
+        Me._txtName_1.Name = "_txtName_1"
+        Me._txtName_1.Size = New System.Drawing.Size(91, 18)
+        Me._txtName_1.TabIndex = 13
+        Me._txtName_1.Tag = "3"
+        Me._txtPMFM_0.AcceptsReturn = True
+        Me._txtPMFM_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtPMFM_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtPMFM_0.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._txtPMFM_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtPMFM.SetIndex(Me._txtPMFM_0, CType(0, Short))
+        Me._txtPMFM_0.Location = New System.Drawing.Point(379, 18)
+        Me._txtPMFM_0.MaxLength = 2
+        Me._txtPMFM_0.Name = "_txtPMFM_0"
+        Me._txtPMFM_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtPMFM_0.Size = New System.Drawing.Size(40, 18)
+        Me._txtPMFM_0.TabIndex = 209
+        Me._txtPMFM_0.Tag = "13"
+        Me._txtPMFM_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtPMFM_0, "1:Norm   2:Flat")
+        Me._txtPMFM_1.AcceptsReturn = True
+        Me._txtPMFM_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtPMFM_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtPMFM_1.Font = New System.Drawing.Font("Arial", 8.4!)
+        Me._txtPMFM_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtPMFM.SetIndex(Me._txtPMFM_1, CType(1, Short))
+        Me._txtPMFM_1.Location = New System.Drawing.Point(379, 36)
+        Me._txtPMFM_1.MaxLength = 2
+        Me._txtPMFM_1.Name = "_txtPMFM_1"
+        Me._txtPMFM_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtPMFM_1.Size = New System.Drawing.Size(40, 18)
+        Me._txtPMFM_1.TabIndex = 229
+        Me._txtPMFM_1.Tag = "13"
+        Me._txtPMFM_1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ToolTip1.SetToolTip(Me._txtPMFM_1, "1:Norm   2:Flat")
+        Me._txtPrescaler_0.AcceptsReturn = True
+        Me._txtPrescaler_0.BackColor = System.Drawing.SystemColors.Window
+        Me._txtPrescaler_0.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtPrescaler_0.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtPrescaler_0.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtPrescaler.SetIndex(Me._txtPrescaler_0, CType(0, Short))
+        Me._txtPrescaler_0.Location = New System.Drawing.Point(649, 215)
+        Me._txtPrescaler_0.MaxLength = 3
+        Me._txtPrescaler_0.Name = "_txtPrescaler_0"
+        Me._txtPrescaler_0.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me._txtPrescaler_0.Size = New System.Drawing.Size(37, 18)
+        Me._txtPrescaler_0.TabIndex = 0
+        Me._txtPrescaler_0.TabStop = False
+        Me._txtPrescaler_0.Tag = "0"
+        Me._txtPrescaler_0.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me._txtPrescaler_0.Visible = False
+        Me._txtPrescaler_1.AcceptsReturn = True
+        Me._txtPrescaler_1.BackColor = System.Drawing.SystemColors.Window
+        Me._txtPrescaler_1.Cursor = System.Windows.Forms.Cursors.IBeam
+        Me._txtPrescaler_1.Font = New System.Drawing.Font("Arial", 8.4!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me._txtPrescaler_1.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.txtPrescaler.SetIndex(Me._txtPrescaler_1, CType(1, Short))
+        Me._txtPrescaler_1.Location = New System.Drawing.Point(649, 233)
+        Me._txtPrescaler_1.MaxLength = 3
+        Me._txtPrescaler_1.Name = "_txtPrescaler_1"
+        Me._txtPrescaler_1.RightToLeft = System.Windows.Forms.RightToLeft.No
+    End Sub
+End Class

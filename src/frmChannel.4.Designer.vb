@@ -1,0 +1,66 @@
+Partial Class frmChannel
+	Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+	Friend WithEvents _txtTGID_10 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGID_11 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGID_12 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGID_13 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGID_14 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGID_15 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_0 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_1 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_2 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_3 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_4 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_5 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_6 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_7 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_8 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_9 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_10 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_11 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_12 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_13 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_14 As System.Windows.Forms.TextBox
+	Friend WithEvents _txtTGIDName_15 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_0 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_2 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_3 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_4 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_5 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_6 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_7 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_8 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_9 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_10 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_11 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_12 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_13 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_14 As System.Windows.Forms.TextBox
+    Public WithEvents _txtTxPower_15 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_0 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_1 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_2 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_3 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_4 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_5 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_6 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_7 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_8 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_9 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_10 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_11 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_12 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_13 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_14 As System.Windows.Forms.TextBox
+    Public WithEvents _txtWideNarrow_15 As System.Windows.Forms.TextBox
+	Friend WithEvents HScrollBar1 As System.Windows.Forms.HScrollBar
+	Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Public WithEvents txtALGID As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtDigiAna As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtKEYID As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtNAC As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txtNAC2 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+#End Region 
+End Class
