@@ -6,10 +6,6 @@ Friend Class clsIniFile
 	Private mstrString As String
 	Private mlngLenValueEntry As Integer
 
-    Private Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal _
-      lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-
 
 	Public Function m_zGetProfileString(ByRef zSection As String, ByRef zEntry As String, ByRef zDefault As String) As String
 

@@ -2,6 +2,38 @@ Option Strict Off
 Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class clsPrint71BS
+
+    ' Encode print gates. Each entry below reads the byte at mGROUP_DATA * group + its constant,
+    ' so the constant is an offset into gbytMemoryMap, not into a table of item states. The
+    ' one byte of a group that tells which encode items apply is its encode type at 560
+    ' (0 NON, 1 5Tone Encode, 2 DTMF Encode, 3 5Tone ANI, 4 DTMF ANI), the byte frmEncodeSet
+    ' reads to check its menu button, so every entry points there.
+    Private Const mENG_5TONE_SET As Integer = 560
+    Private Const mENG_TONE_PERIOD As Integer = 560
+    Private Const mENG_ENCODE_DELAY As Integer = 560
+    Private Const mENG_1TONE_TIME_FIRST As Integer = 560
+    Private Const mENG_REPEAT_TONE_NO As Integer = 560
+    Private Const mENG_CALLING_TIME As Integer = 560
+    Private Const mENG_ENCODE_FORMAT As Integer = 560
+    Private Const mENG_APAUSETIME As Integer = 560
+    Private Const mENG_REPEATER_ENCODE_NO As Integer = 560
+    Private Const mENG_1TONE_TIME_REPEATER As Integer = 560
+    Private Const mENG_BPAUSETIME As Integer = 560
+    Private Const mENG_AandI_ENCODE_NO As Integer = 560
+    Private Const mENG_AandI_ENCODE_MODE As Integer = 560
+    Private Const mENG_AandI_INTERVALTIME As Integer = 560
+    Private Const mENG_DTMF_ENCODE As Integer = 560
+    Private Const mENG_CALL_REPEATER_NO As Integer = 560
+    Private Const mENG_ATTACHDECODE_NO As Integer = 560
+    Private Const mENG_AUTO_ANI_ENCODE As Integer = 560
+    ' Encode types that list the items. NON lists none, as decode NON lists no decode lines.
+    ' This radio's editor offers 5Tone Encode and DTMF Encode (its ANI buttons are disabled);
+    ' 5Tone ANI, which a read image may still hold, fills the third value. Attach Decode No.
+    ' is listed for DTMF Encode alone, as the other radios' prints do.
+    Private Const mENG_DATA_ERROR As Integer = 3
+    Private Const mENG_DATA_NOTSET As Integer = 1
+    Private Const mENG_DATA_SET As Integer = 2
+
     ''' <summary>
     ''' Prints one numbered entry of the encode settings for group intGroupSelect: the PrintNo-th
     ''' entry among those the memory map marks present, counted in the order of the blocks below.
@@ -31,10 +63,10 @@ Partial Public Class clsPrint71BS
 
         '5トーンセットコード
         Select Case gbytMemoryMap(mGROUP_DATA * intGroupSelect + mENG_5TONE_SET)
-            ' The byte at mGROUP_DATA * intGroupSelect plus the setting's offset is that setting's
-            ' status inside the group's block: group 0 starts at 0, group 2 at 2 * mGROUP_DATA.
-            ' Only these three statuses count. Any other value hides the entry, it takes no
-            ' number, and every later entry moves up by one.
+            ' The byte at mGROUP_DATA * intGroupSelect plus the constant is the group's encode
+            ' type (560): group 0 reads 560, group 2 reads 560 + 2 * mGROUP_DATA. Only these
+            ' three types count. Any other value hides the entry, it takes no number, and every
+            ' later entry moves up by one.
             Case mENG_DATA_ERROR, mENG_DATA_NOTSET, mENG_DATA_SET
                 shtPosCount = shtPosCount + 1
                 ' Entries before the requested one are only counted. The block that matches prints
@@ -114,8 +146,7 @@ Partial Public Class clsPrint71BS
         Select Case gbytMemoryMap(mGROUP_DATA * intGroupSelect + mENG_TONE_PERIOD)
             Case mENG_DATA_ERROR, mENG_DATA_NOTSET, mENG_DATA_SET
                 ' Same two-stage pattern as the block above; only the label resource, the value,
-                ' and the position and length offset differ. If the 5-tone set code status is not
-                ' one of the three counted values, this entry becomes number 1.
+                ' and the position and length offset differ.
                 shtPosCount = shtPosCount + 1
                 If shtPosCount = PrintNo Then
                     If mbytEncodePos < 2 Then ' 1(enc_NoOn)

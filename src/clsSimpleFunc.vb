@@ -26,14 +26,14 @@ Friend Class clsSimpleFunc
 	End Function
 
 	Public Function sngStartTime() As Single
-		sngThisTime = Timer
+		sngThisTime = DateAndTime.Timer
 		sngStartTime = sngThisTime
 	End Function
 	
 	Public Function sngProgTime() As Single
 		Dim sngTimeNow As Single
 		
-		sngTimeNow = Timer
+		sngTimeNow = DateAndTime.Timer
 		' Seconds since the last sngStartTime call.
 		sngProgTime = sngTimeNow - sngThisTime
 	End Function

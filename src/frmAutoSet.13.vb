@@ -3,6 +3,7 @@ Option Explicit On
 
 Partial Friend Class frmAutoSet
     Inherits System.Windows.Forms.Form
+    Private Const vbWhite As Integer = &HFFFFFF
 
     'TGIDName
     Private Sub txtTGIDName_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtTGIDName.Enter

@@ -31,7 +31,7 @@ Partial Friend Class frmAutoSet
         ' returning from another window, leave focus where it was.
         If mblnCancelActivate = True Then Exit Sub
 
-        System.Windows.Forms.Clipboard.GetDataObject.SetData(CStr(8), Nothing) 'clear clipboard
+        System.Windows.Forms.Clipboard.GetDataObject?.SetData(CStr(8), Nothing) 'clear clipboard
         txtFrequency(0).Focus()
         ' Both tracking references start at the first frequency box.
         mobjCur = _txtFrequency_0
@@ -479,7 +479,7 @@ Partial Friend Class frmAutoSet
     Private Sub txtFrequency_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFrequency.Enter
         Dim Index As Short = txtFrequency.GetIndex(eventSender)
 
-        System.Windows.Forms.Clipboard.GetDataObject.SetData(CStr(8), Nothing) 'clear clipboard
+        System.Windows.Forms.Clipboard.GetDataObject?.SetData(CStr(8), Nothing) 'clear clipboard
 
         mintCurrentIndex = Index
         ' Keeps the frequency text as it was on entry.

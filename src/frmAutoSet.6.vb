@@ -511,7 +511,7 @@ Partial Friend Class frmAutoSet
 	End Sub
 
 	Private Sub txtValue_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtValue.Enter
-		System.Windows.Forms.Clipboard.GetDataObject.SetData(CStr(8), Nothing)
+		System.Windows.Forms.Clipboard.GetDataObject?.SetData(CStr(8), Nothing)
 		'----------------------------------------------------------------------------
 		'bod（WINDOW ACTIVATE HIDE CONTROL）
 		'----------------------------------------------------------------------------

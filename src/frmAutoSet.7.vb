@@ -184,7 +184,7 @@ Private Sub txtValue_MouseDown(ByVal eventSender As System.Object, ByVal eventAr
 End Sub
 
 Private Sub txtStartNo_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtStartNo.Enter
-   System.Windows.Forms.Clipboard.GetDataObject().SetData(CStr(8), Nothing)
+   System.Windows.Forms.Clipboard.GetDataObject()?.SetData(CStr(8), Nothing)
    
    'Hide mode options
    fraMode.Visible = False
@@ -358,7 +358,7 @@ Private Sub txtStartNo_MouseDown(ByVal eventSender As System.Object, ByVal event
 End Sub
 
 Private Sub txtEndNo_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEndNo.Enter
-   System.Windows.Forms.Clipboard.GetDataObject().SetData(CStr(8), Nothing)
+   System.Windows.Forms.Clipboard.GetDataObject()?.SetData(CStr(8), Nothing)
    
    'Hide mode options
    fraMode.Visible = False

@@ -40,7 +40,7 @@ Partial Friend Class frmChannel
         If mblnCancelActivate Then Exit Sub
 
         Dataobject = System.Windows.Forms.Clipboard.GetDataObject()
-        Dataobject.SetData(CStr(8), Nothing)
+        Dataobject?.SetData(CStr(8), Nothing)
 
         txtFrequency.Item(0).Focus()
         

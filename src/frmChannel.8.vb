@@ -3,6 +3,9 @@ Option Explicit On
 Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmChannel
 	Inherits System.Windows.Forms.Form
+	Private Const STR_F10031 As Short = 10031
+	Private Const STR_F10032 As Short = 10032
+	Private Const STR_F10070 As Short = 10070
 	
 	
 	Private Sub txtReference_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtReference.KeyUp
@@ -317,7 +320,7 @@ Partial Friend Class frmChannel
 		'-V1.3-U1.18------------------------------
 		'ClearClipBoardData
 		'--------------------------------------------
-		Call Clipboard.GetDataObject.SetData(CStr(8), CType(Nothing, Object))
+		Call Clipboard.GetDataObject?.SetData(CStr(8), CType(Nothing, Object))
 		'-----------------------------------------------
 		
 		mintCurrentIndex = Index

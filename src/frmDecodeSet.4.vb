@@ -6,11 +6,6 @@ Imports Microsoft.VisualBasic.Compatibility.VB6
 Partial Friend Class frmDecodeSet
 	Inherits System.Windows.Forms.Form
 
-	''' <summary>
-	''' Bytes per group in gbytMemoryMap. A group's fields sit at a fixed base plus this stride. For
-	''' example, group 2's byte 568 is at 568 + 384 * 2 = 1336.
-	''' </summary>
-	Private Const mGROUP_DATA As Integer = 384
 
 	''' <summary>
 	''' Loads the stored value into the control when it gains focus, because Leave always blanks it.

@@ -4,7 +4,6 @@ Imports Microsoft.VisualBasic.Compatibility
 Partial Friend Class frmDecodeSet
 	Inherits System.Windows.Forms.Form
 	'参照定数
-	Private Const mGROUP_DATA As Integer = 384 'グループデータサイズ
 
 	'5トーン文字列
 	'DTMF文字列

@@ -194,7 +194,6 @@ Partial Friend Class frmDecodeSet
 	End Sub
 #End Region
 
-	Const mGROUP_DATA As Integer = 384
 
 	Dim mstrFixData As String
 	Dim mstrTargetData As String

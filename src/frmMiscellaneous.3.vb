@@ -64,6 +64,192 @@ Partial Friend Class frmMiscellaneous
 	End Sub
 
 	''' <summary>
+	''' Fills every control again from the stored record, so an edit that failed its check or a
+	''' duplicate key assignment is dropped and the chosen group's settings are shown. Radio 0
+	''' reads the record of the chosen group; the others read the single record. CTCSS mute,
+	''' channel name delay, variable squelch and the key assignments always come from
+	''' mtypMiscell, where their handlers store them.
+	''' </summary>
+	Private Sub SetCondition()
+		Dim typMiscell As mMISCELL_
+		Dim blnInitializing As Boolean
+		Dim blnSquelchFix As Boolean
+		
+		' The change handlers leave at once while mblnInitializing is set, so the reload stores
+		' nothing, runs no check and cannot call this routine again. The caller's state is put
+		' back at the end.
+		blnInitializing = mblnInitializing
+		mblnInitializing = True
+		
+		If CDbl(gstrRadioSelect) = 0 Then
+			typMiscell = mtypMiscellRM71BS(mintGroupSelect)
+		Else
+			typMiscell = mtypMiscell
+		End If
+		
+		cboSquelchSetVer.SelectedIndex = CInt(Val(mtypMiscell.M_SquelchSetVar))
+		cboSquelchSetFix.SelectedIndex = CInt(Val(typMiscell.M_SquelchSetFix))
+		If CDbl(gstrRadioSelect) = 0 Then
+			' Fixed squelch is switched per group. The check box, the hidden option and the
+			' toggle flag follow the stored "1"/"0"; the combo is enabled only when it is on and
+			' the control string (flag 2) allows it.
+			blnSquelchFix = (typMiscell.M_SquelchSelect = "1")
+			chkSquelchSetFix.Checked = blnSquelchFix
+			optSquelchSet(1).Checked = blnSquelchFix
+			mblnSquelchSet = blnSquelchFix
+			If blnSquelchFix And CBool(Mid(gstrIniMis(CShort(gstrRadioSelect)), 2, 1)) Then
+				cboSquelchSetFix.Enabled = True
+				cboSquelchSetFix.BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
+			Else
+				cboSquelchSetFix.Enabled = False
+				cboSquelchSetFix.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			End If
+		End If
+		
+		txtTTLTime.Text = typMiscell.M_TtlTime
+		txtStartingChannel.Text = typMiscell.M_StartingChannel
+		txtAutoTXResetTime.Text = typMiscell.M_AutoTxResetTime
+		txtAutoTXResetTimeDig.Text = typMiscell.M_AutoTxResetTimeDig
+		txtVOXResetTime.Text = typMiscell.M_VOXResetTime
+		If txtVOXResetTime.Text = "" Then
+			txtVOXResetTime.Text = "0.0"
+		End If
+		' Hang time is kept only per group. An empty box fails InputDataCheck, so the other
+		' radios show "0.0".
+		If CDbl(gstrRadioSelect) = 0 Then
+			txtHangTime.Text = VB6.Format(typMiscell.M_HangTime, "#0.0")
+		Else
+			txtHangTime.Text = "0.0"
+		End If
+		cboHangTimeMode.SelectedIndex = CInt(Val(typMiscell.M_HangTimeMode))
+		' Same rule as txtHangTime_KeyUp: no hang time, no mode.
+		If txtHangTime.Text = "0.0" Or txtHangTime.Text = "0" Or txtHangTime.Text = "" Then
+			cboHangTimeMode.Enabled = False
+			cboHangTimeMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+		Else
+			cboHangTimeMode.Enabled = True
+			cboHangTimeMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HFFFFFF)
+		End If
+		
+		' Lists take the stored index. Where subSetIniData falls back to the first item for an
+		' index past the list, the same fallback is used here.
+		cboPOWOFFTime.SelectedIndex = CInt(Val(typMiscell.M_PowOffTime))
+		If Val(typMiscell.M_TxInhibit) >= 8 Then
+			cboTXInhibit.SelectedIndex = 0
+		Else
+			cboTXInhibit.SelectedIndex = CInt(Val(typMiscell.M_TxInhibit))
+		End If
+		cboPowerSaveTime.SelectedIndex = CInt(Val(typMiscell.M_PowerSaveTime))
+		cboCHNameDelay.SelectedIndex = CInt(Val(mtypMiscell.M_CHNameDelay))
+		If Val(mtypMiscell.M_F0KeyAssign) >= 11 Then
+			cboKeyAssign(0).SelectedIndex = 0
+		Else
+			cboKeyAssign(0).SelectedIndex = CInt(Val(mtypMiscell.M_F0KeyAssign))
+		End If
+		If Val(mtypMiscell.M_F1KeyAssign) >= 11 Then
+			cboKeyAssign(1).SelectedIndex = 0
+		Else
+			cboKeyAssign(1).SelectedIndex = CInt(Val(mtypMiscell.M_F1KeyAssign))
+		End If
+		If Val(mtypMiscell.M_OptKeyAssign) >= 11 Then
+			cboKeyAssign(2).SelectedIndex = 0
+		Else
+			cboKeyAssign(2).SelectedIndex = CInt(Val(mtypMiscell.M_OptKeyAssign))
+		End If
+		If Val(typMiscell.M_RepeaterMode) >= 2 Then
+			CboRepeaterMode.SelectedIndex = 0
+		Else
+			CboRepeaterMode.SelectedIndex = CInt(Val(typMiscell.M_RepeaterMode))
+		End If
+		If Val(typMiscell.M_VotingTone) > CboVotingTone.Items.Count - 1 Then
+			CboVotingTone.SelectedIndex = 0
+		Else
+			CboVotingTone.SelectedIndex = CInt(Val(typMiscell.M_VotingTone))
+		End If
+		If Val(typMiscell.M_CTCSScutoff) > CboCTCSScutoff.Items.Count - 1 Then
+			CboCTCSScutoff.SelectedIndex = 0
+		Else
+			CboCTCSScutoff.SelectedIndex = CInt(Val(typMiscell.M_CTCSScutoff))
+		End If
+		If Val(typMiscell.M_CTCSSdeviationWide) > CboCTCSSdeviation(0).Items.Count - 1 Then
+			CboCTCSSdeviation(0).SelectedIndex = 0
+		Else
+			CboCTCSSdeviation(0).SelectedIndex = CInt(Val(typMiscell.M_CTCSSdeviationWide))
+		End If
+		If Val(typMiscell.M_CTCSSdeviationNarrow) > CboCTCSSdeviation(1).Items.Count - 1 Then
+			CboCTCSSdeviation(1).SelectedIndex = 0
+		Else
+			CboCTCSSdeviation(1).SelectedIndex = CInt(Val(typMiscell.M_CTCSSdeviationNarrow))
+		End If
+		If Val(typMiscell.M_CTCSSdeviation4KHz) > CboCTCSSdeviation(2).Items.Count - 1 Then
+			CboCTCSSdeviation(2).SelectedIndex = 0
+		Else
+			CboCTCSSdeviation(2).SelectedIndex = CInt(Val(typMiscell.M_CTCSSdeviation4KHz))
+		End If
+		If Val(typMiscell.M_VotingInterval) > CboVotingInterval.Items.Count - 1 Then
+			CboVotingInterval.SelectedIndex = 0
+		Else
+			CboVotingInterval.SelectedIndex = CInt(Val(typMiscell.M_VotingInterval))
+		End If
+		If Val(typMiscell.M_TransmissionTime) > CboTransmissionTime.Items.Count - 1 Then
+			CboTransmissionTime.SelectedIndex = 0
+		Else
+			CboTransmissionTime.SelectedIndex = CInt(Val(typMiscell.M_TransmissionTime))
+		End If
+		
+		' Each up-down shows its stored value and is then left with no selection, as after its
+		' Leave handler; its Enter handler loads the record again.
+		updKeyONBeep.SelectedIndex = CInt(Val(typMiscell.M_KeyOnBeep))
+		updPTTONBeep.SelectedIndex = CInt(Val(typMiscell.M_PttOnBeep))
+		updPTTOFFBeep.SelectedIndex = CInt(Val(typMiscell.M_PttOffBeep))
+		updCTSSMute.SelectedIndex = CInt(Val(mtypMiscell.M_CtcssMute))
+		updDecodeoutalways.SelectedIndex = CInt(Val(typMiscell.M_DecOutAlways))
+		updTXPowerChange.SelectedIndex = CInt(Val(typMiscell.M_TxPowerChange))
+		updPoweronResume.SelectedIndex = CInt(Val(typMiscell.M_PowerOnResume))
+		updToneSystemChange.SelectedIndex = CInt(Val(typMiscell.M_ToneSystemChange))
+		updInformationDisplay.SelectedIndex = CInt(Val(typMiscell.M_InfomationDisplay))
+		updAutoVoiceMute.SelectedIndex = CInt(Val(typMiscell.M_AutoVoiceMute))
+		updLowBatteryAlarm.SelectedIndex = CInt(Val(typMiscell.M_LowBatteryAlarm))
+		updKeyONBeep.SelectedIndex = -1
+		updPTTONBeep.SelectedIndex = -1
+		updPTTOFFBeep.SelectedIndex = -1
+		updCTSSMute.SelectedIndex = -1
+		updDecodeoutalways.SelectedIndex = -1
+		updTXPowerChange.SelectedIndex = -1
+		updPoweronResume.SelectedIndex = -1
+		updToneSystemChange.SelectedIndex = -1
+		updInformationDisplay.SelectedIndex = -1
+		updAutoVoiceMute.SelectedIndex = -1
+		updLowBatteryAlarm.SelectedIndex = -1
+		
+		' The check state handlers skip the caption while initializing, so it is set here: the
+		' 450-452 captions when checked, 440-442 when not.
+		If typMiscell.M_PttKey = "1" Then
+			chkPTTKey.CheckState = System.Windows.Forms.CheckState.Checked
+			chkPTTKey.Text = VB6.LoadResString(450)
+		Else
+			chkPTTKey.CheckState = System.Windows.Forms.CheckState.Unchecked
+			chkPTTKey.Text = VB6.LoadResString(440)
+		End If
+		If typMiscell.M_CellKey = "1" Then
+			chkCallKey.CheckState = System.Windows.Forms.CheckState.Checked
+			chkCallKey.Text = VB6.LoadResString(451)
+		Else
+			chkCallKey.CheckState = System.Windows.Forms.CheckState.Unchecked
+			chkCallKey.Text = VB6.LoadResString(441)
+		End If
+		If typMiscell.M_MuteKey = "1" Then
+			chkMuteKey.CheckState = System.Windows.Forms.CheckState.Checked
+			chkMuteKey.Text = VB6.LoadResString(452)
+		Else
+			chkMuteKey.CheckState = System.Windows.Forms.CheckState.Unchecked
+			chkMuteKey.Text = VB6.LoadResString(442)
+		End If
+		
+		mblnInitializing = blnInitializing
+	End Sub
+
+	''' <summary>
 	''' This handler runs for both buttons of the option array, and Index tells them apart.
 	''' </summary>
 	Private Sub optSquelchSet_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles optSquelchSet.CheckedChanged

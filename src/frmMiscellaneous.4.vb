@@ -533,6 +533,8 @@ Partial Friend Class frmMiscellaneous
 		mnuHelp_Click(eventSender, eventArgs)
 	End Sub
 	
+	Private UseHelp As Short
+
 	Public Sub mnuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHelp.Click
 		Err.Clear()
 		' Any failure in ShowHelp jumps to ErrorHandler and ends the sub, so UseHelp is set only

@@ -5,7 +5,6 @@ Partial Friend Class frmScanSet
 	'
 	' DESCRIPTION	: Integer Constant for GROUP DATA
 	'-----------------------------------------------------------------
-	Const mGROUP_DATA As Integer = &H180
 
 	'-----------------------------------------------------------------
 	' SUBROUTINE	: WriteMemoryMap

@@ -5,12 +5,6 @@ Partial Friend Class frmScanSet
     Inherits System.Windows.Forms.Form
 #Region "Windows フォーム デザイナで生成されたコード "
 #End Region 
-    ''' <summary>
-    ''' Byte stride between consecutive groups in the memory image: group n's copy of a setting sits
-    ''' at its group-0 address plus &amp;H180 * n, e.g. group 2's All Scan Pch LOW high byte is at
-    ''' &amp;H270 + &amp;H300 = &amp;H570.
-    ''' </summary>
-    Private Const mGROUP_DATA As Integer = &H180
     '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     '   ÉVÉÇÉOÉåÉbÉg
     '

@@ -1083,6 +1083,42 @@ Friend Class frmStartUp
 
     End Sub
 
+    ' Reads every control string from the settings file through oIniFile, which ends the program
+    ' itself when the file is missing. Sections StartUp, Configuration, MainMenu, Miscellaneous,
+    ' Scan, Encode and Decode; key RadioN holds family N (Miscellaneous Radio3 and Radio4 are the
+    ' KG208 and KG209 profiles), and Encode and Decode keys RadioNMenuM hold menu M of family N.
+    ' A missing or empty key gives False.
+    Private Function blnGetControlData() As Boolean
+        Dim intRadio As Short
+        Dim intMenu As Short
+
+        blnGetControlData = False
+        For intRadio = 0 To 4
+            gstrIniMis(intRadio) = oIniFile.m_zGetProfileString("Miscellaneous", "Radio" & intRadio, "")
+            If gstrIniMis(intRadio) = "" Then Exit Function
+            InitialControlCheck(gstrIniMis(intRadio))
+        Next
+        For intRadio = 0 To 2
+            gstrIniStr(intRadio) = oIniFile.m_zGetProfileString("StartUp", "Radio" & intRadio, "")
+            gstrIniCfg(intRadio) = oIniFile.m_zGetProfileString("Configuration", "Radio" & intRadio, "")
+            gstrIniMan(intRadio) = oIniFile.m_zGetProfileString("MainMenu", "Radio" & intRadio, "")
+            gstrIniScn(intRadio) = oIniFile.m_zGetProfileString("Scan", "Radio" & intRadio, "")
+            If gstrIniStr(intRadio) = "" Or gstrIniCfg(intRadio) = "" Or gstrIniMan(intRadio) = "" Or gstrIniScn(intRadio) = "" Then Exit Function
+            InitialControlCheck(gstrIniStr(intRadio))
+            InitialControlCheck(gstrIniCfg(intRadio))
+            InitialControlCheck(gstrIniMan(intRadio))
+            InitialControlCheck(gstrIniScn(intRadio))
+            For intMenu = 0 To 7
+                gstrIniEnc(intRadio, intMenu) = oIniFile.m_zGetProfileString("Encode", "Radio" & intRadio & "Menu" & intMenu, "")
+                gstrIniDec(intRadio, intMenu) = oIniFile.m_zGetProfileString("Decode", "Radio" & intRadio & "Menu" & intMenu, "")
+                If gstrIniEnc(intRadio, intMenu) = "" Or gstrIniDec(intRadio, intMenu) = "" Then Exit Function
+                InitialControlCheck(gstrIniEnc(intRadio, intMenu))
+                InitialControlCheck(gstrIniDec(intRadio, intMenu))
+            Next
+        Next
+        blnGetControlData = True
+    End Function
+
     Private Sub InitialControlCheck(ByRef strControlData As String)
         Dim InstCnt As Short
         Dim Temp As String

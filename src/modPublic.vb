@@ -132,6 +132,8 @@ Module modPublic
     Public gstrIniFileName As String
     Public gstrPrintTitleName As String
     Public gstrhelpfileName As String
+    Public gstrHelpPath As String = VB6.GetPath() & "\" & HELPFILE_NAME
+    Public gstrWinHelpFilePath As String = gstrHelpPath
     Public gstrPfileName As String
     Public gblnResult As Boolean
     Public gbln51BSWriteFlg As Boolean
@@ -580,17 +582,6 @@ Module modPublic
         Dim CWID_ToneFrequency As String
         Dim CWID_CodeSpeed As String
     End Structure
-
-    Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" _
-        (ByVal lpszSoundName As String, _
-        ByVal uFlags As Integer) As Integer
-    ''' <summary>
-    ''' The ANSI entry point fills a buffer the caller has already sized to nSize characters. It
-    ''' returns the length written, or the size needed when the buffer is too small.
-    ''' </summary>
-    Public Declare Function GetSystemDirectory Lib "kernel32" Alias "GetSystemDirectoryA" _
-        (ByVal lpBuffer As String, _
-        ByVal nSize As Integer) As Integer
 
     'Windows API
     Public Const gSND_NODEFAULT As Short = &H2 'MsgBoxError
