@@ -153,7 +153,7 @@ ErrGetData:
             For dblSum = 0.0# To UBound(bytPutItem) - 2
                 dblSum1 = dblSum1 + bytPutItem(dblSum)
             Next dblSum
-            bytPutItem(dblSum) = (dblSum1 And &HFF00S) \ 256
+            bytPutItem(dblSum) = (dblSum1 And &HFF00) \ 256
             bytPutItem(dblSum + 1) = dblSum1 And &HFFS
         End If
         ' Elements 0 to glngMaxLen are written whatever the array length, so bytPutItem needs at

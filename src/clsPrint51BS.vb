@@ -3400,7 +3400,7 @@ ErrorHandler:
         '*  備考      :   文字列の印字をする
         '**********************************************************************************
         Dim intCnt As Short              '汎用カウンタ
-        Dim fontRes As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, System.Drawing.FontStyle.Regular)
+        Dim fontRes As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, System.Drawing.FontStyle.Regular)
         Dim strLine As String
 
 
@@ -3431,7 +3431,7 @@ ErrorHandler:
                     Exit Sub
                 End If
                 For intCnt = 1 To Len(strLine)
-                    If (intStartPos + e.Graphics.MeasureString(Microsoft.VisualBasic.Left(strLine, intCnt), fontRes).Width) > mlngPrnW Then
+                    If (intStartPos + e.Graphics.MeasureString(Microsoft.VisualBasic.Left(strLine, intCnt), fontRes).Width / frmPrintOut.PrintTextUnit) > mlngPrnW Then
                         If (mblnLineBackFlg) Then
                             If (intStartPos < mlngPrnW) Then  '        '行戻りがある場合
                                 ' Line-back draws on the row saved in mintLineBack, which is the Y
@@ -3439,8 +3439,8 @@ ErrorHandler:
                                 mintCurrentY = mintLineBack
                                 mintCurrentX = intStartPos
                                 mintLineBack = mintCurrentY  'UPDATE
-                                e.Graphics.DrawString(Left(strLine, intCnt - 1), fontRes, System.Drawing.Brushes.Black, mintCurrentX, mintCurrentY)
-                                mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics)))
+                                e.Graphics.DrawString(Left(strLine, intCnt - 1), fontRes, System.Drawing.Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                                mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale))
                                 strLine = Right(strLine, Len(strLine) - (intCnt - 1))
                                 Exit For
                             Else
@@ -3452,8 +3452,8 @@ ErrorHandler:
                             If (intStartPos < mlngPrnW) Then
                                 mintCurrentX = intStartPos
                                 mintLineBack = mintCurrentY  'UPDATE
-                                e.Graphics.DrawString(Left(strLine, intCnt - 1), fontRes, System.Drawing.Brushes.Black, mintCurrentX, mintCurrentY)
-                                mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics)))
+                                e.Graphics.DrawString(Left(strLine, intCnt - 1), fontRes, System.Drawing.Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                                mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale))
                                 strLine = Right(strLine, Len(strLine) - (intCnt - 1))
                                 Exit For
                             Else
@@ -3470,8 +3470,8 @@ ErrorHandler:
                     ' mintLineBack is updated on every draw, so the next line-back call lands on
                     ' this row.
                     mintLineBack = mintCurrentY 'UPDATE
-                    e.Graphics.DrawString(strLine, fontRes, System.Drawing.Brushes.Black, mintCurrentX, mintCurrentY)
-                    mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics)))
+                    e.Graphics.DrawString(strLine, fontRes, System.Drawing.Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                    mintCurrentY = mintCurrentY + (Conversion.Fix(fontRes.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale))
                     strLine = ""
                     Exit Do
                 End If
@@ -3508,15 +3508,15 @@ ErrorHandler:
         On Error GoTo ErrorHandler
 
         Dim strErr As String
-        Dim fontRes As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic)
+        Dim fontRes As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic)
         Dim strPrint As String
 
         If intFileNo = 0 Then
 
             ' Right-aligns by subtracting the text width from the right edge mlngPrnW.
-            mintCurrentX = mlngPrnW - e.Graphics.MeasureString(mintPageNum & "Page", fontRes).Width
+            mintCurrentX = mlngPrnW - e.Graphics.MeasureString(mintPageNum & "Page", fontRes).Width / frmPrintOut.PrintTextUnit
             mintCurrentY = mlngFonH
-            e.Graphics.DrawString(mintPageNum & "Page", fontRes, System.Drawing.Brushes.Black, mintCurrentX, mintCurrentY)
+            e.Graphics.DrawString(mintPageNum & "Page", fontRes, System.Drawing.Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
             e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mlngFonH * 2, mlngPrnW, mlngFonH * 2)
             ' The body starts two pitches down, and the blank row that follows moves past the
             ' rule.

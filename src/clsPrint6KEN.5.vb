@@ -79,7 +79,7 @@ Partial Class clsPrint6KEN
                         System.Windows.Forms.Application.DoEvents()
                         ' Only intSelectText = 0 stops for a page break. When e.HasMorePages is
                         ' set after the label, the value is not printed in this call.
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             ' The call ends with True, and the next call for the same PrintNo
                             ' prints this label again, then the value.
                             cbytDecodePos = 1
@@ -103,7 +103,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             ' Page break after the value. The next call for this PrintNo skips the
                             ' label and prints the value again. This call still returns True.
                             cbytDecodePos = 2
@@ -142,7 +142,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -158,7 +158,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -191,7 +191,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -207,7 +207,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -238,7 +238,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -254,7 +254,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -287,7 +287,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -303,7 +303,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -335,7 +335,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -351,7 +351,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -384,7 +384,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -400,7 +400,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -433,7 +433,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -449,7 +449,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -481,7 +481,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -497,7 +497,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -529,7 +529,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -545,7 +545,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -577,7 +577,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -593,7 +593,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -625,7 +625,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -641,7 +641,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -674,7 +674,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -690,7 +690,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -722,7 +722,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -738,7 +738,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -769,7 +769,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -785,7 +785,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -816,7 +816,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -832,7 +832,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -863,7 +863,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -879,7 +879,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -911,7 +911,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -927,7 +927,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -958,7 +958,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -974,7 +974,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                         End If
                     End If
@@ -1007,7 +1007,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 1
                             GoTo PrintDecode_End
                         End If
@@ -1026,7 +1026,7 @@ Partial Class clsPrint6KEN
                         ' flag is already set, for example when resuming with cbytDecodePos = 2
                         ' and the flag still on, the value is skipped and cbytDecodePos is left
                         ' unchanged. The call returns True, so a later call tries the value again.
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             GoTo PrintDecode_End
                         End If
 
@@ -1040,7 +1040,7 @@ Partial Class clsPrint6KEN
                         End If
 
                         System.Windows.Forms.Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages Then
+                        If intSelectText = 0 AndAlso e.HasMorePages Then
                             cbytDecodePos = 2
                             ' No jump follows when the value fits on the page, so a finished last
                             ' item falls through and returns False rather than True.

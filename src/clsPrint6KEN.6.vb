@@ -14,7 +14,7 @@ Partial Friend Class clsPrint6KEN
     Private Sub PrintString(ByVal strLineData As String, ByVal intStartPos As Short, ByVal intFileNo As Short, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim intLoopCnt As Short
         Dim strWorkBuff As String
-        Dim font As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, FontStyle.Regular)
+        Dim font As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, FontStyle.Regular)
 
         If intStartPos < 0 Then
             intStartPos = 0
@@ -49,7 +49,7 @@ Partial Friend Class clsPrint6KEN
                 ' Measures ever longer prefixes until one is wider than clngPrnW. The characters
                 ' before that point are drawn, and the rest wraps to the next line.
                 For intLoopCnt = 1 To Len(strWorkBuff)
-                    If ((intStartPos + e.Graphics.MeasureString(Left(strWorkBuff, intLoopCnt), font).Width) > clngPrnW) Then
+                    If ((intStartPos + e.Graphics.MeasureString(Left(strWorkBuff, intLoopCnt), font).Width / frmPrintOut.PrintTextUnit) > clngPrnW) Then
                         If cblnLineBackFlg = True Then
                             If intStartPos < clngPrnW Then                      'ライン逆行
                                 ' Overprint: return Y to the top of the last drawn line so the new
@@ -57,8 +57,8 @@ Partial Friend Class clsPrint6KEN
                                 cintCurrentY = cintLineBack
                                 cintCurrentX = intStartPos
                                 cintLineBack = cintCurrentY
-                                e.Graphics.DrawString(Left(strWorkBuff, intLoopCnt - 1), font, Brushes.Black, cintCurrentX, cintCurrentY)
-                                cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics))
+                                e.Graphics.DrawString(Left(strWorkBuff, intLoopCnt - 1), font, Brushes.Black, cintCurrentX * frmPrintOut.PrintTextUnit, cintCurrentY * frmPrintOut.PrintTextUnit)
+                                cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
                                 strWorkBuff = Right(strWorkBuff, Len(strWorkBuff) - (intLoopCnt - 1))
                                 Exit For
                             Else
@@ -72,8 +72,8 @@ Partial Friend Class clsPrint6KEN
                                 ' Remembers the top of this line so a later overprint can return
                                 ' to it.
                                 cintLineBack = cintCurrentY
-                                e.Graphics.DrawString(Left(strWorkBuff, intLoopCnt - 1), font, Brushes.Black, cintCurrentX, cintCurrentY)
-                                cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics))
+                                e.Graphics.DrawString(Left(strWorkBuff, intLoopCnt - 1), font, Brushes.Black, cintCurrentX * frmPrintOut.PrintTextUnit, cintCurrentY * frmPrintOut.PrintTextUnit)
+                                cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
                                 strWorkBuff = Right(strWorkBuff, Len(strWorkBuff) - (intLoopCnt - 1))
                                 Exit For
                             Else
@@ -91,8 +91,8 @@ Partial Friend Class clsPrint6KEN
 
                     cintCurrentX = intStartPos
                     cintLineBack = cintCurrentY
-                    e.Graphics.DrawString(strWorkBuff, font, Brushes.Black, cintCurrentX, cintCurrentY)
-                    cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics))
+                    e.Graphics.DrawString(strWorkBuff, font, Brushes.Black, cintCurrentX * frmPrintOut.PrintTextUnit, cintCurrentY * frmPrintOut.PrintTextUnit)
+                    cintCurrentY = cintCurrentY + Fix(font.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
 
                     strWorkBuff = ""
                 End If
@@ -123,16 +123,16 @@ Partial Friend Class clsPrint6KEN
     Private Function PrintHeader(ByVal intFileNo As Short, ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Boolean
 
         Dim strOutString As String
-        Dim font As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, FontStyle.Bold Or FontStyle.Italic)
+        Dim font As New System.Drawing.Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, FontStyle.Bold Or FontStyle.Italic)
 
         On Error GoTo LABEL_PAGE_ERR
 
         If intFileNo = 0 Then
 
             ' Right-aligns the page number against clngPrnW.
-            cintCurrentX = clngPrnW - e.Graphics.MeasureString(CStr(cintPageNum) & "Page", font).Width
+            cintCurrentX = clngPrnW - e.Graphics.MeasureString(CStr(cintPageNum) & "Page", font).Width / frmPrintOut.PrintTextUnit
             cintCurrentY = clngFonH
-            e.Graphics.DrawString(CStr(cintPageNum) & "Page", font, Brushes.Black, cintCurrentX, cintCurrentY)
+            e.Graphics.DrawString(CStr(cintPageNum) & "Page", font, Brushes.Black, cintCurrentX * frmPrintOut.PrintTextUnit, cintCurrentY * frmPrintOut.PrintTextUnit)
 
             ' A rule two line heights from the top, starting at x = 10.
             e.Graphics.DrawLine(New Pen(Color.Black, 0.2), 10, clngFonH * 2, clngPrnW, clngFonH * 2)

@@ -187,7 +187,7 @@ Partial Public Class clsPrint71BS
             ' Resume rule: on a page break the step stores its own number and returns. Next time
             ' every step tests mbytCWIDPos < its number + 1, so the interrupted line is printed
             ' again and the earlier lines are not.
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 1
                 Exit Sub
             End If
@@ -199,7 +199,7 @@ Partial Public Class clsPrint71BS
             strText = " "
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 2
                 Exit Sub
             End If
@@ -223,7 +223,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 3
                 Exit Sub
             End If
@@ -249,7 +249,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 4
                 Exit Sub
             End If
@@ -270,7 +270,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 5
                 Exit Sub
             End If
@@ -293,7 +293,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 6
                 Exit Sub
             End If
@@ -314,7 +314,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 7
                 Exit Sub
             End If
@@ -337,7 +337,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 8
                 Exit Sub
             End If
@@ -358,7 +358,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 9
                 Exit Sub
             End If
@@ -381,7 +381,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 10
                 Exit Sub
             End If
@@ -402,7 +402,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 11
                 Exit Sub
             End If
@@ -425,7 +425,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 12
                 Exit Sub
             End If
@@ -446,7 +446,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 13
                 Exit Sub
             End If
@@ -469,7 +469,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 14
                 Exit Sub
             End If
@@ -490,7 +490,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 15
                 Exit Sub
             End If
@@ -513,7 +513,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytCWIDPos = 16
                 Exit Sub
             End If
@@ -541,7 +541,7 @@ Partial Public Class clsPrint71BS
         If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.LINE1 + 1 Then
             Call PrintRuledLine(intSelectText, 1, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.LINE1
                 Exit Sub
             End If
@@ -553,7 +553,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.TITLE
                 Exit Sub
             End If
@@ -563,7 +563,7 @@ Partial Public Class clsPrint71BS
         If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.LINE2 + 1 Then
             Call PrintRuledLine(intSelectText, 1, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.LINE2
                 Exit Sub
             End If
@@ -582,7 +582,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.MODE_TITLE
                 Exit Sub
             End If
@@ -604,7 +604,7 @@ Partial Public Class clsPrint71BS
                 Call PrintString(strText, intSpacePrinter, intSelectText, e)
             End If
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.MODE
                 Exit Sub
             End If
@@ -623,7 +623,7 @@ Partial Public Class clsPrint71BS
 
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.ID_TITLE
                 Exit Sub
             End If
@@ -645,7 +645,7 @@ Partial Public Class clsPrint71BS
                 Call PrintString(strText, intSpacePrinter, intSelectText, e)
             End If
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.ID
                 Exit Sub
             End If
@@ -657,7 +657,7 @@ Partial Public Class clsPrint71BS
             strText = " "
             Call PrintString(strText, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.SPACE2
                 Exit Sub
             End If
@@ -692,7 +692,7 @@ Partial Public Class clsPrint71BS
                 End If
 
                 Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages = True Then
+                If intSelectText = 0 AndAlso e.HasMorePages = True Then
                     mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.NAC_CH_TITLE
                     Exit Sub
                 End If
@@ -721,7 +721,7 @@ Partial Public Class clsPrint71BS
                         End If
 
                         Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages = True Then
+                        If intSelectText = 0 AndAlso e.HasMorePages = True Then
                             mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.NAC1 + row
                             ' Leaves the remaining rows for the next page, where the checks above
                             ' skip the rows already printed.
@@ -751,7 +751,7 @@ Partial Public Class clsPrint71BS
                             Call PrintString(strText, 62, intSelectText, e)
                         End If
                         Application.DoEvents()
-                        If intSelectText = 0 And e.HasMorePages = True Then
+                        If intSelectText = 0 AndAlso e.HasMorePages = True Then
                             mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.CH1 + row
                             Exit For
                         End If
@@ -769,7 +769,7 @@ Partial Public Class clsPrint71BS
     ''' </summary>
     Private Sub PrintString(ByVal strLineData As String, ByVal intStartPos As Short, ByVal intFileNo As Short, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
-        Dim fntPrint As New Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, FontStyle.Regular)
+        Dim fntPrint As New Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, FontStyle.Regular)
         Dim intCnt As Short
         Dim strBuff As String
 
@@ -804,14 +804,14 @@ Partial Public Class clsPrint71BS
                 For intCnt = 1 To Len(strBuff)
                     ' Measures longer prefixes one character at a time to find how much fits
                     ' before the right edge mlngPrnW.
-                    If intStartPos + e.Graphics.MeasureString(Left(strBuff, intCnt), fntPrint).Width > mlngPrnW Then
+                    If intStartPos + e.Graphics.MeasureString(Left(strBuff, intCnt), fntPrint).Width / frmPrintOut.PrintTextUnit > mlngPrnW Then
                         If mblnLineBackFlg Then
                             If intStartPos < mlngPrnW Then
                                 mintCurrentY = mintLineBack
                                 mintCurrentX = intStartPos
                                 mintLineBack = mintCurrentY
-                                e.Graphics.DrawString(Left(strBuff, intCnt - 1), fntPrint, Brushes.Black, mintCurrentX, mintCurrentY)
-                                mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics))
+                                e.Graphics.DrawString(Left(strBuff, intCnt - 1), fntPrint, Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                                mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
                                 strBuff = Right(strBuff, Len(strBuff) - (intCnt - 1))
                                 Exit For
                             End If
@@ -822,8 +822,8 @@ Partial Public Class clsPrint71BS
                             If intStartPos < mlngPrnW Then
                                 mintCurrentX = intStartPos
                                 mintLineBack = mintCurrentY
-                                e.Graphics.DrawString(Left(strBuff, intCnt - 1), fntPrint, Brushes.Black, mintCurrentX, mintCurrentY)
-                                mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics))
+                                e.Graphics.DrawString(Left(strBuff, intCnt - 1), fntPrint, Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                                mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
                                 strBuff = Right(strBuff, Len(strBuff) - (intCnt - 1))
                                 Exit For
                             End If
@@ -840,8 +840,8 @@ Partial Public Class clsPrint71BS
                     End If
                     mintCurrentX = intStartPos
                     mintLineBack = mintCurrentY
-                    e.Graphics.DrawString(strBuff, fntPrint, Brushes.Black, mintCurrentX, mintCurrentY)
-                    mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics))
+                    e.Graphics.DrawString(strBuff, fntPrint, Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
+                    mintCurrentY = mintCurrentY + Fix(fntPrint.GetHeight(e.Graphics) / frmPrintOut.PrintFontScale)
                     strBuff = ""
                 End If
             Loop
@@ -865,15 +865,15 @@ Partial Public Class clsPrint71BS
     Private Function PrintHeader(ByVal intFileNo As Short, ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Boolean
         On Error GoTo ErrorHandler
 
-        Dim fntPrint As New Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints, FontStyle.Bold Or FontStyle.Italic)
+        Dim fntPrint As New Font(gfrmPrintOut.Font.Name, gfrmPrintOut.Font.SizeInPoints * frmPrintOut.PrintFontScale, FontStyle.Bold Or FontStyle.Italic)
         Dim strMsg As String
 
         If intFileNo = 0 Then
             Dim strText As String
             ' Right-aligns "Page n" against the printable width, one line height from the top.
-            mintCurrentX = mlngPrnW - e.Graphics.MeasureString("Page " & mintPageNum, fntPrint).Width
+            mintCurrentX = mlngPrnW - e.Graphics.MeasureString("Page " & mintPageNum, fntPrint).Width / frmPrintOut.PrintTextUnit
             mintCurrentY = mlngFonH
-            e.Graphics.DrawString("Page " & mintPageNum, fntPrint, Brushes.Black, mintCurrentX, mintCurrentY)
+            e.Graphics.DrawString("Page " & mintPageNum, fntPrint, Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
             strText = " "
             ' The blank line moves mintCurrentY below the page number before the report body
             ' starts.

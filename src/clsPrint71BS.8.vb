@@ -36,7 +36,7 @@ Partial Public Class clsPrint71BS
             ' DoEvents lets the Windows message queue run between printed lines.
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 ' Each step stores a position one below its own threshold, so the next page runs
                 ' the interrupted step again and skips the ones before it. Only intSelectText = 0
                 ' ever stops early; other values print every step in one call.
@@ -66,7 +66,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytEncDecPos = 2
                 Exit Sub
             End If
@@ -107,7 +107,7 @@ Partial Public Class clsPrint71BS
                 If Enc = True Then
                     Enc = blnPrintEncode(tmpCnt, intSelectText, encCnt, intGroupSelect, e)
 
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         Exit Do
                     End If
                     ' mbytEncodePos is cleared only once an encode entry finished on this page.
@@ -119,7 +119,7 @@ Partial Public Class clsPrint71BS
                 If Dec = True Then
                     ' Enc is the value returned by this pass's encode call, not the saved flag.
                     Dec = blnPrintDecode(tmpCnt, Enc, intSelectText, encCnt, intGroupSelect, e)
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         Exit Do
                     End If
                     mbytDecodePos = 0
@@ -141,7 +141,7 @@ Partial Public Class clsPrint71BS
 
             ' A break inside the loop stores position 3, so the whole single-tone step is
             ' re-entered with the saved mintCnt.
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytEncDecPos = 3
                 Exit Sub
             End If
@@ -153,7 +153,7 @@ Partial Public Class clsPrint71BS
             PrintString(strP, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
 
                 mbytEncDecPos = 4
                 Exit Sub
@@ -170,7 +170,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
 
                 mbytEncDecPos = 5
                 Exit Sub
@@ -189,7 +189,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytEncDecPos = 6
                 Exit Sub
             End If
@@ -209,7 +209,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 1
                 Exit Sub
             End If
@@ -220,7 +220,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 3
                 Exit Sub
             End If
@@ -241,7 +241,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 4
                 Exit Sub
             End If
@@ -253,7 +253,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 5
                 Exit Sub
             End If
@@ -273,7 +273,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 6
                 Exit Sub
             End If
@@ -285,7 +285,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 7
                 Exit Sub
             End If
@@ -305,7 +305,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 8
                 Exit Sub
             End If
@@ -317,7 +317,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 9
                 Exit Sub
             End If
@@ -337,7 +337,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 10
                 Exit Sub
             End If
@@ -350,7 +350,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 11
                 Exit Sub
             End If
@@ -366,7 +366,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 12
                 Exit Sub
             End If
@@ -378,7 +378,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 13
                 Exit Sub
             End If
@@ -394,7 +394,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 14
                 Exit Sub
             End If
@@ -407,7 +407,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 15
                 Exit Sub
             End If
@@ -430,7 +430,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 16
                 Exit Sub
             End If
@@ -443,7 +443,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 17
                 Exit Sub
             End If
@@ -463,7 +463,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 18
                 Exit Sub
             End If
@@ -477,7 +477,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 19
                 Exit Sub
             End If
@@ -493,7 +493,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 20
                 Exit Sub
             End If
@@ -506,7 +506,7 @@ Partial Public Class clsPrint71BS
             PrintString(strS, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 21
                 Exit Sub
             End If
@@ -522,7 +522,7 @@ Partial Public Class clsPrint71BS
             End If
             System.Windows.Forms.Application.DoEvents()
 
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mbytScanPos = 22
                 Exit Sub
             End If

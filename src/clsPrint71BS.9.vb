@@ -23,7 +23,7 @@ Partial Public Class clsPrint71BS
             Application.DoEvents()
             ' Page breaks are only acted on when intSelectText is 0. For any positive value the
             ' whole menu runs in one call and mbytP25Pos is never changed here.
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 1
                 Exit Sub
             End If
@@ -36,7 +36,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 2
                 Exit Sub
             End If
@@ -56,7 +56,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 3
                 Exit Sub
             End If
@@ -84,7 +84,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 4
                 Exit Sub
             End If
@@ -102,7 +102,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 5
                 Exit Sub
             End If
@@ -123,7 +123,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 6
                 Exit Sub
             End If
@@ -140,7 +140,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 7
                 Exit Sub
             End If
@@ -166,7 +166,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 8
                 Exit Sub
             End If
@@ -191,7 +191,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 9
                 Exit Sub
             End If
@@ -233,7 +233,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 10
                 Exit Sub
             End If
@@ -251,7 +251,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 11
                 Exit Sub
             End If
@@ -286,7 +286,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 12
                 Exit Sub
             End If
@@ -304,7 +304,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 13
                 Exit Sub
             End If
@@ -340,7 +340,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 14
                 Exit Sub
             End If
@@ -358,7 +358,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 15
                 Exit Sub
             End If
@@ -394,7 +394,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 16
                 Exit Sub
             End If
@@ -412,7 +412,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 17
                 Exit Sub
             End If
@@ -448,7 +448,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 18
                 Exit Sub
             End If
@@ -466,7 +466,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 19
                 Exit Sub
             End If
@@ -502,7 +502,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 20
                 Exit Sub
             End If
@@ -520,7 +520,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 21
                 Exit Sub
             End If
@@ -556,7 +556,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 22
                 Exit Sub
             End If
@@ -574,7 +574,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 23
                 Exit Sub
             End If
@@ -610,7 +610,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 24
                 Exit Sub
             End If
@@ -628,7 +628,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 25
                 Exit Sub
             End If
@@ -664,7 +664,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 26
                 Exit Sub
             End If
@@ -682,7 +682,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 27
                 Exit Sub
             End If
@@ -712,7 +712,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 28
                 Exit Sub
             End If
@@ -730,7 +730,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 29
                 Exit Sub
             End If
@@ -748,7 +748,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 30
                 Exit Sub
             End If
@@ -772,7 +772,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 31
                 Exit Sub
             End If
@@ -794,7 +794,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 32
                 Exit Sub
             End If
@@ -812,7 +812,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 33
                 Exit Sub
             End If
@@ -832,7 +832,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 34
                 Exit Sub
             End If
@@ -851,7 +851,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 35
                 Exit Sub
             End If
@@ -875,7 +875,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 36
                 Exit Sub
             End If
@@ -893,7 +893,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 37
                 Exit Sub
             End If
@@ -914,7 +914,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 38
                 Exit Sub
             End If
@@ -932,7 +932,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 39
                 Exit Sub
             End If
@@ -952,7 +952,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = intSpaceText
                 Exit Sub
             End If
@@ -970,7 +970,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strDispLine, mintLeftMargin, intSelectText, e)
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 41
                 Exit Sub
             End If
@@ -994,7 +994,7 @@ Partial Public Class clsPrint71BS
             End If
 
             Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages = True Then
+            If intSelectText = 0 AndAlso e.HasMorePages = True Then
                 mbytP25Pos = 42
                 Exit Sub
             End If

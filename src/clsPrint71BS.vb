@@ -154,7 +154,7 @@ Partial Public Class clsPrint71BS
             System.Windows.Forms.Application.DoEvents()
             ' On overflow mintPos is set one below this stage's limit. That makes the same stage
             ' run again at the top of the next page. Text output never stops here.
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mintPos = 1
                 Exit Function
             End If
@@ -222,7 +222,7 @@ Partial Public Class clsPrint71BS
             strTitleName = VB6.LoadResString(190) & "    Frequency Band = " & strTitleName & " MHz" & "    Software Version = " & ver.Major & "." & ver.Minor & "." & ver.Build & "    Firmware Version = " & strBuff
             PrintString(strTitleName, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mintPos = 2
                 Exit Function
             End If
@@ -298,7 +298,7 @@ Partial Public Class clsPrint71BS
 
             PrintString(strTitleName, mintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mintPos = 3
                 Exit Function
             End If
@@ -328,7 +328,7 @@ Partial Public Class clsPrint71BS
             If mintPos < 5 Then
                 PrintRuledLine(intSelectText, 1, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 4
                     Exit Function
                 End If
@@ -339,7 +339,7 @@ Partial Public Class clsPrint71BS
                 strTitleName = "<< Group " & intGroup + 1 & " >>"
                 PrintString(strTitleName, mintLeftMargin, intSelectText, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 5
                     Exit Function
                 End If
@@ -348,7 +348,7 @@ Partial Public Class clsPrint71BS
             If mintPos < 7 Then
                 PrintRuledLine(intSelectText, 1, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 6
                     Exit Function
                 End If
@@ -362,7 +362,7 @@ Partial Public Class clsPrint71BS
             End If
             If mintPos < 8 Then
                 PrintChannel(intSelectText, intGroup, e)
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 7
                     Exit Function
                 End If
@@ -374,7 +374,7 @@ Partial Public Class clsPrint71BS
             If mintPos < 9 Then
                 PrintRuledLine(intSelectText, 0, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 8
                     Exit Function
                 End If
@@ -386,7 +386,7 @@ Partial Public Class clsPrint71BS
             End If
             If mintPos < 10 Then
                 PrintMiscel(intSelectText, intGroup, e)
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 9
                     Exit Function
                 End If
@@ -396,7 +396,7 @@ Partial Public Class clsPrint71BS
             If mintPos < 11 Then
                 PrintRuledLine(intSelectText, 0, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 10
                     Exit Function
                 End If
@@ -413,7 +413,7 @@ Partial Public Class clsPrint71BS
             If gintDSPUse = 0 Then
                 If mintPos < 12 Then
                     PrintEncodeDecode(intSelectText, intGroup, e)
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         mintPos = 11
                         Exit Function
                     End If
@@ -422,17 +422,19 @@ Partial Public Class clsPrint71BS
                 If mintPos < 13 Then
                     PrintRuledLine(intSelectText, 0, e)
                     System.Windows.Forms.Application.DoEvents()
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         mintPos = 12
                         Exit Function
                     End If
                     mintPosSub = 0
+                    ' Each group's scan section starts from its first item.
+                    mbytScanPos = 0
 
                 End If
 
                 If mintPos < 14 Then
                     PrintScanSet(intSelectText, intGroup, e)
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         mintPos = 13
                         Exit Function
                     End If
@@ -442,7 +444,7 @@ Partial Public Class clsPrint71BS
 
                 If mintPos < 15 Then
                     PrintP25Set(intSelectText, intGroup, e)
-                    If intSelectText = 0 And e.HasMorePages Then
+                    If intSelectText = 0 AndAlso e.HasMorePages Then
                         mintPos = 14
                         Exit Function
                     End If
@@ -453,16 +455,18 @@ Partial Public Class clsPrint71BS
             If mintPos < 16 Then
                 PrintRuledLine(intSelectText, 0, e)
                 System.Windows.Forms.Application.DoEvents()
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 15
                     Exit Function
                 End If
                 mintPosSub = 0
+                ' Each group's CWID section starts from its first item.
+                mbytCWIDPos = 0
             End If
             If mintPos < 17 Then
 
                 PrintCWID(intSelectText, intGroup, e)
-                If intSelectText = 0 And e.HasMorePages Then
+                If intSelectText = 0 AndAlso e.HasMorePages Then
                     mintPos = 16
                     Exit Function
                 End If
@@ -484,7 +488,7 @@ Partial Public Class clsPrint71BS
         ' Slave.
         If mintPos < 18 AndAlso (gChannelSteeringRM71BS.Mode = "Master" Or gChannelSteeringRM71BS.Mode = "Slave") Then
             PrintChannelSteering(intSelectText, intGroup, e)
-            If intSelectText = 0 And e.HasMorePages Then
+            If intSelectText = 0 AndAlso e.HasMorePages Then
                 mintPos = 17
                 Exit Function
             End If
@@ -505,6 +509,7 @@ Partial Public Class clsPrint71BS
         mblnNoInit = False
 
         mintPos = 0
+        mbytChannelSteeringPos = 0
 
         blnPrintAllData = True
 

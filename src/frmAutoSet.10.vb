@@ -351,7 +351,7 @@ Partial Friend Class frmAutoSet
 								'/* add end 2006.5.10 */
 								
 								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 7) = txtCTCSS(intIndex2).Text
-								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 9) = txtDCS(intIndex2).Text
+								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 10) = txtDCS(intIndex2).Text
 								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 8) = txtCTCSS2(intIndex2).Text
 								'/* add start 2006.5.10 */
 								If txtNAC(intIndex2).Text <> "" Then

@@ -5,6 +5,37 @@ Partial Friend Class frmAutoSet
 
     'dimensions for any variable that are used for multiple purposes and event procedures
 
+    Public Sub New()
+        MyBase.New()
+        ' The tone tables hold 56 and 105 entries, and the NAC and TGID buffers one per row.
+        ReDim mstrFixedCTC(55)
+        ReDim mstrFixedDCS(104)
+        ReDim mstrDecNAC(1)
+        ReDim mstrDecTGID(1)
+        mblnInitializing = True
+        InitializeComponent()
+        mblnInitializing = False
+
+        Text = "FR9000 Programmer" & "-" & Text
+        BackColor = System.Drawing.ColorTranslator.FromOle(Val(gstrColorCode))
+        fraAction.BackColor = System.Drawing.ColorTranslator.FromOle(Val(gstrColorCode))
+        ' Two rows: the RX start row 0 and the TX start row 1.
+        mintShowMaxLine = 1
+        ' The same step the channel editor scrolls by; the scroll loops need it above 0.
+        mintDeltaScroll = 100 * (System.Windows.Forms.Form.GetAutoScaleSize(Me.Font).Width / 5.43789673)
+        ' The IF of the model, read as the channel editor reads it.
+        Select Case gstrRadioSelect
+            Case "0"
+                gblnResult = blnChanIniSet(gtypRM71BS(gbytMemoryMap(97)).MODEL_IF)
+            Case "1"
+                gblnResult = blnChanIniSet(gtypRM6Ken(gbytMemoryMap(1016)).MODEL_IF)
+            Case "2"
+                gblnResult = blnChanIniSet(gtypRM51BS(gbytMemoryMap(1016)).MODEL_IF)
+        End Select
+        gblnResult = blnChanLabChange(1000)
+        gblnResult = blnChanLabColor(gstrColorCode)
+    End Sub
+
 	Public Shared Property DefInstance() As frmAutoSet
 		Get
 			' A new form is created lazily when there is none or the last one was disposed. The
@@ -21,11 +52,11 @@ Partial Friend Class frmAutoSet
 		End Set
 	End Property
 
-    Private Sub frmAutoSet_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmAutoSet_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
-    Private Sub frmAutoSet_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmAutoSet_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
         ' The focus reset below runs only on the first activation. Later activations, such as
         ' returning from another window, leave focus where it was.
@@ -69,7 +100,7 @@ Partial Friend Class frmAutoSet
     ''' Hides the channel editor's help panel, shadow and the tone pop-ups for the current radio
     ''' type.
     ''' </summary>
-    Private Sub frmAutoSet_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub frmAutoSet_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
         gfrmChannel.fraHelp.Visible = False
         gfrmChannel.picShadow.Visible = False
         gfrmChannel.fraCTC(gstrRadioSelect).Visible = False

@@ -308,8 +308,8 @@ Partial Friend Class frmChannel
 	End Sub
 	
 	Private Sub txtInputChannel_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtInputChannel.Leave
-		' Leaving with text applies the same range check and scroll as pressing Enter. This path
-		' does not call vscChanPara_Change and does not move focus.
+		' Leaving with text applies the same range check and scroll as pressing Enter, and refills
+		' the rows for the new position. This path does not move focus.
 		If txtInputChannel.Text <> "" Then 'EMEA-5263
 			' Reg. BC240 5/28/07 EMEAF124
 			'UPGRADE_WARNING: Couldn't resolve default property of object txtInputChannel.Text. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
@@ -331,6 +331,7 @@ Partial Friend Class frmChannel
 			Else
 				vscChanPara.Value = Val(txtInputChannel.Text) * 2 - 2
 			End If
+			vscChanPara_Change(vscChanPara.Value)
         End If
 		LabFuncMenu(4).Visible = False
 		txtInputChannel.Visible = False

@@ -479,7 +479,8 @@ Partial Friend Class frmChannel
 	''' <summary>
 	''' Recomputes the counters from stored parameters, where column 0 is the prescaler and column 1
 	''' is the reference in kHz. RX rows get the IF offset added. Successful counters stay in plain
-	''' binary, which is what the arithmetic in strCalcFrequency works on.
+	''' binary for family 0, whose records hold them so; families 1 and 2 get them in the reversed
+	''' bit order their records hold, as strCalcCounter builds them and blnGetChanPara reads them.
 	''' </summary>
 	Private Function strReCalcCounter(ByVal intCalcLine As Short, ByVal dblFrequency As Double) As Boolean		'数値戻り
 		
@@ -527,6 +528,10 @@ Partial Friend Class frmChannel
 			blnRet = False
 		End If
 		If blnRet = True Then
+			If gstrRadioSelect <> "0" Then
+				typCounter(intCalcLine).PROGRAMBLE = bytBitReverse(CByte(typCounter(intCalcLine).PROGRAMBLE And &HFFs)) * 8 + bytBitReverse(CByte((typCounter(intCalcLine).PROGRAMBLE And &H700s) / 8))
+				typCounter(intCalcLine).SWALLOW = bytBitReverse(typCounter(intCalcLine).SWALLOW) / 2
+			End If
 		Else
 			'計算に失敗すればカウンタ値は0
 			typCounter(intCalcLine).PROGRAMBLE = 0

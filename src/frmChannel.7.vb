@@ -111,7 +111,9 @@ Partial Friend Class frmChannel
         gblnResult = blnPutChanPara()
         
         ' This runs after blnPutChanPara on purpose, so the empty-channel test sees the channel
-        ' data just saved and not the state before the edit.
+        ' data just saved and not the state before the edit. Only family 0 has these group
+        ' blocks; bytes 784/785 hold other data in the other maps.
+        If gstrRadioSelect = "0" Then
         For intGroupNo = 0 To 9
             ' Each of the 10 group blocks is mGROUP_DATA (384) bytes long. Its first channel
             ' number is stored big-endian at offsets 784 and 785 of the block. For example, group
@@ -129,6 +131,7 @@ Partial Friend Class frmChannel
                 End If
             End If
         Next intGroupNo
+        End If
         
         mblnActive = False
     End Sub

@@ -571,7 +571,7 @@ Partial Friend Class frmChannel
 		Me._lblDCS_16.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._lblDCS_16.Size = New System.Drawing.Size(256, 16)
 		Me._lblDCS_16.TabIndex = 427
-		Me._lblDCS_16.Text = "032   114   156   245   311   411   464   612   731"
+		Me._lblDCS_16.Text = "032   114   156   245   311   411   464   612   732"
 		'
 		'_lblDCS_15
 		'
@@ -585,7 +585,7 @@ Partial Friend Class frmChannel
 		Me._lblDCS_15.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._lblDCS_15.Size = New System.Drawing.Size(256, 16)
 		Me._lblDCS_15.TabIndex = 426
-		Me._lblDCS_15.Text = "031   074   155   244   306   371   462   606   723"
+		Me._lblDCS_15.Text = "031   074   155   244   306   371   462   606   731"
 		'
 		'_lblDCS_14
 		'
@@ -762,7 +762,7 @@ Partial Friend Class frmChannel
 		Me._lblDCS_28.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._lblDCS_28.Size = New System.Drawing.Size(256, 16)
 		Me._lblDCS_28.TabIndex = 441
-		Me._lblDCS_28.Text = "032   114   156   245   311   411   464   612   731"
+		Me._lblDCS_28.Text = "032   114   156   245   311   411   464   612   732"
 		'
 		'_lblDCS_27
 		'
@@ -776,7 +776,7 @@ Partial Friend Class frmChannel
 		Me._lblDCS_27.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me._lblDCS_27.Size = New System.Drawing.Size(256, 16)
 		Me._lblDCS_27.TabIndex = 440
-		Me._lblDCS_27.Text = "031   074   155   244   306   371   462   606   723"
+		Me._lblDCS_27.Text = "031   074   155   244   306   371   462   606   731"
 		'
 		'_lblDCS_26
 		'

@@ -895,13 +895,14 @@ ErrorHandler:
 		Dim j As Integer
 		Dim intWork As Integer
 		
+		' The pairs exist for every family, as Exit and Closed read them; only radio 0 fills them.
+		mtypChannelSteeringRM71BS.NAC_MoveCh = New NAC_MoveCh_(20) {}
 		If gstrRadioSelect = 0 Then
 			intWork = gbytMemoryMap(&H1100)
 			cboChannelSteeringMode.SelectedIndex = intWork
 			mtypChannelSteeringRM71BS.Mode = intWork
 			' Unit ID is three bytes, high first, at &H1103 to &H1105. Bytes 01 02 03 give 66051.
 			mtypChannelSteeringRM71BS.ID = gbytMemoryMap(&H1103) * &H10000 + gbytMemoryMap(&H1104) * &H100 + gbytMemoryMap(&H1105)
-            mtypChannelSteeringRM71BS.NAC_MoveCh = New NAC_MoveCh_(20) {}
 			j = 4368
 			For intWork = 0 To 19
                 mtypChannelSteeringRM71BS.NAC_MoveCh(intWork).NAC = gbytMemoryMap(j + intWork * 4) * 256 + gbytMemoryMap(j + intWork * 4 + 1)

@@ -17,6 +17,8 @@ Partial Friend Class frmConfiguration
 	Public WithEvents _CmdAction_1 As System.Windows.Forms.Button
 	Public WithEvents _CmdAction_2 As System.Windows.Forms.Button
 	Public WithEvents _CmdAction_3 As System.Windows.Forms.Button
+	Public WithEvents _OptKGSelect_1 As System.Windows.Forms.RadioButton
+	Public WithEvents _OptKGSelect_2 As System.Windows.Forms.RadioButton
 	Public WithEvents _lblConfmenu_0 As System.Windows.Forms.Label
 	Public WithEvents _lblConfmenu_1 As System.Windows.Forms.Label
 	Public WithEvents _lblConfmenu_2 As System.Windows.Forms.Label
@@ -64,6 +66,8 @@ Partial Friend Class frmConfiguration
         Me._CmdAction_1 = New System.Windows.Forms.Button
         Me._CmdAction_2 = New System.Windows.Forms.Button
         Me._CmdAction_3 = New System.Windows.Forms.Button
+        Me._OptKGSelect_1 = New System.Windows.Forms.RadioButton
+        Me._OptKGSelect_2 = New System.Windows.Forms.RadioButton
         Me._lblConfmenu_0 = New System.Windows.Forms.Label
         Me._lblConfmenu_1 = New System.Windows.Forms.Label
         Me._lblConfmenu_2 = New System.Windows.Forms.Label
@@ -177,6 +181,20 @@ Partial Friend Class frmConfiguration
         Me._CmdAction_3.Text = "Startup"
         Me.ToolTip1.SetToolTip(Me._CmdAction_3, "Go to startup screen")
         Me._CmdAction_3.UseVisualStyleBackColor = False
+        '
+        '_OptKGSelect_1
+        '
+        Me.OptKGSelect.SetIndex(Me._OptKGSelect_1, CType(1, Short))
+        Me._OptKGSelect_1.Name = "_OptKGSelect_1"
+        Me._OptKGSelect_1.Text = "KG209"
+        Me._OptKGSelect_1.Visible = False
+        '
+        '_OptKGSelect_2
+        '
+        Me.OptKGSelect.SetIndex(Me._OptKGSelect_2, CType(2, Short))
+        Me._OptKGSelect_2.Name = "_OptKGSelect_2"
+        Me._OptKGSelect_2.Text = "KG208"
+        Me._OptKGSelect_2.Visible = False
         '
         '_lblConfmenu_0
         '
@@ -430,6 +448,8 @@ Partial Friend Class frmConfiguration
         'fraConfmenu
         '
         Me.fraConfmenu.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.fraConfmenu.Controls.Add(Me._OptKGSelect_1)
+        Me.fraConfmenu.Controls.Add(Me._OptKGSelect_2)
         Me.fraConfmenu.Controls.Add(Me.updRS232C)
         Me.fraConfmenu.Controls.Add(Me._lblConfmenu_11)
         Me.fraConfmenu.Controls.Add(Me.updDSPUse)

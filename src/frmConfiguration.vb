@@ -217,6 +217,10 @@ Partial Friend Class frmConfiguration
             mtypConfiguration.RSPORT = CStr(gintPort)
         Else
             '----ツールバーからのCOM       DH3
+            ' The designer's list holds COM 1 to COM 16 in order; each item keeps its port number.
+            For shtIndex = 0 To 15
+                Call SetItemData(cboRsPort, shtIndex, shtIndex + 1)
+            Next shtIndex
             mtypConfiguration.RSPORT = CStr(gintCom)
             gintPort = gintCom
         End If
@@ -234,8 +238,11 @@ Partial Friend Class frmConfiguration
         Else
             'コールバック
             Call FormActivate()
+            ' /RKG208 and /RKG209 choose the model list (and byte 1017) on the first opening.
             If gintRadio = 1 Then
+                OptKGSelect(2).Checked = True
             ElseIf gintRadio = 11 Then
+                OptKGSelect(1).Checked = True
             End If
             ' The Startup button is enabled only when gintStartup is non-zero.
             If gintStartup = 0 Then
@@ -901,6 +908,8 @@ Partial Friend Class frmConfiguration
 
                 frmCSel = New frmClearSelect
                 frmCSel.ShowDialog()        'DH2
+                ' The fields show the cleared or reloaded map again, as on activation.
+                Call FormActivate()
 
             Case 3
                 '***** STARTUPボタン
@@ -1161,6 +1170,9 @@ HELPERR:
         ' A stored value that is out of range for its control is skipped, so the remaining fields
         ' are still set.
         On Error Resume Next
+        ' The scrambler and DSP handlers do not check the fields again while they are put back
+        ' (a refused count would otherwise be reported twice).
+        mblnEventSkip = True
 
         '***** KGSELECT選択欄に前回の状態を設定
         OptKGSelect(CShort(mtypConfiguration.KGSELECT)).Checked = True
@@ -1269,6 +1281,7 @@ HELPERR:
 
         ' Clears the selection, the same as the scrambler's Leave handler.
         updDigitalScrambler.SelectedIndex = -1
+        mblnEventSkip = False
     End Sub
 
     Private Sub ReadMemoryMap()

@@ -167,18 +167,18 @@ Partial Friend Class frmDecodeSet
 			
 			'使用不可項目の色を変える
 			If txtDecodeNo.Enabled = False Then
-				' &H80000005 is an OLE system-colour value, which FromOle maps to the window
-				' background colour. &HC0C0C0 is a fixed grey used for disabled fields.
+				' Enabled fields take the system window colour (OLE &H80000005, which Mono's FromOle
+				' reads as near black). &HC0C0C0 is a fixed grey used for disabled fields.
 				txtDecodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				txtDecodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				txtDecodeNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
 			If cboBeepTime.Enabled = False Then
 				cboBeepTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboBeepTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboBeepTime.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
@@ -188,13 +188,13 @@ Partial Friend Class frmDecodeSet
 			If cboGroupNo.Enabled = False Then
 				cboGroupNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboGroupNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboGroupNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If updGroupMode.Enabled = False Then
 				updGroupMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				updGroupMode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				updGroupMode.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
@@ -203,26 +203,26 @@ Partial Friend Class frmDecodeSet
 			If cboGroupDigit.Enabled = False Then
 				cboGroupDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboGroupDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboGroupDigit.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboMonitorOutMode.Enabled = False Then
 				cboMonitorOutMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboMonitorOutMode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboMonitorOutMode.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
 			If txtAnswerNo.Enabled = False Then
 				txtAnswerNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				txtAnswerNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				txtAnswerNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboAnswerTime.Enabled = False Then
 				cboAnswerTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboAnswerTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboAnswerTime.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
@@ -231,75 +231,75 @@ Partial Friend Class frmDecodeSet
 			If txtAutoResetTime.Enabled = False Then
 				txtAutoResetTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				txtAutoResetTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				txtAutoResetTime.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboAutoResetMode.Enabled = False Then
 				cboAutoResetMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboAutoResetMode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboAutoResetMode.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboResetNo.Enabled = False Then
 				cboResetNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboResetNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboResetNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboDisplayDigit.Enabled = False Then
 				cboDisplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboDisplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboDisplayDigit.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboDisplayNo.Enabled = False Then
 				cboDisplayNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboDisplayNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboDisplayNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If txtFixDsplayDigit.Enabled = False Then
 				txtFixDsplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				txtFixDsplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				txtFixDsplayDigit.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
 			If updLimitedDecode.Enabled = False Then
 				updLimitedDecode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				updLimitedDecode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				updLimitedDecode.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If updAniReceive.Enabled = False Then
 				updAniReceive.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				updAniReceive.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				updAniReceive.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If cboAniDisplayDigit.Enabled = False Then
 				cboAniDisplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboAniDisplayDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboAniDisplayDigit.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If updCallReceive.Enabled = False Then
 				updCallReceive.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				updCallReceive.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				updCallReceive.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			
 			If cboEmgReceiveDigit.Enabled = False Then
 				cboEmgReceiveDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				cboEmgReceiveDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cboEmgReceiveDigit.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			If txtKillNo.Enabled = False Then
 				txtKillNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			Else
-				txtKillNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				txtKillNo.BackColor = System.Drawing.SystemColors.Window
 			End If
 			
 			'#########################################################################

@@ -82,39 +82,39 @@ Partial Friend Class frmEncodeSet
                 Label2.Enabled = True
             End If
             ' These lines read Enabled, so they must follow the assignments above. &HC0C0C0 is a
-            ' fixed grey. &H80000005 has the OLE system-colour bit set and selects system colour
-            ' 5, the window background, so enabled boxes follow the Windows colour scheme. Label1
-            ' and Label2 get no colour change.
-            If cbo5ToneSet.Enabled = False Then cbo5ToneSet.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cbo5ToneSet.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEncodeDigit.Enabled = False Then cboEncodeDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtEncodeNo.Enabled = False Then txtEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboTonePeriod.Enabled = False Then cboTonePeriod.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboTonePeriod.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEncodeDelay.Enabled = False Then cboEncodeDelay.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeDelay.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboFrstToneTime.Enabled = False Then cboFrstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboFrstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboRepeatToneNo.Enabled = False Then cboRepeatToneNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboRepeatToneNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboCallingTime.Enabled = False Then cboCallingTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboCallingTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEncodeFormat.Enabled = False Then cboEncodeFormat.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeFormat.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboApauseTime.Enabled = False Then cboApauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboApauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtREncodeNo.Enabled = False Then txtREncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtREncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboRFirstToneTime.Enabled = False Then cboRFirstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboRFirstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboBpauseTime.Enabled = False Then cboBpauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboBpauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtAniEncodeNo.Enabled = False Then txtAniEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtAniEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboAniEncodeMode.Enabled = False Then cboAniEncodeMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboAniEncodeMode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtAniIntervalTime.Enabled = False Then txtAniIntervalTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtAniIntervalTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtEmergencyNo.Enabled = False Then txtEmergencyNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEmergencyMode.Enabled = False Then cboEmergencyMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyMode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtEmergencyChannel.Enabled = False Then txtEmergencyChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEmergencyTime.Enabled = False Then cboEmergencyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If cboEmergencyAlarm.Enabled = False Then cboEmergencyAlarm.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyAlarm.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updCallRepeaterNo.Enabled = False Then updCallRepeaterNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updCallRepeaterNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtTransferChannel.Enabled = False Then txtTransferChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtTransferChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtTranferNo.Enabled = False Then txtTranferNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtTranferNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updLcdClearbyPtt.Enabled = False Then updLcdClearbyPtt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updLcdClearbyPtt.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updDtmfEncode.Enabled = False Then updDtmfEncode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updDtmfEncode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updAttachDecodeNo.Enabled = False Then updAttachDecodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updAttachDecodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updAutoANIencode.Enabled = False Then updAutoANIencode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updAutoANIencode.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If updEmergencySpeaker.Enabled = False Then updEmergencySpeaker.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updEmergencySpeaker.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
-            If txtEmergencyKeyTime.Enabled = False Then txtEmergencyKeyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyKeyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+            ' fixed grey. Enabled boxes take the system window colour (OLE &H80000005, which Mono's
+            ' FromOle reads as near black), so they follow the colour scheme. Label1 and Label2 get
+            ' no colour change.
+            If cbo5ToneSet.Enabled = False Then cbo5ToneSet.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cbo5ToneSet.BackColor = System.Drawing.SystemColors.Window
+            If cboEncodeDigit.Enabled = False Then cboEncodeDigit.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeDigit.BackColor = System.Drawing.SystemColors.Window
+            If txtEncodeNo.Enabled = False Then txtEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEncodeNo.BackColor = System.Drawing.SystemColors.Window
+            If cboTonePeriod.Enabled = False Then cboTonePeriod.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboTonePeriod.BackColor = System.Drawing.SystemColors.Window
+            If cboEncodeDelay.Enabled = False Then cboEncodeDelay.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeDelay.BackColor = System.Drawing.SystemColors.Window
+            If cboFrstToneTime.Enabled = False Then cboFrstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboFrstToneTime.BackColor = System.Drawing.SystemColors.Window
+            If cboRepeatToneNo.Enabled = False Then cboRepeatToneNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboRepeatToneNo.BackColor = System.Drawing.SystemColors.Window
+            If cboCallingTime.Enabled = False Then cboCallingTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboCallingTime.BackColor = System.Drawing.SystemColors.Window
+            If cboEncodeFormat.Enabled = False Then cboEncodeFormat.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEncodeFormat.BackColor = System.Drawing.SystemColors.Window
+            If cboApauseTime.Enabled = False Then cboApauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboApauseTime.BackColor = System.Drawing.SystemColors.Window
+            If txtREncodeNo.Enabled = False Then txtREncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtREncodeNo.BackColor = System.Drawing.SystemColors.Window
+            If cboRFirstToneTime.Enabled = False Then cboRFirstToneTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboRFirstToneTime.BackColor = System.Drawing.SystemColors.Window
+            If cboBpauseTime.Enabled = False Then cboBpauseTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboBpauseTime.BackColor = System.Drawing.SystemColors.Window
+            If txtAniEncodeNo.Enabled = False Then txtAniEncodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtAniEncodeNo.BackColor = System.Drawing.SystemColors.Window
+            If cboAniEncodeMode.Enabled = False Then cboAniEncodeMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboAniEncodeMode.BackColor = System.Drawing.SystemColors.Window
+            If txtAniIntervalTime.Enabled = False Then txtAniIntervalTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtAniIntervalTime.BackColor = System.Drawing.SystemColors.Window
+            If txtEmergencyNo.Enabled = False Then txtEmergencyNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyNo.BackColor = System.Drawing.SystemColors.Window
+            If cboEmergencyMode.Enabled = False Then cboEmergencyMode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyMode.BackColor = System.Drawing.SystemColors.Window
+            If txtEmergencyChannel.Enabled = False Then txtEmergencyChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyChannel.BackColor = System.Drawing.SystemColors.Window
+            If cboEmergencyTime.Enabled = False Then cboEmergencyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyTime.BackColor = System.Drawing.SystemColors.Window
+            If cboEmergencyAlarm.Enabled = False Then cboEmergencyAlarm.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else cboEmergencyAlarm.BackColor = System.Drawing.SystemColors.Window
+            If updCallRepeaterNo.Enabled = False Then updCallRepeaterNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updCallRepeaterNo.BackColor = System.Drawing.SystemColors.Window
+            If txtTransferChannel.Enabled = False Then txtTransferChannel.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtTransferChannel.BackColor = System.Drawing.SystemColors.Window
+            If txtTranferNo.Enabled = False Then txtTranferNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtTranferNo.BackColor = System.Drawing.SystemColors.Window
+            If updLcdClearbyPtt.Enabled = False Then updLcdClearbyPtt.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updLcdClearbyPtt.BackColor = System.Drawing.SystemColors.Window
+            If updDtmfEncode.Enabled = False Then updDtmfEncode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updDtmfEncode.BackColor = System.Drawing.SystemColors.Window
+            If updAttachDecodeNo.Enabled = False Then updAttachDecodeNo.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updAttachDecodeNo.BackColor = System.Drawing.SystemColors.Window
+            If updAutoANIencode.Enabled = False Then updAutoANIencode.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updAutoANIencode.BackColor = System.Drawing.SystemColors.Window
+            If updEmergencySpeaker.Enabled = False Then updEmergencySpeaker.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else updEmergencySpeaker.BackColor = System.Drawing.SystemColors.Window
+            If txtEmergencyKeyTime.Enabled = False Then txtEmergencyKeyTime.BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0) Else txtEmergencyKeyTime.BackColor = System.Drawing.SystemColors.Window
             ' Buttons 0 and 4 select the five-tone alphabet and 2 and 6 the DTMF one. Button 7
             ' keeps whichever is current, and 1, 3 and 5 leave the tables and tone periods as they
             ' were.

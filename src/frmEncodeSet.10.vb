@@ -194,10 +194,10 @@ Partial Friend Class frmEncodeSet
                 If gbytMemoryMap(632 + mGROUP_DATA * i) = 0 And gbytMemoryMap(633 + mGROUP_DATA * i) = 0 Then
                     mtypEncodeSetRM71BS(i).E_EmergencyChannel = ""
                 Else
-                    ' Channel n has a 48-byte record at 768 + (n - 1) * 48, so bytes 1 and 2 give
-                    ' channel 258 at 768 + 257 * 48 = 13104. j is a Short, so any channel above
-                    ' 667 pushes the address past 32767 and the assignment overflows.
-                    j = 768 + (gbytMemoryMap(632 + mGROUP_DATA * i) * 256 + gbytMemoryMap(633 + mGROUP_DATA * i) - 1) * 48
+                    ' Channel n has a 48-byte record at &H1200 + (n - 1) * 48, so bytes 1 and 2 give
+                    ' channel 258 at 4608 + 257 * 48 = 16944. j is a Short, so any channel above
+                    ' 587 pushes the address past 32767 and the assignment overflows.
+                    j = &H1200 + (gbytMemoryMap(632 + mGROUP_DATA * i) * 256 + gbytMemoryMap(633 + mGROUP_DATA * i) - 1) * 48
                     ' A record whose first two bytes are zero counts as an unused channel.
                     If (gbytMemoryMap(j + 0) = &H0 And gbytMemoryMap(j + 1) = &H0) Then
                         mtypEncodeSetRM71BS(i).E_EmergencyChannel = ""

@@ -231,11 +231,11 @@ ErrorHandler:
             End If
 
             If CDbl(gstrRadioSelect) = 0 Then
-                ' For radio type 0 each channel record is 24 bytes from offset 768, shifted by 384
-                ' bytes per group. For example, group index 0 and channel 3 give 768 + 2 * 24 =
-                ' 816. A slot whose first two bytes are both zero counts as empty.
-                intCheck = 768 + (Val(txtEmergencyChannel.Text) - 1) * 24
-                If gbytMemoryMap(intCheck + 0 + mGROUP_DATA * mintGroupSelect) = 0 And gbytMemoryMap(intCheck + 1 + mGROUP_DATA * mintGroupSelect) = 0 Then
+                ' For radio type 0 each channel record is 48 bytes from &H1200, so channel 3 gives
+                ' &H1200 + 2 * 48 = 4704. A record whose first two bytes are both zero counts as
+                ' empty.
+                intCheck = &H1200 + (Val(txtEmergencyChannel.Text) - 1) * 48
+                If gbytMemoryMap(intCheck + 0) = 0 And gbytMemoryMap(intCheck + 1) = 0 Then
                     If gintSoundOnOff Then
                         strTmp = gstrMediaPath & gstrInformation
                         glngPlaySoundA = sndPlaySound(strTmp, 2)

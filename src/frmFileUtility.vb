@@ -173,9 +173,9 @@ HelpHandler:
 			mstrTargetFilePath = Mid(.FileName, 1, InStr(.FileName, .FileTitle) - 1)
 			
 			typFileInfo = New System.IO.FileInfo(dlgFileReadWrite.FileName)
-			' Any file that is not exactly 28608 bytes is refused before the memory map is
-			' touched.
-			If typFileInfo.Length <> 28608 Then
+			' A file that is not the family's size (glngMaxLen + 1 bytes: 28608, 2048 or 2560) is
+			' refused before the memory map is touched.
+			If typFileInfo.Length <> glngMaxLen + 1 Then
 				Call MsgBox("Can't open file created with different version software.", MsgBoxStyle.Information, "subFileRead")
 				Exit Sub
 			End If

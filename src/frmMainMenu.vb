@@ -105,17 +105,17 @@ Friend Class frmMainMenu
                 ' Bit value 2 of byte 801 selects the 200-entry channel table instead of the
                 ' 400-entry one.
                 If (gbytMemoryMap(801) And 2) = 2 Then
-                    ReDim gstrChanPara(199, 12)
+                    ReDim gstrChanPara(199, 26)
                     ReDim gstrChanParaNo(199)
                     ReDim gstrChanParaTxRx(199)
                 Else
-                    ReDim gstrChanPara(399, 12)
+                    ReDim gstrChanPara(399, 26)
                     ReDim gstrChanParaNo(399)
                     ReDim gstrChanParaTxRx(399)
                 End If
                 ReDim gstrChannelName(99)
             Case CStr(2)  'KG51
-                ReDim gstrChanPara(197, 12)
+                ReDim gstrChanPara(197, 26)
                 ReDim gstrChanParaNo(197)
                 ReDim gstrChanParaTxRx(197)
                 cmdMainMenu(4).Enabled = False
@@ -579,7 +579,7 @@ mnuHelp_Click_Error:
 
         intSelectedRadioIndex = CShort(gstrRadioSelect)
 
-        ' Caption enable flags come from characters 2, 3, 4, 6 and 7 of the radio's gstrIniCfg
+        ' Caption enable flags come from characters 2, 3, 4 and 7 of the radio's gstrIniCfg
         ' entry. Fields a radio lacks are disabled and blanked.
         Select Case gstrRadioSelect
             Case "0"
@@ -594,17 +594,15 @@ mnuHelp_Click_Error:
                 lblInformation(2).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 2, 1))
                 lblInformation(3).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 3, 1))
                 lblInformation(4).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 4, 1))
-                lblInformation(5).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 6, 1))
                 lblInformation(6).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 7, 1))
             Case "2"
                 lblInformation(2).Enabled = False
                 lblInformation(6).Enabled = False
-                lblInformation(9).Enabled = False
+                lblInformation(12).Enabled = False
                 lblPin.Text = ""
                 lblDgiScrm.Text = ""
                 lblInformation(3).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 3, 1))
                 lblInformation(4).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 4, 1))
-                lblInformation(5).Enabled = CBool(Mid(gstrIniCfg(intSelectedRadioIndex), 6, 1))
         End Select
 
         'if disable, can't read the information
@@ -787,6 +785,8 @@ mnuHelp_Click_Error:
 
 
         'Added DSP Use.
+        lblDSPUse.Text = ""
+        lblRS232C.Text = ""
         If gstrRadioSelect = 0 Then
             If CStr(gbytMemoryMap(101)) = "0" Then
                 lblDSPUse.Text = "NON"

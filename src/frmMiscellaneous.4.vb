@@ -400,11 +400,12 @@ Partial Friend Class frmMiscellaneous
 			Case 0
 				If InputDataCheck() Then
 					' Deviation always goes to all ten group entries (0 to 9), whatever group is
-					' shown and whatever gstrRadioSelect is. The group array must have at least
-					' ten elements.
+					' shown, and to the single record, which the other radios save. The group
+					' array must have at least ten elements.
 					For intLoopCount As Integer = 0 To 9
                         mtypMiscellRM71BS(intLoopCount).M_CTCSSdeviationWide = CStr(CboCTCSSdeviation(0).SelectedIndex)
                     Next intLoopCount
+                    mtypMiscell.M_CTCSSdeviationWide = CStr(CboCTCSSdeviation(0).SelectedIndex)
                 Else
                     SetCondition()
                 End If
@@ -414,6 +415,7 @@ Partial Friend Class frmMiscellaneous
                     For intLoopCount As Integer = 0 To 9
                         mtypMiscellRM71BS(intLoopCount).M_CTCSSdeviationNarrow = CStr(CboCTCSSdeviation(1).SelectedIndex)
                     Next intLoopCount
+                    mtypMiscell.M_CTCSSdeviationNarrow = CStr(CboCTCSSdeviation(1).SelectedIndex)
                 Else
                     SetCondition()
                 End If
@@ -423,6 +425,7 @@ Partial Friend Class frmMiscellaneous
                     For intLoopCount As Integer = 0 To 9
                         mtypMiscellRM71BS(intLoopCount).M_CTCSSdeviation4KHz = CStr(CboCTCSSdeviation(2).SelectedIndex)
                     Next intLoopCount
+                    mtypMiscell.M_CTCSSdeviation4KHz = CStr(CboCTCSSdeviation(2).SelectedIndex)
                 Else
                     SetCondition()
                 End If

@@ -39,6 +39,15 @@ Friend Class frmPrintOut
 	'Flag for initialization
 	Private mblnInitializing As Boolean
 
+	''' <summary>
+	''' Mono's libgdiplus places and measures text on a printer page in points whatever the page
+	''' unit, and draws fonts 96/72 too large there. The print classes multiply text positions by
+	''' PrintTextUnit (millimetres to points), divide measured widths by it, and take their fonts
+	''' PrintFontScale the size. Both are 1 where text follows the page unit.
+	''' </summary>
+	Friend Shared ReadOnly PrintTextUnit As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1.0F, 72.0F / 25.4F)
+	Friend Shared ReadOnly PrintFontScale As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1.0F, 72.0F / 96.0F)
+
     Public Sub New()
 
         MyBase.New()
@@ -250,6 +259,8 @@ Friend Class frmPrintOut
         End With
         '
         strFileName = ""
+        ' The printer chosen in the dialog prints the job.
+        PrintDocument1.PrinterSettings = codPrinterSetting.PrinterSettings
         ' Choosing a printer prints all data at once. It does not disable buttons or start the
         ' blink timer.
         Call PrintAllData(strFileName)
@@ -360,7 +371,16 @@ ErrorHdl:
             '
             mstrFileName = strFileName
             'Windows 2000 or Windowsxpの時にｺﾝﾄﾛｰﾙの用紙方向を無視し、印刷のための設定
-            PrintDocument1.DefaultPageSettings.Landscape = True
+            If Type.GetType("Mono.Runtime") Is Nothing Then
+                PrintDocument1.DefaultPageSettings.Landscape = True
+            Else
+                ' Mono draws a landscape page on a turned sheet and also asks CUPS for landscape,
+                ' which turns every page after the first once more. The paper turned round, with no
+                ' landscape flag, prints every page upright; its bounds give the classes the width.
+                With PrintDocument1.DefaultPageSettings.PaperSize
+                    If .Width < .Height Then PrintDocument1.DefaultPageSettings.PaperSize = New Drawing.Printing.PaperSize(.PaperName, .Height, .Width)
+                End With
+            End If
             ' StandardPrintController replaces the default controller, so no page-progress dialog
             ' appears.
             PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()

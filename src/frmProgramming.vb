@@ -290,7 +290,7 @@ Partial Friend Class frmProgramming
 		' before the form is shown.
 		If gstrPfileName <> "" Then
 			'****   write mode  ****
-			Me.comReadWrite(1).PerformClick()
+			comReadWrite_Click(Me.comReadWrite(1), New System.EventArgs())
 			' The port is closed before End, which stops the process at once without the usual
 			' form closing.
 			usrErrStatus = usrPortClose()
@@ -1817,7 +1817,7 @@ ErrHand:
 		'**HPR004 Add -E
 
 		ReDim bytOutput(intAdderLen)
-		ReDim bytRead(intAdderLen)
+		ReDim bytRead(intAdderLen + 1)
 
 		' count number of "read bytes" equals to number of data sent by radio
 		intIMax = Int(glngMaxLen)
@@ -1857,7 +1857,7 @@ ErrHand:
 						dblLoop = dblLoop + 1
 					End If
 
-					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen)
+					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen + 1)
 
 					If usrErrStatus <> COMM_ERR_.ERR_NONE Then
 						Exit For
@@ -1881,7 +1881,7 @@ ErrHand:
 					End If
 					'******************************************************************************
 
-					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen)
+					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen + 1)
 
 					If usrErrStatus <> COMM_ERR_.ERR_NONE Then
 						Exit For
@@ -1909,7 +1909,7 @@ ErrHand:
 			End If
 			'******************************************************************************
 
-			gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen)
+			gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen + 1)
 		End If
 
 		blnCommSFormat = True
@@ -1992,7 +1992,7 @@ ErrHand:
 
 		ReDim bytOutput(intAdderLen)
 		ReDim bytOutputBuff(CInt(Fix(glngMaxLen / 2)), intAdderLen)
-		ReDim bytRead(intAdderLen)
+		ReDim bytRead(intAdderLen + 1)
 
 		' count number of "read bytes" equals to number of data sent by radio
 		intIMax = Int(glngMaxLen)
@@ -2103,7 +2103,7 @@ ErrHand:
 
 					'******************************************************************************
 
-					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen)
+					gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen + 1)
 
 					If usrErrStatus <> COMM_ERR_.ERR_NONE Then
 						Exit For
@@ -2129,7 +2129,7 @@ ErrHand:
 				End If
 				'******************************************************************************
 
-				gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen)
+				gblnResult = blnSCommData(bytOutput, bytRead, intAdderLen + 1)
 
 			End If
 

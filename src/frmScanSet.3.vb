@@ -25,13 +25,13 @@ Partial Friend Class frmScanSet
         Dim bytLowUsage As Short '2007.02.14
         Dim bytHighUsage As Short '2007.02.14
 
-        ' Outside mode 0, when mblnActionFlg is set the function leaves before any check
-        ' without assigning a result, so it returns the Boolean default False. In mode 0 the
-        ' channel checks still run with the flag set, and only the time checks below are
-        ' skipped.
+        ' Outside mode 0, when mblnActionFlg is set (SetCondition is loading the controls) the
+        ' function passes without any check. In mode 0 the channel checks still run with the
+        ' flag set, and only the time checks below are skipped.
         If gstrRadioSelect <> 0 Then
             If mblnActionFlg = True Then
                 '全CH操作時は処理を抜ける.
+                InputDataCheck = True
                 Exit Function
             End If
         End If

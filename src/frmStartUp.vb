@@ -16,7 +16,14 @@ Friend Class frmStartUp
 
     <System.STAThread()> _
     Public Shared Sub Main()
-        Application.Run(My.Forms.frmStartUp)
+        ' After /R the start screen stays hidden (Application.Run would show it) and the program
+        ' runs until that hidden form is closed.
+        If Not My.Forms.frmStartUp.Visible Then
+            AddHandler My.Forms.frmStartUp.Disposed, Sub() Application.ExitThread()
+            Application.Run()
+        Else
+            Application.Run(My.Forms.frmStartUp)
+        End If
     End Sub
     Public Sub New()
         MyBase.New()
@@ -222,7 +229,7 @@ Friend Class frmStartUp
             AllocateMemory()
             intBuffLen = Len(gstrPfileName)
             ' "C:\data\site1" splits into the path "C:\data" and the file "site1", and radio 0
-            ' then adds ".9KS". The path loses its trailing backslash, which the not-found message
+            ' then adds ".7KB". The path loses its trailing backslash, which the not-found message
             ' puts back.
             intSeeking = InStrRev(gstrPfileName, "\")
             If intSeeking <> 0 Then
@@ -237,7 +244,7 @@ Friend Class frmStartUp
             ' Extensions follow gintRadio rather than the button. 1 (KG208) uses .8EN while 11
             ' (KG209) uses .9EN, although both check button 1.
             If gintRadio = 0 Then
-                strIniFileNmae = gstrPfileName & ".9KS"
+                strIniFileNmae = gstrPfileName & ".7KB"
             ElseIf gintRadio = 1 Then
                 strIniFileNmae = gstrPfileName & ".8EN"
             ElseIf gintRadio = 11 Then

@@ -62,7 +62,9 @@ Namespace Global.AxMSComDlg
 
         Private Sub ShowFileDialog(ByVal dialog As FileDialog)
             If Filter <> "" Then dialog.Filter = Filter
-            If InitDir <> "" AndAlso System.IO.Directory.Exists(InitDir) Then dialog.InitialDirectory = InitDir
+            ' A folder that is not there opens the current folder (Mono's own choice then, the
+            ' Desktop folder, may not exist, and the dialog refuses every name).
+            dialog.InitialDirectory = If(InitDir <> "" AndAlso System.IO.Directory.Exists(InitDir), InitDir, System.IO.Directory.GetCurrentDirectory())
             dialog.Title = DialogTitle
             dialog.FileName = FileName
             If dialog.ShowDialog() = DialogResult.OK Then

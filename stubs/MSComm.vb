@@ -1,6 +1,8 @@
 ' Stand-in for the Microsoft Comm ActiveX control (AxMSCommLib.AxMSComm), which is not to be had
 ' here, and Mono's serial port cannot open a pseudo-terminal. Only the port that the setting
-' STANDIN\RadioPort names (default 1) can be opened: the radio stand-in is connected to it.
+' STANDIN\RadioPort names (default 1) can be opened: the radio stand-in (RadioStandIn.vb) is
+' connected to it. Each byte given to Output goes to the radio at once, and its answers wait in
+' the input buffer for InBufferCount and Input.
 Option Strict Off
 Option Explicit On
 Imports System.ComponentModel
@@ -50,6 +52,7 @@ Namespace Global.AxMSCommLib
                 End If
                 mPortOpen = Value
                 mInBuffer.Clear()
+                If Value Then Queue(RadioStandIn.Radio.PortOpened())
             End Set
         End Property
 
@@ -83,8 +86,17 @@ Namespace Global.AxMSCommLib
         Public WriteOnly Property Output As Object
             Set(ByVal Value As Object)
                 If Not mPortOpen Then Err.Raise(8018, "MSComm", "Operation valid only when the port is open")
+                For Each b As Byte In CType(Value, Byte())
+                    Queue(RadioStandIn.Radio.Receive(b))
+                Next
             End Set
         End Property
+
+        Private Sub Queue(ByVal answer As Byte())
+            For Each b As Byte In answer
+                mInBuffer.Enqueue(b)
+            Next
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -42,7 +42,25 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             End Get
         End Property
 
+        Private mRepainting As Boolean
+
+        ' Mono's Windows Forms calls Refresh when the form is disabled or enabled again (as a
+        ' message box does): that is a repaint only, which keeps the list and its selection.
+        Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+            mRepainting = True
+            Try
+                MyBase.OnEnabledChanged(e)
+            Finally
+                mRepainting = False
+            End Try
+        End Sub
+
+        ' Reads the folder again, as the VB6 control does.
         Public Overrides Sub Refresh()
+            If mRepainting Then
+                MyBase.Refresh()
+                Exit Sub
+            End If
             Items.Clear()
             If Directory.Exists(mPath) Then
                 Dim names As New List(Of String)

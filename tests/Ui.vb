@@ -98,15 +98,20 @@ Public NotInheritable Class Ui
                      End Function)
     End Function
 
-    ''' <summary>Closes every form the program left open, for the next test.</summary>
+    ''' <summary>
+    ''' Closes every form the program left open, for the next test: modal boxes first, as Cancel
+    ''' does, so that the code waiting on them goes on; then the rest.
+    ''' </summary>
     Public Shared Sub CloseAll()
+        For attempt As Integer = 1 To 50
+            Dim modal As Form = [Get](AddressOf TopModal)
+            If modal Is Nothing Then Exit For
+            Run(Sub() modal.DialogResult = DialogResult.Cancel)
+            Thread.Sleep(50)
+        Next
         Run(Sub()
-                Dim forms As New List(Of Form)
-                For Each f As Form In Application.OpenForms
-                    If f IsNot mHost Then forms.Add(f)
-                Next
-                For Each f As Form In forms
-                    f.Dispose()
+                For Each f As Form In OpenForms()
+                    If f IsNot mHost Then f.Dispose()
                 Next
             End Sub)
         SyncLock mAnswers
@@ -114,6 +119,19 @@ Public NotInheritable Class Ui
         End SyncLock
         Messages.Clear()
     End Sub
+
+    Private Shared Function OpenForms() As List(Of Form)
+        Dim forms As New List(Of Form)
+        For Each f As Form In Application.OpenForms
+            forms.Add(f)
+        Next
+        Return forms
+    End Function
+
+    ' The modal box on top, the one a user would answer, or Nothing.
+    Private Shared Function TopModal() As Form
+        Return OpenForms().FindLast(Function(f) f.Visible AndAlso f.Modal AndAlso Not f.IsDisposed)
+    End Function
 
     Private Shared Function NextAnswer(ByVal fallback As String) As String
         SyncLock mAnswers
@@ -123,12 +141,9 @@ Public NotInheritable Class Ui
     End Function
 
     Private Shared Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        Dim forms As New List(Of Form)
-        For Each f As Form In Application.OpenForms
-            forms.Add(f)
-        Next
-        For Each f As Form In forms
-            If Not f.Visible OrElse Not f.Modal Then Continue For
+        Dim f As Form = TopModal()
+        If f Is Nothing Then Exit Sub
+        Try
             Dim typeName As String = f.GetType().FullName
             If typeName.EndsWith("MessageBoxForm") Then
                 Dim text As String = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
@@ -148,7 +163,10 @@ Public NotInheritable Class Ui
                     Click(buttons, "Save|Open|OK", f.Text)
                 End If
             End If
-        Next
+        Catch ex As Exception
+            ' The box stays for the test to time out on, with the reason among the messages.
+            Messages.Add("(test harness) " & ex.Message)
+        End Try
     End Sub
 
     Private Shared Sub Click(ByVal buttons As List(Of Button), ByVal wanted As String, ByVal dialog As String)
