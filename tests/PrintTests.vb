@@ -7,7 +7,7 @@ Imports System.Text.RegularExpressions
 ''' Print Out (main menu button 10): every setting of the image as a report, to a text file (Text
 ''' Output ticked, the file chosen in the save dialog) or to the printer. Families 1 and 2 are
 ''' reached through the stored radio selection a /R start leaves. The printer test needs CUPS with
-''' the cups-pdf queue as the default printer (its PDFs land in ~/PDF) and pdftotext.
+''' the cups-pdf queue as the default printer (its PDFs land in the account's ~/PDF) and pdftotext.
 ''' </summary>
 <Collection("UI")>
 Public Class PrintTests
@@ -143,7 +143,9 @@ Public Class PrintTests
         Ui.Run(Sub() print.comTitleName.PerformClick())
         Program.Type(print.txtPrintTitleName, "Site North 7", print.cboGroup)
         Ui.Run(Sub() print.cboGroup.SelectedIndex = 0)
-        Dim pdfFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        ' cups-pdf writes to PDF in the home folder of the user's account, whatever HOME says.
+        Dim account As String() = IO.File.ReadAllLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(f) f(0) = Environment.UserName)
+        Dim pdfFolder As String = IO.Path.Combine(account(5), "PDF")
         Dim before As String() = If(IO.Directory.Exists(pdfFolder), IO.Directory.GetFiles(pdfFolder, "*.pdf"), New String() {})
 
         Ui.Answer("OK")
