@@ -196,4 +196,34 @@ Public Class ProgrammingTests
             SaveSetting("FR9000 Programmer", "STANDIN", "RadioPort", "1")
         End Try
     End Sub
+
+    ' J26. /RKG509 /F<path\name> as the user starts it, with new settings: the file's image goes
+    ' to the radio stand-in (its default image file beside the program) and the program ends.
+    <Fact>
+    Public Sub FileSwitchWritesTheFileToTheRadioAndEnds()
+        Dim map As Byte() = IO.File.ReadAllBytes(IO.Path.Combine(Program.Folder, "Initial71BS.dat")).Take(28608).ToArray()
+        Dim record As Byte() = {&H12, &H34, &H56, &H78, &H28, 0, 0, 0, 0, 0, 0, 0, &H8}
+        record.CopyTo(map, &H1200)
+        map(&H1200 + 47) = &H5A
+        map(Setting(0)) = 5
+        Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "J26-" & Guid.NewGuid().ToString("N"))).FullName
+        IO.File.WriteAllBytes(IO.Path.Combine(folder, "site1.7KB"), map)
+        Dim radio As String = IO.Path.Combine(Program.Folder, "RadioKG509.bin")
+        IO.File.Delete(radio)
+        Dim info As New Diagnostics.ProcessStartInfo("mono", "FR9000.exe /RKG509 ""/F" & folder.Replace("/", "\") & "\site1""") With {.UseShellExecute = False, .WorkingDirectory = Program.Folder}
+        info.EnvironmentVariables("HOME") = folder
+        Try
+            Using p As Diagnostics.Process = Diagnostics.Process.Start(info)
+                If Not p.WaitForExit(120000) Then p.Kill()
+                Assert.True(p.HasExited AndAlso p.ExitCode = 0, "the program did not end")
+            End Using
+            ' Channel 1 is the last of the 4656 bytes sent; the file's setting is among them.
+            Dim written As Byte() = IO.File.ReadAllBytes(radio)
+            Assert.Equal(map.Skip(&H1200).Take(48), written.Skip(&H1200))
+            Assert.Equal(CByte(5), written(Setting(0)))
+        Finally
+            IO.File.Delete(radio)
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
 End Class
