@@ -45,6 +45,26 @@ Public Class StartupTests
                      Ui.Get(Function() New String() {menu.lblRadioName.Text, menu.lblPin.Text, menu.lblKillPass.Text, menu.lblSerialNo.Text, menu.lblStartingMessage.Text}))
     End Sub
 
+    ' J27. Help on the main menu (Help.ShowHelp) and on Encode Set (through the Common Dialog):
+    ' there is no help viewer here, and each screen stays open with no message.
+    <Fact>
+    Public Sub HelpLeavesTheScreenOpenWithoutAMessage()
+        Dim config As frmConfiguration = Program.Configuration()
+        Ui.Run(Sub() config.CmdAction(0).PerformClick())
+        Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
+        Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
+        Ui.Run(Sub() menu.mnuHelp.PerformClick())
+        menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(2).PerformClick()))
+        Ui.WaitFor(Function() Ui.Open(Of frmEncodeSet)() IsNot Nothing, "the encode settings")
+        Dim encode As frmEncodeSet = Ui.Open(Of frmEncodeSet)()
+
+        Ui.Run(Sub() encode.mnuHelp.PerformClick())
+
+        Assert.True(Ui.Get(Function() encode.Visible AndAlso menu.Visible))
+        Assert.Empty(Ui.Messages)
+        Ui.Run(Sub() encode.CmdAction(1).PerformClick())
+    End Sub
+
     ' Families 1 and 2 are reached by a stored radio selection (as a /R start leaves it): their
     ' model list, their map bytes and the main menu's labels.
     <Theory>
