@@ -3091,7 +3091,7 @@ ErrorHandler:
                     End If
 
                     If mintPosSub_2 < 11 Then                       'DCS
-                        strPrint = gstrChanPara(i, 9)
+                        strPrint = gstrChanPara(i, 10)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3111,7 +3111,7 @@ ErrorHandler:
                     End If
 
                     If mintPosSub_2 < 12 Then                       'BWC
-                        strPrint = gstrChanPara(i, 10)
+                        strPrint = gstrChanPara(i, 11)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3131,7 +3131,7 @@ ErrorHandler:
                     End If
 
                     If mintPosSub_2 < 13 Then                    'SCR
-                        strPrint = gstrChanPara(i, 12)
+                        strPrint = gstrChanPara(i, 13)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3151,7 +3151,7 @@ ErrorHandler:
                     End If
 
                     If mintPosSub_2 < 14 Then                       'PLL LOCK
-                        strPrint = gstrChanPara(i, 8)
+                        strPrint = gstrChanPara(i, 9)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3290,7 +3290,7 @@ ErrorHandler:
                     End If
 
                     If mintPosSub_2 < 21 Then                      'DCS
-                        strPrint = gstrChanPara(i + 1, 9)
+                        strPrint = gstrChanPara(i + 1, 10)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3309,7 +3309,7 @@ ErrorHandler:
                         End If
                     End If
                     If mintPosSub_2 < 22 Then                       'BWC
-                        strPrint = gstrChanPara(i + 1, 10)
+                        strPrint = gstrChanPara(i + 1, 11)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3328,7 +3328,7 @@ ErrorHandler:
                         End If
                     End If
                     If mintPosSub_2 < 23 Then                 'SCR
-                        strPrint = gstrChanPara(i + 1, 12)
+                        strPrint = gstrChanPara(i + 1, 13)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -3347,7 +3347,7 @@ ErrorHandler:
                         End If
                     End If
                     If mintPosSub_2 < 24 Then                       'PLL LOCK
-                        strPrint = gstrChanPara(i + 1, 8)
+                        strPrint = gstrChanPara(i + 1, 9)
                         mblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then

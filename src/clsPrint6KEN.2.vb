@@ -1333,7 +1333,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 10 Then
-                        strPrint = gstrChanPara(intCnt1, 9)
+                        strPrint = gstrChanPara(intCnt1, 10)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1355,7 +1355,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 11 Then
-                        strPrint = gstrChanPara(intCnt1, 10)
+                        strPrint = gstrChanPara(intCnt1, 11)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1378,7 +1378,7 @@ Partial Friend Class clsPrint6KEN
                     End If
                     If cintPosSub < 12 Then
 
-                        strPrint = gstrChanPara(intCnt1, 11)
+                        strPrint = gstrChanPara(intCnt1, 12)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1400,7 +1400,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 13 Then
-                        strPrint = gstrChanPara(intCnt1, 12)
+                        strPrint = gstrChanPara(intCnt1, 13)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1569,7 +1569,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 21 Then
-                        strPrint = gstrChanPara(intCnt1 + 1, 9)
+                        strPrint = gstrChanPara(intCnt1 + 1, 10)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1591,7 +1591,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 22 Then
-                        strPrint = gstrChanPara(intCnt1 + 1, 10)
+                        strPrint = gstrChanPara(intCnt1 + 1, 11)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1613,7 +1613,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 23 Then
-                        strPrint = gstrChanPara(intCnt1 + 1, 11)
+                        strPrint = gstrChanPara(intCnt1 + 1, 12)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then
@@ -1635,7 +1635,7 @@ Partial Friend Class clsPrint6KEN
                         cintSpace = intBlankCnt
                     End If
                     If cintPosSub < 24 Then
-                        strPrint = gstrChanPara(intCnt1 + 1, 12)
+                        strPrint = gstrChanPara(intCnt1 + 1, 13)
                         cblnLineBackFlg = True
                         If intSelectText > 0 Then
                             If Len(strPrint) = 0 Then

@@ -896,7 +896,12 @@ ErrorHandler:
 		Dim intWork As Integer
 		
 		' The pairs exist for every family, as Exit and Closed read them; only radio 0 fills them.
+		' They start as "0", the empty marker, so that Exit finds no NAC waiting for a channel.
 		mtypChannelSteeringRM71BS.NAC_MoveCh = New NAC_MoveCh_(20) {}
+		For intWork = 0 To 19
+			mtypChannelSteeringRM71BS.NAC_MoveCh(intWork).NAC = "0"
+			mtypChannelSteeringRM71BS.NAC_MoveCh(intWork).Ch = "0"
+		Next intWork
 		If gstrRadioSelect = 0 Then
 			intWork = gbytMemoryMap(&H1100)
 			cboChannelSteeringMode.SelectedIndex = intWork

@@ -924,7 +924,7 @@ Partial Friend Class frmDecodeSet
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(632, 387)
+        Me.ClientSize = New System.Drawing.Size(632, 418)
         Me.ControlBox = False
         Me.Controls.Add(Me.cboGroup)
         Me.Controls.Add(Me.lblGroup)

@@ -1334,7 +1334,7 @@ Partial Friend Class frmEncodeSet
 		'
 		Me.AutoScaleBaseSize = New System.Drawing.Size(6, 15)
 		Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-		Me.ClientSize = New System.Drawing.Size(680, 539)
+		Me.ClientSize = New System.Drawing.Size(680, 619)
 		Me.ControlBox = False
 		Me.Controls.Add(Me.cboGroup)
 		Me.Controls.Add(Me.lblGroup)

@@ -411,6 +411,9 @@ Friend Class frmMainMenu
                 frmChannelSteering.ShowDialog()
 
         End Select
+        ' Mono raises no Activated here when the modal form closes: the labels and buttons are
+        ' refreshed from the map as Activated does.
+        frmMainMenu_Activated(Me, New System.EventArgs())
         Exit Sub
 
 

@@ -1090,7 +1090,7 @@ Partial Class frmMemoryEncode
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 15)
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(366, 445)
+        Me.ClientSize = New System.Drawing.Size(366, 506)
         Me.ControlBox = False
         Me.Controls.Add(Me.CommonDialog1)
         Me.Controls.Add(Me.fraMemoryEncodeSetting)

@@ -565,7 +565,7 @@ Partial Friend Class frmScanSet
 		'
 		Me.AutoScaleBaseSize = New System.Drawing.Size(6, 15)
 		Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-		Me.ClientSize = New System.Drawing.Size(330, 403)
+		Me.ClientSize = New System.Drawing.Size(330, 464)
 		Me.ControlBox = False
 		Me.Controls.Add(Me.CommonDialog1)
 		Me.Controls.Add(Me.txtEndForcus)

@@ -16,6 +16,7 @@ Friend Class frmStartUp
 
     <System.STAThread()> _
     Public Shared Sub Main()
+        Application.AddMessageFilter(New UpDownFocusFilter())
         ' After /R the start screen stays hidden (Application.Run would show it) and the program
         ' runs until that hidden form is closed.
         If Not My.Forms.frmStartUp.Visible Then

@@ -98,6 +98,8 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             Set(ByVal Value As String)
                 If Not Directory.Exists(Value) Then Throw New DirectoryNotFoundException(Value)
                 mPath = System.IO.Path.GetFullPath(Value)
+                ' As in VB6, no closing separator except on a root, so that ".." opens the parent.
+                If mPath.Length > System.IO.Path.GetPathRoot(mPath).Length Then mPath = mPath.TrimEnd(System.IO.Path.DirectorySeparatorChar, System.IO.Path.AltDirectorySeparatorChar)
                 FillList()
                 RaiseEvent Change(Me, EventArgs.Empty)
             End Set

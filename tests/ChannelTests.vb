@@ -258,6 +258,36 @@ Public Class ChannelTests
         Assert.Equal(New Byte() {0, 0}, Bytes(map, 4608, 2))
     End Sub
 
+    ' File Delete (File Utility button 2) opens in the folder of the last Write, which the setting
+    ' keeps with a closing separator; ".." in its folder list (a double click) opens the parent.
+    <Fact>
+    Public Sub FileDeleteGoesUpFromTheLastWrittenFolder()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ChannelTests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        Try
+            Dim config As frmConfiguration = Program.Configuration()
+            Ui.Run(Sub() config.CmdAction(0).PerformClick())
+            Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
+            Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
+            menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(8).PerformClick()))
+            Ui.WaitFor(Function() Ui.Open(Of frmFileUtility)() IsNot Nothing, "the File Utility")
+            Dim utility As frmFileUtility = Ui.Open(Of frmFileUtility)()
+            Ui.Answer(IO.Path.Combine(folder, "a.7KB"))
+            Ui.Run(Sub() utility.comReadWrite(1).PerformClick())
+            utility.BeginInvoke(New MethodInvoker(Sub() utility.comReadWrite(2).PerformClick()))
+            Ui.WaitFor(Function() Ui.Open(Of frmFileDelet)() IsNot Nothing, "File Delete")
+            Dim delete As frmFileDelet = Ui.Open(Of frmFileDelet)()
+            Assert.Equal({"a.7KB"}, Ui.Get(Function() delete.filSetUpFile.Items.Cast(Of String)().ToArray()))
+            Ui.Run(Sub()
+                       delete.Dir1.SelectedIndex = 0
+                       GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(delete.Dir1, New Object() {EventArgs.Empty})
+                   End Sub)
+            Assert.Equal(IO.Path.GetDirectoryName(folder), Ui.Get(Function() delete.LabChangePath.Text))
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
     ' The tone tables the editor and Auto Set read (FileGet of a string array) hold the codes of
     ' the editor's pop-up lists (F2) in their order: CTCSS after an empty entry 0 (71BS ends with
     ' CLONE), DCS from entry 0 (71BS has a spare last entry).

@@ -408,6 +408,8 @@ Public Class EditorTests
     <InlineData(2)>
     Public Sub ChannelSteeringOnKG208AndKG506Closes(ByVal family As Integer)
         Dim steer As frmChannelSteering = OpenEditor(Of frmChannelSteering)(MainMenu(family), 13)
+        Ui.Run(Sub() steer.cboChannelSteeringMode.SelectedIndex = 1)
+        Program.Type(steer._txtNAC_1, "", steer._txtNAC_0)
         CloseEditor(steer, steer._CmdAction_0)
         Assert.Empty(Ui.Messages)
     End Sub

@@ -100,6 +100,8 @@ Public Class FileTests
         Assert.Equal({CByte(&H12), CByte(&H34)}, loaded.Skip(channel).Take(2))
         If family = 0 Then saved(16) = 0 : saved(17) = 0
         Assert.Equal(saved, loaded.Take(size))
+        ' The main menu's labels show the file's values once File Utility closes.
+        Ui.WaitFor(Function() menu.lblSerialNo.Text.Trim() = "AB12", "the serial number on the main menu")
 
         ' The configuration editor shows the serial number again.
         Ui.Run(Sub() menu.CmdAction(0).PerformClick())

@@ -96,6 +96,28 @@ Public Class PrintTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    ' KG208/209 and KG506/510: each tone column of the channel list prints the channel editor's
+    ' value of that column, so a DCS code stands under DCS.
+    <Theory>
+    <InlineData(1)>
+    <InlineData(2)>
+    Public Sub ChannelListPrintsDcsUnderDcs(ByVal family As Integer)
+        Dim menu As frmMainMenu = MainMenu(family)
+        Dim ch As frmChannel = Open(Of frmChannel)(menu, 0)
+        Program.Type(ch.txtFrequency(0), "151.25", ch.txtDCS(0))
+        Program.Type(ch.txtDCS(0), "023", ch.txtFrequency(2))
+        Ui.Run(Sub() ch.CmdAction(0).PerformClick())
+        Ui.WaitFor(Function() Ui.Open(Of frmChannel)() Is Nothing, "the channel editor to close")
+        Dim print As frmPrintOut = Open(Of frmPrintOut)(menu, 10)
+
+        Dim lines As String() = TextReport(print, "report.txt").Split(CChar(vbLf))
+
+        Dim header As String = lines.First(Function(l) l.Contains("C.H/No"))
+        Dim row As String = lines.First(Function(l) l.Contains("151.25000MHz"))
+        Assert.Equal(header.IndexOf("DCS"), row.IndexOf("023"))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
     ' KG509: group 3 prints that group alone; All prints the ten groups in turn, the channel of
     ' group 1 among them. Both from one Print Out, so the second report starts afresh.
     <Fact>
