@@ -42,14 +42,7 @@ Public Class ChannelTests
 
     ''' <summary>Start screen, Next, Main Menu, then button 0: the family's channel editor.</summary>
     Private Shared Function Editor(ByVal family As Integer) As frmChannel
-        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", CStr(family))
-        Try
-            Dim config As frmConfiguration = Program.Configuration()
-            Ui.Run(Sub() config.CmdAction(0).PerformClick())
-            Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
-        Finally
-            SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")
-        End Try
+        Program.MainMenu(family)
         Dim ch As frmChannel = Reopen()
         Assert.StartsWith("IF : [ + 48.5", Ui.Get(Function() ch.Labinfo(1).Text))
         Return ch

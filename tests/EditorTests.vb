@@ -28,8 +28,7 @@ Public Class EditorTests
     ''' DSP Use on the configuration screen.
     ''' </summary>
     Private Shared Function MainMenu(ByVal family As Integer, Optional ByVal dsp As Boolean = False) As frmMainMenu
-        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", CStr(family))
-        Dim config As frmConfiguration = Program.Configuration()
+        Dim config As frmConfiguration = Program.Configuration(family)
         If dsp Then
             Ui.Run(Sub()
                        config.updDSPUse.Focus()

@@ -21,19 +21,6 @@ Public Class PrintTests
         IO.Directory.Delete(mFolder, True)
     End Sub
 
-    ''' <summary>Start screen, Next, Main Menu: the family's main menu.</summary>
-    Private Shared Function MainMenu(ByVal family As Integer) As frmMainMenu
-        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", CStr(family))
-        Try
-            Dim config As frmConfiguration = Program.Configuration()
-            Ui.Run(Sub() config.CmdAction(0).PerformClick())
-            Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
-        Finally
-            SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")
-        End Try
-        Return Ui.Open(Of frmMainMenu)()
-    End Function
-
     ''' <summary>A main menu button; its dialog is shown modally.</summary>
     Private Shared Function Open(Of T As Form)(ByVal menu As frmMainMenu, ByVal button As Short) As T
         menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(button).PerformClick()))
@@ -83,7 +70,7 @@ Public Class PrintTests
     <InlineData(1, 252)>
     <InlineData(2, 292)>
     Public Sub TextOutputHoldsTheChangedChannelAndSetting(ByVal family As Integer, ByVal radioName As Integer)
-        Dim menu As frmMainMenu = MainMenu(family)
+        Dim menu As frmMainMenu = Program.MainMenu(family)
         ChangeChannelAndSetting(menu)
         Dim print As frmPrintOut = Open(Of frmPrintOut)(menu, 10)
 
@@ -102,7 +89,7 @@ Public Class PrintTests
     <InlineData(1)>
     <InlineData(2)>
     Public Sub ChannelListPrintsDcsUnderDcs(ByVal family As Integer)
-        Dim menu As frmMainMenu = MainMenu(family)
+        Dim menu As frmMainMenu = Program.MainMenu(family)
         Dim ch As frmChannel = Open(Of frmChannel)(menu, 0)
         Program.Type(ch.txtFrequency(0), "151.25", ch.txtDCS(0))
         Program.Type(ch.txtDCS(0), "023", ch.txtFrequency(2))
@@ -122,7 +109,7 @@ Public Class PrintTests
     ' group 1 among them. Both from one Print Out, so the second report starts afresh.
     <Fact>
     Public Sub GroupChoicePrintsOneGroupOrAll()
-        Dim menu As frmMainMenu = MainMenu(0)
+        Dim menu As frmMainMenu = Program.MainMenu(0)
         ChangeChannelAndSetting(menu)
         Dim print As frmPrintOut = Open(Of frmPrintOut)(menu, 10)
 
@@ -141,7 +128,7 @@ Public Class PrintTests
     ' Cancel in the save dialog: no file, no job, no message, and the buttons come back.
     <Fact>
     Public Sub CancelInTheSaveDialogPrintsNothing()
-        Dim print As frmPrintOut = Open(Of frmPrintOut)(MainMenu(0), 10)
+        Dim print As frmPrintOut = Open(Of frmPrintOut)(Program.MainMenu(0), 10)
         Ui.Run(Sub() print.chkOutText.Checked = True)
 
         Ui.Answer("Cancel")
@@ -158,7 +145,7 @@ Public Class PrintTests
     ' group's CWID list whole although group 1's was broken by a page end.
     <Fact>
     Public Sub ChangePrinterPrintsTheReportWithItsTitle()
-        Dim menu As frmMainMenu = MainMenu(0)
+        Dim menu As frmMainMenu = Program.MainMenu(0)
         ChangeChannelAndSetting(menu)
         Dim print As frmPrintOut = Open(Of frmPrintOut)(menu, 10)
         Ui.Run(Sub() print.chkOutText.Checked = False)

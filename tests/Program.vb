@@ -29,6 +29,28 @@ Friend NotInheritable Class Program
     End Function
 
     ''' <summary>
+    ''' The configuration screen of a family (0 KG509, 1 KG208, 2 KG506) as a /R start leaves it:
+    ''' the stored radio selection makes the start screen check that family's button. The selection
+    ''' goes back to KG509 for the tests that follow.
+    ''' </summary>
+    Public Shared Function Configuration(ByVal family As Integer) As frmConfiguration
+        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", CStr(family))
+        Try
+            Return Configuration()
+        Finally
+            SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")
+        End Try
+    End Function
+
+    ''' <summary>Then Main Menu: the family's main menu.</summary>
+    Public Shared Function MainMenu(ByVal family As Integer) As frmMainMenu
+        Dim config As frmConfiguration = Configuration(family)
+        Ui.Run(Sub() config.CmdAction(0).PerformClick())
+        Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
+        Return Ui.Open(Of frmMainMenu)()
+    End Function
+
+    ''' <summary>
     ''' Types text into a box as a user does: focus in, select all, then each key raises KeyDown,
     ''' KeyPress (the box takes the character unless a handler refuses it) and KeyUp; then the focus
     ''' moves on to the next control.

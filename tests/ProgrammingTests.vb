@@ -24,14 +24,10 @@ Public Class ProgrammingTests
     ''' </summary>
     Private Function MainMenu(ByVal family As Integer) As frmMainMenu
         image = IO.Path.Combine(IO.Path.GetTempPath(), "fr9000-" & Models(family) & "-" & Guid.NewGuid().ToString("N") & ".bin")
-        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", CStr(family))
         SaveSetting("FR9000 Programmer", "STANDIN", "RadioPort", "1")
         imageKey = Models(family) & "Image"
         SaveSetting("FR9000 Programmer", "STANDIN", imageKey, image)
-        Dim config As frmConfiguration = Program.Configuration()
-        Ui.Run(Sub() config.CmdAction(0).PerformClick())
-        Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
-        Return Ui.Open(Of frmMainMenu)()
+        Return Program.MainMenu(family)
     End Function
 
     ''' <summary>Opens Programming from the main menu (button 9; a modal dialog).</summary>

@@ -71,29 +71,24 @@ Public Class StartupTests
     <InlineData("1", "KG208-40A", "12 / 7")>
     <InlineData("2", "KG506/510-20C", "")>
     Public Sub FamiliesOneAndTwoGetThroughConfigurationToTheMainMenu(ByVal family As String, ByVal model As String, ByVal pin As String)
-        SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", family)
-        Try
-            Dim config As frmConfiguration = Program.Configuration()
-            Dim items As List(Of String) = Ui.Get(Function() config.cboRadioModel.Items.Cast(Of String).ToList())
-            Ui.Run(Sub() config.cboRadioModel.SelectedIndex = items.FindIndex(Function(i) i.StartsWith(model & " ")))
-            Program.Type(config.txtPIN, "12", config.txtPINTime)
-            Program.Type(config.txtPINTime, "7", config.txtKillPass)
-            Program.Type(config.txtKillPass, "9876", config.txtKillPassTime)
-            Program.Type(config.txtKillPassTime, "4", config.txtSerialNo)
-            Program.Type(config.txtSerialNo, "S1", config.txtPIN)
+        Dim config As frmConfiguration = Program.Configuration(CInt(family))
+        Dim items As List(Of String) = Ui.Get(Function() config.cboRadioModel.Items.Cast(Of String).ToList())
+        Ui.Run(Sub() config.cboRadioModel.SelectedIndex = items.FindIndex(Function(i) i.StartsWith(model & " ")))
+        Program.Type(config.txtPIN, "12", config.txtPINTime)
+        Program.Type(config.txtPINTime, "7", config.txtKillPass)
+        Program.Type(config.txtKillPass, "9876", config.txtKillPassTime)
+        Program.Type(config.txtKillPassTime, "4", config.txtSerialNo)
+        Program.Type(config.txtSerialNo, "S1", config.txtPIN)
 
-            Ui.Run(Sub() config.CmdAction(0).PerformClick())
-            Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
+        Ui.Run(Sub() config.CmdAction(0).PerformClick())
+        Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
 
-            Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
-            Assert.Equal(New String() {model, pin, "9876 / 4", "S1"},
-                         Ui.Get(Function() New String() {menu.lblRadioName.Text.Trim(), menu.lblPin.Text, menu.lblKillPass.Text, menu.lblSerialNo.Text.Trim()}))
-            Assert.Empty(Ui.Messages)
-            ' The channel editor reads parameter columns up to 26.
-            Assert.Equal(26, Ui.Get(Function() gstrChanPara.GetUpperBound(1)))
-        Finally
-            SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")
-        End Try
+        Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
+        Assert.Equal(New String() {model, pin, "9876 / 4", "S1"},
+                     Ui.Get(Function() New String() {menu.lblRadioName.Text.Trim(), menu.lblPin.Text, menu.lblKillPass.Text, menu.lblSerialNo.Text.Trim()}))
+        Assert.Empty(Ui.Messages)
+        ' The channel editor reads parameter columns up to 26.
+        Assert.Equal(26, Ui.Get(Function() gstrChanPara.GetUpperBound(1)))
     End Sub
 
     <Fact>
