@@ -202,6 +202,18 @@ Public Class EditorTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    ' KG506/510 keep no encode number (nor transfer number, LCD clear or emergency speaker): those
+    ' fields are off, and the emergency number it keeps is written at 824.
+    <Fact>
+    Public Sub EncodeOnKG506GreysTheEncodeNumberAndWritesTheEmergencyNumber()
+        Dim enc As frmEncodeSet = OpenEditor(Of frmEncodeSet)(MainMenu(2), 2)
+        Assert.False(Ui.Get(Function() enc.txtEncodeNo.Enabled OrElse enc.txtTranferNo.Enabled OrElse enc.updLcdClearbyPtt.Enabled OrElse enc.updEmergencySpeaker.Enabled))
+        Program.Type(enc.txtEmergencyNo, "1234", enc.txtEmergencyChannel)
+        CloseEditor(enc, enc.CmdAction(1))
+        Assert.Equal({&H21, &H43}, {Map(824), Map(825)})
+        Assert.Empty(Ui.Messages)
+    End Sub
+
     <Fact>
     Public Sub EncodeRefusesAnEmergencyChannelOutsideTheGroupOrNotProgrammed()
         Dim enc As frmEncodeSet = OpenEditor(Of frmEncodeSet)(MainMenu(0), 2)

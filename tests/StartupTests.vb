@@ -20,6 +20,8 @@ Public Class StartupTests
         Assert.Equal(32640, map.Length)
         Assert.Equal(image.Take(28608), map.Take(28608))
         Assert.Equal(Drawing.ColorTranslator.FromOle(&HA8A8A8).ToArgb(), Ui.Get(Function() config.BackColor.ToArgb()))
+        ' No family keeps the RS232C/USB choice: the field is off.
+        Assert.False(Ui.Get(Function() config.updRS232C.Enabled))
     End Sub
 
     <Fact>
@@ -74,8 +76,10 @@ Public Class StartupTests
         Dim config As frmConfiguration = Program.Configuration(CInt(family))
         Dim items As List(Of String) = Ui.Get(Function() config.cboRadioModel.Items.Cast(Of String).ToList())
         Ui.Run(Sub() config.cboRadioModel.SelectedIndex = items.FindIndex(Function(i) i.StartsWith(model & " ")))
-        Program.Type(config.txtPIN, "12", config.txtPINTime)
-        Program.Type(config.txtPINTime, "7", config.txtKillPass)
+        If pin <> "" Then
+            Program.Type(config.txtPIN, "12", config.txtPINTime)
+            Program.Type(config.txtPINTime, "7", config.txtKillPass)
+        End If
         Program.Type(config.txtKillPass, "9876", config.txtKillPassTime)
         Program.Type(config.txtKillPassTime, "4", config.txtSerialNo)
         Program.Type(config.txtSerialNo, "S1", config.txtPIN)
@@ -89,6 +93,23 @@ Public Class StartupTests
         Assert.Empty(Ui.Messages)
         ' The channel editor reads parameter columns up to 26.
         Assert.Equal(26, Ui.Get(Function() gstrChanPara.GetUpperBound(1)))
+    End Sub
+
+    ' KG506/510 keep no PIN: its count would go to the 30 MHz IF's byte (&H3A9). The PIN fields are
+    ' off, and the IF chosen survives Main and Config.
+    <Fact>
+    Public Sub OnKG506ThePinIsOffAndThe30MHzIFSurvivesMainAndConfig()
+        Dim config As frmConfiguration = Program.Configuration(2)
+        Assert.False(Ui.Get(Function() config.txtPIN.Enabled OrElse config.txtPINTime.Enabled))
+        Ui.Run(Sub() config.cboF30MHzIF.SelectedIndex = 1)
+        Ui.Run(Sub() config.CmdAction(0).PerformClick())
+        Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
+        Ui.Run(Sub() Ui.Open(Of frmMainMenu)().CmdAction(0).PerformClick())
+
+        config = Ui.Open(Of frmConfiguration)()
+        Assert.Equal(1, Ui.Get(Function() config.cboF30MHzIF.SelectedIndex))
+        Assert.Equal(1, Ui.Get(Function() CInt(gbytMemoryMap(&H3A9))))
+        Assert.Empty(Ui.Messages)
     End Sub
 
     <Fact>
