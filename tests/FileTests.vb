@@ -34,7 +34,7 @@ Public Class FileTests
         Ui.Run(Sub() start.CmdAction(0).PerformClick())
         Ui.WaitFor(Function() Ui.Open(Of frmConfiguration)() IsNot Nothing, "the configuration screen")
         Dim config As frmConfiguration = Ui.Open(Of frmConfiguration)()
-        If serialNo IsNot Nothing Then Program.Type(config.txtSerialNo, serialNo, config.txtPIN)
+        If serialNo IsNot Nothing Then Program.Type(config.txtSerialNo, serialNo, config.txtKillPass)
         Ui.Run(Sub() config.CmdAction(0).PerformClick())
         Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
         Return Ui.Open(Of frmMainMenu)()

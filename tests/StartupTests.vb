@@ -82,7 +82,7 @@ Public Class StartupTests
         End If
         Program.Type(config.txtKillPass, "9876", config.txtKillPassTime)
         Program.Type(config.txtKillPassTime, "4", config.txtSerialNo)
-        Program.Type(config.txtSerialNo, "S1", config.txtPIN)
+        Program.Type(config.txtSerialNo, "S1", config.txtKillPass)
 
         Ui.Run(Sub() config.CmdAction(0).PerformClick())
         Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
