@@ -30,9 +30,19 @@ Public Class ProgrammingTests
         Return Program.MainMenu(family)
     End Function
 
+    ' The main-menu click whose handler (the programming dialog's modal loop) has not returned yet.
+    Private mPendingClick As Boolean
+
     ''' <summary>Opens Programming from the main menu (button 9; a modal dialog).</summary>
-    Private Shared Function Programming(ByVal menu As frmMainMenu) As frmProgramming
-        menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(9).PerformClick()))
+    Private Function Programming(ByVal menu As frmMainMenu) As frmProgramming
+        mPendingClick = True
+        menu.BeginInvoke(New MethodInvoker(Sub()
+                                               Try
+                                                   menu.cmdMainMenu(9).PerformClick()
+                                               Finally
+                                                   mPendingClick = False
+                                               End Try
+                                           End Sub))
         Ui.WaitFor(Function() Ui.Open(Of frmProgramming)() IsNot Nothing, "the programming screen")
         Return Ui.Open(Of frmProgramming)()
     End Function
@@ -93,10 +103,12 @@ Public Class ProgrammingTests
     End Sub
 
     ' The programming dialog is modal: Exit closes it after each test (disposing it would leave its
-    ' modal loop running, and the runner could not unload).
+    ' modal loop running, and the runner could not unload), and the main menu's click handler ends
+    ' before the next test starts, as it reads the map of the family it was opened for.
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim prog As frmProgramming = Ui.Open(Of frmProgramming)()
         If prog IsNot Nothing Then Ui.Run(Sub() prog.comExit.PerformClick())
+        Ui.WaitFor(Function() Not mPendingClick, "the programming dialog to close")
         Ui.CloseAll()
         ' The settings go back to their defaults for the tests that follow.
         SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")
