@@ -41,27 +41,12 @@ Public Class EditorTests
         Return Ui.Open(Of frmMainMenu)()
     End Function
 
-    ''' <summary>Main-menu clicks whose handler (an editor's modal loop) has not returned yet.</summary>
-    Private mPendingClicks As Integer
-
-    ''' <summary>Clicks a main-menu button as the user does; its handler may open a modal dialog.</summary>
-    Private Sub ClickMenu(ByVal menu As frmMainMenu, ByVal button As Integer)
-        Threading.Interlocked.Increment(mPendingClicks)
-        menu.BeginInvoke(New MethodInvoker(Sub()
-                                               Try
-                                                   menu.cmdMainMenu(button).PerformClick()
-                                               Finally
-                                                   Threading.Interlocked.Decrement(mPendingClicks)
-                                               End Try
-                                           End Sub))
-    End Sub
-
     ''' <summary>
     ''' Opens an editor from its main-menu button. The window manager then activates it (Xvfb has
     ''' none, so its Activated event is raised here).
     ''' </summary>
     Private Function OpenEditor(Of T As Form)(ByVal menu As frmMainMenu, ByVal button As Integer) As T
-        ClickMenu(menu, button)
+        Ui.PostClick(menu.cmdMainMenu(button))
         Ui.WaitFor(Function() Ui.Open(Of T)() IsNot Nothing, GetType(T).Name)
         Dim editor As T = Ui.Open(Of T)()
         mEditors.Add(editor)
@@ -72,7 +57,7 @@ Public Class EditorTests
     ''' <summary>Clicks the editor's Exit button and waits until the main menu has it back.</summary>
     Private Sub CloseEditor(ByVal editor As Form, ByVal exitButton As Button)
         editor.BeginInvoke(New MethodInvoker(Sub() exitButton.PerformClick()))
-        Ui.WaitFor(Function() mPendingClicks = 0, "the editor to close")
+        Ui.WaitFor(Function() Ui.PendingClicks = 0, "the editor to close")
     End Sub
 
     Private Shared Function Map(ByVal address As Integer) As Integer
@@ -239,8 +224,8 @@ Public Class EditorTests
         Ui.Run(Sub() enc.optEncodeMenu(4).PerformClick())
         CloseEditor(enc, enc.CmdAction(1))
         Assert.Equal(4, Map(810) And 7)
-        ClickMenu(menu, 4)
-        Ui.WaitFor(Function() mPendingClicks = 0, "the refusal")
+        Ui.PostClick(menu.cmdMainMenu(4))
+        Ui.WaitFor(Function() Ui.PendingClicks = 0, "the refusal")
         Assert.Equal({Text(10034)}, Ui.Messages)
         Assert.Null(Ui.Open(Of frmMemoryEncode)())
     End Sub

@@ -30,19 +30,9 @@ Public Class ProgrammingTests
         Return Program.MainMenu(family)
     End Function
 
-    ' The main-menu click whose handler (the programming dialog's modal loop) has not returned yet.
-    Private mPendingClick As Boolean
-
     ''' <summary>Opens Programming from the main menu (button 9; a modal dialog).</summary>
-    Private Function Programming(ByVal menu As frmMainMenu) As frmProgramming
-        mPendingClick = True
-        menu.BeginInvoke(New MethodInvoker(Sub()
-                                               Try
-                                                   menu.cmdMainMenu(9).PerformClick()
-                                               Finally
-                                                   mPendingClick = False
-                                               End Try
-                                           End Sub))
+    Private Shared Function Programming(ByVal menu As frmMainMenu) As frmProgramming
+        Ui.PostClick(menu.cmdMainMenu(9))
         Ui.WaitFor(Function() Ui.Open(Of frmProgramming)() IsNot Nothing, "the programming screen")
         Return Ui.Open(Of frmProgramming)()
     End Function
@@ -108,7 +98,7 @@ Public Class ProgrammingTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim prog As frmProgramming = Ui.Open(Of frmProgramming)()
         If prog IsNot Nothing Then Ui.Run(Sub() prog.comExit.PerformClick())
-        Ui.WaitFor(Function() Not mPendingClick, "the programming dialog to close")
+        Ui.WaitFor(Function() Ui.PendingClicks = 0, "the programming dialog to close")
         Ui.CloseAll()
         ' The settings go back to their defaults for the tests that follow.
         SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")

@@ -46,6 +46,29 @@ Public NotInheritable Class Ui
         If mFailure Is Nothing Then Application.Run()
     End Sub
 
+    Private Shared mPendingClicks As Integer
+
+    ''' <summary>
+    ''' Clicks a button as the user does, posted so that the test goes on while the modal dialog its
+    ''' handler may open runs; PendingClicks counts the handlers that have not returned yet.
+    ''' </summary>
+    Public Shared Sub PostClick(ByVal button As Button)
+        Interlocked.Increment(mPendingClicks)
+        button.BeginInvoke(New MethodInvoker(Sub()
+                                                 Try
+                                                     button.PerformClick()
+                                                 Finally
+                                                     Interlocked.Decrement(mPendingClicks)
+                                                 End Try
+                                             End Sub))
+    End Sub
+
+    Public Shared ReadOnly Property PendingClicks As Integer
+        Get
+            Return mPendingClicks
+        End Get
+    End Property
+
     ''' <summary>Queues the answer for the next dialog: a button text, a file path or "Cancel".</summary>
     Public Shared Sub Answer(ByVal ParamArray texts() As String)
         SyncLock mAnswers
