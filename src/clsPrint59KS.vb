@@ -1291,6 +1291,8 @@ Friend Class clsPrint59KS
                         intK = mintCnt
                         Do While intK <= 16
                             mintCnt = intK
+                            intChNo = 384 + (intK - 1) * 8
+                            intChNo2 = 512 + (intK - 1) * 8
                             If mintPosSub_2 < 2 Then
                                 strTitle = VB6.Format(intK, "##0")
                                 strTitle = Right$("  " & strTitle, 3)
@@ -4976,6 +4978,7 @@ L0:
                         ' This keeps the next page call from running PrintInit, which would reset
                         ' the resume counters to zero.
                         mblnNoInit = True
+                        Font.Dispose()
                         GoTo L0
                     End If
                 End If
@@ -4993,6 +4996,10 @@ L0:
                                 cintLineBack = cintCurrentY
                                 e.Graphics.DrawString(Left(strTemp, i - 1), Font, Brushes.Black, cintCurrentX, cintCurrentY)
                                 strTemp = Right(strTemp, Len(strTemp) - (i - 1))
+                                cintCurrentY = cintCurrentY + Fix(Font.GetHeight(e.Graphics))
+                                intStartPos = cintLeftMargin
+                                cblnLineBackFlg = False
+                                i = 0
                                 Exit For
                             Else
                                 intStartPos = cintLeftMargin
@@ -5003,6 +5010,9 @@ L0:
                                 cintLineBack = cintCurrentY
                                 e.Graphics.DrawString(Left(strTemp, i - 1), Font, Brushes.Black, cintCurrentX, cintCurrentY)
                                 strTemp = Right(strTemp, Len(strTemp) - (i - 1))
+                                cintCurrentY = cintCurrentY + Fix(Font.GetHeight(e.Graphics))
+                                intStartPos = cintLeftMargin
+                                i = 0
                                 Exit For
                             Else
                                 intStartPos = cintLeftMargin
@@ -5058,14 +5068,18 @@ L0:
             e.Graphics.DrawString(cintPageNum & "Page", Font, Brushes.Black, cintCurrentX, cintCurrentY)
 
             'ラインを引く
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.2), _
+            Dim linePen As New Pen(Color.Black, 0.2)
+            e.Graphics.DrawLine(linePen, _
                         10, clngFonH * 2, clngPrnW, clngFonH * 2)
+            linePen.Dispose()
 
             cintCurrentY = clngFonH * 2
 
             strTemp = " "
             PrintString(strTemp, cintLeftMargin, intFileNo, e)
         End If
+
+        Font.Dispose()
 
         PrintHeader = True
 
