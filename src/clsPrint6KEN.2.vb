@@ -145,7 +145,9 @@ Partial Friend Class clsPrint6KEN
             Else
                 ' In printer mode the rule is drawn straight onto the page at cintCurrentY, from x
                 ' 10 to clngPrnW. It does not go through PrintString.
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 4
                     Exit Function
@@ -295,7 +297,9 @@ Partial Friend Class clsPrint6KEN
                 Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
 
             Else
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 9
                     Exit Function
@@ -966,7 +970,9 @@ Partial Friend Class clsPrint6KEN
                 Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
 
             Else
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 50
                     Exit Function
@@ -1684,7 +1690,9 @@ Partial Friend Class clsPrint6KEN
                 strPrint = New String(CStr("-"c), 76)
                 Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
             Else
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 64
                     Exit Function
@@ -1886,7 +1894,9 @@ Partial Friend Class clsPrint6KEN
                             strPrint = New String(CStr("-"c), 76)
                             Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
                         Else
-                            e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                            Using penRule As New Pen(Color.Black, 0.2!)
+                                e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                            End Using
 
                             If e.HasMorePages = True Then
                                 cintPosSub = 2
@@ -2010,7 +2020,9 @@ Partial Friend Class clsPrint6KEN
                 strPrint = New String(CStr("-"c), 76)
                 Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
             Else
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 73
                     Exit Function
@@ -2359,7 +2371,9 @@ Partial Friend Class clsPrint6KEN
                     Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
 
                 Else
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
+                    Using penRule As New Pen(Color.Black, 0.2!)
+                        e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                    End Using
                     If e.HasMorePages = True Then
                         cintPos = 97
                         Exit Function
@@ -2626,10 +2640,12 @@ Partial Friend Class clsPrint6KEN
                 Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
 
             Else
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY, clngPrnW, cintCurrentY)
-                ' The closing double rule is two lines one unit apart in printer mode, or two
-                ' dashed lines in a file.
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2!), 10, cintCurrentY + 1, clngPrnW, cintCurrentY + 1)
+                Using penRule As New Pen(Color.Black, 0.2!)
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY, clngPrnW, cintCurrentY)
+                    ' The closing double rule is two lines one unit apart in printer mode, or two
+                    ' dashed lines in a file.
+                    e.Graphics.DrawLine(penRule, 10, cintCurrentY + 1, clngPrnW, cintCurrentY + 1)
+                End Using
                 If e.HasMorePages = True Then
                     cintPos = 110
                     Exit Function
