@@ -131,10 +131,12 @@ Partial Friend Class clsPrint6KEN
                 Call PrintString(strPrintLine, cintLeftMargin, intSelectText, e)
             Else
                 'Print Line
-                e.Graphics.DrawLine( _
-                    New Pen(Color.Black, 0.2), _
-                    10, cintCurrentY, _
-                    clngPrnW, cintCurrentY)
+                Using penLine As New Pen(Color.Black, 0.2)
+                    e.Graphics.DrawLine( _
+                        penLine, _
+                        10, cintCurrentY, _
+                        clngPrnW, cintCurrentY)
+                End Using
 
                 'Check Flg
                 If e.HasMorePages = True Then
@@ -269,6 +271,7 @@ Partial Friend Class clsPrint6KEN
                 Case 4 : strPrintLine = "Encode=" & VB6.LoadResString(501)
                 Case 6 : strPrintLine = "Encode=" & VB6.LoadResString(503)
                 Case 7 : strPrintLine = "Encode=" & VB6.LoadResString(504)
+                Case Else : strPrintLine = "Encode="
             End Select
             Call PrintString(strPrintLine, cintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()
@@ -373,12 +376,14 @@ Partial Friend Class clsPrint6KEN
                         strPrintLine = New String("-", 76)
                         Call PrintString(strPrintLine, cintLeftMargin, intSelectText, e)
                     Else
-                        e.Graphics.DrawLine( _
-                                New Pen(Color.Black, 0.2), _
-                                10, _
-                                cintCurrentY, _
-                                clngPrnW, _
-                                cintCurrentY)
+                        Using penLine As New Pen(Color.Black, 0.2)
+                            e.Graphics.DrawLine( _
+                                    penLine, _
+                                    10, _
+                                    cintCurrentY, _
+                                    clngPrnW, _
+                                    cintCurrentY)
+                        End Using
 
                         'Check Flg
                         If e.HasMorePages = True Then
@@ -1046,6 +1051,7 @@ NextCh:
                         If Len(strPrintLine) = 0 Then
                             intCntGrp = intCntGrp + 5
                         Else
+                            If Len(strPrintLine) = 2 Then strPrintLine = strPrintLine & " "
                             Call PrintString(strPrintLine, intCntGrp + 2, intSelectText, e)
                             intCntGrp = 0
                         End If
@@ -1263,16 +1269,18 @@ NextCh2:
                 Call PrintString(strPrintLine, cintLeftMargin, intSelectText, e)
             Else
                 'Print Line
-                e.Graphics.DrawLine( _
-                    New Pen(Color.Black, 0.2), _
-                    10, cintCurrentY, _
-                    clngPrnW, cintCurrentY)
-                ' The second rule is one unit below the first, giving a double line on the same
-                ' current Y.
-                e.Graphics.DrawLine( _
-                    New Pen(Color.Black, 0.2), _
-                    10, cintCurrentY + 1, _
-                    clngPrnW, cintCurrentY + 1)
+                Using penLine As New Pen(Color.Black, 0.2)
+                    e.Graphics.DrawLine( _
+                        penLine, _
+                        10, cintCurrentY, _
+                        clngPrnW, cintCurrentY)
+                    ' The second rule is one unit below the first, giving a double line on the same
+                    ' current Y.
+                    e.Graphics.DrawLine( _
+                        penLine, _
+                        10, cintCurrentY + 1, _
+                        clngPrnW, cintCurrentY + 1)
+                End Using
                 'Check Flg
                 If e.HasMorePages = True Then
                     cintPos = 13
