@@ -632,7 +632,7 @@ Partial Public Class clsPrint71BS
         If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.ID + 1 Then
             ' Value
 
-            If gChannelSteeringRM71BS.Mode = vbNullString Then
+            If gChannelSteeringRM71BS.ID = vbNullString Then
                 strText = "[]"
             Else
                 strText = "[" & ConvDecString(gChannelSteeringRM71BS.ID, 6) & "]"
@@ -702,7 +702,7 @@ Partial Public Class clsPrint71BS
                 If gChannelSteeringRM71BS.NAC_MoveCh(row).NAC <> "0" Then
                     ' Each row has its own resume point, so a page break between rows continues
                     ' with the interrupted row.
-                    If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.NAC1 + 1 + row Then
+                    If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.NAC1 + 1 + row * 2 Then
                         ' Value
                         If gChannelSteeringRM71BS.NAC_MoveCh(row).NAC = "0" Then
                             strText = "[]"
@@ -722,14 +722,14 @@ Partial Public Class clsPrint71BS
 
                         Application.DoEvents()
                         If intSelectText = 0 AndAlso e.HasMorePages = True Then
-                            mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.NAC1 + row
+                            mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.NAC1 + row * 2
                             ' Leaves the remaining rows for the next page, where the checks above
                             ' skip the rows already printed.
                             Exit For
                         End If
                     End If
 
-                    If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.CH1 + 1 + row Then
+                    If mbytChannelSteeringPos < mCHANNEL_STEERING_POS_.CH1 + 1 + row * 2 Then
                         ' Value
 
                         If gChannelSteeringRM71BS.NAC_MoveCh(row).Ch = "0" Then
@@ -752,7 +752,7 @@ Partial Public Class clsPrint71BS
                         End If
                         Application.DoEvents()
                         If intSelectText = 0 AndAlso e.HasMorePages = True Then
-                            mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.CH1 + row
+                            mbytChannelSteeringPos = mCHANNEL_STEERING_POS_.CH1 + row * 2
                             Exit For
                         End If
                     End If
@@ -798,6 +798,7 @@ Partial Public Class clsPrint71BS
                     mblnNoInit = True
                     ' Nothing is drawn before this return. The caller sees HasMorePages, saves its
                     ' step number and returns, so the same line is printed first on the next page.
+                    fntPrint.Dispose()
                     Exit Sub
                 End If
 
