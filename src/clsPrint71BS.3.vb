@@ -1018,7 +1018,7 @@ Select Case gbytMemoryMap(561 + (mGROUP_DATA * intGroupSelect))
                 System.Windows.Forms.Application.DoEvents()
 
                 ' As in the other blocks, a break at the value records 2 and exits with True.
-                ' Without a break, this block falls through to Return False.
+                ' Without a break, the Exit Function below also ends the call with True.
                 If intSelectText = 0 Then
                     If e.HasMorePages = True Then
                         mbytDecodePos = 2
@@ -1026,6 +1026,7 @@ Select Case gbytMemoryMap(561 + (mGROUP_DATA * intGroupSelect))
                     End If
                 End If
             End If
+            Exit Function
         Else
             Exit Select
         End If
@@ -1034,9 +1035,7 @@ Select Case gbytMemoryMap(561 + (mGROUP_DATA * intGroupSelect))
 End Select
 
 
-        ' Reached when no block matched PrintNo, or after the final kill-status line has printed
-        ' without a page break, because that block has no Exit Function of its own. In both cases
-        ' the caller gets False.
+        ' Reached when no block matched PrintNo. In that case the caller gets False.
         Return False
 ' Any runtime error lands here. A message box shows the error text, the error is cleared, and the
 ' function returns True because of the default set at entry. mbytDecodePos keeps whatever it held
