@@ -41,10 +41,14 @@ Partial Public Class clsPrint71BS
 
             Else
                 ' Printing with GraphicsObject
-                e.Graphics.DrawLine(New Pen(Color.Black, 0.2), 10, mintCurrentY, 125, mintCurrentY)
+                Using penThin As New Pen(Color.Black, 0.2)
+                    e.Graphics.DrawLine(penThin, 10, mintCurrentY, 125, mintCurrentY)
+                End Using
                 ' Count 1 adds a thicker line out to mlngPrnW over the short one.
                 If 1 = bytLineCount Then
-                    e.Graphics.DrawLine(New Pen(Color.Black, 0.5), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    Using penThick As New Pen(Color.Black, 0.5)
+                        e.Graphics.DrawLine(penThick, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    End Using
                 End If
 
                 If e.HasMorePages = True Then
