@@ -1006,7 +1006,7 @@ Partial Public Class clsPrint71BS
                 End If
 
                 ' W/N
-                If mbytChannelPosSub < 6 Then
+                If mbytChannelPosSub < 20 Then
                     intX = 0
                     strBuff = gstrChanPara(i + 1, 3)
                     mblnLineBackFlg = True
@@ -1025,7 +1025,7 @@ Partial Public Class clsPrint71BS
                     System.Windows.Forms.Application.DoEvents()
                     If intSelectText = 0 Then
                         If e.HasMorePages = True Then
-                            mbytChannelPosSub = 5
+                            mbytChannelPosSub = 19
                             Exit For
                         End If
                     End If
