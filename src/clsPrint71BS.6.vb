@@ -425,6 +425,8 @@ Partial Public Class clsPrint71BS
                         End If
                     End If                                                                    'TGID,(Option)
 
+                    mbytChannelPosSub = 0
+
                 End If
             Next
 
@@ -576,6 +578,7 @@ Partial Public Class clsPrint71BS
                         End If
                     End If
 
+                    mbytChannelPosSub = 0
                 End If
             Next
 
