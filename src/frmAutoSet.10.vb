@@ -107,7 +107,7 @@ Partial Friend Class frmAutoSet
 					'/* add end */
 				Case System.Windows.Forms.Keys.Up
 					If intIndex <> 0 Then
-						If 1 < intShift = 1 And intIndex Then
+						If intShift = 1 And 1 < intIndex Then
 							If objCurrentCont(intIndex - 2).Enabled = True Then
 								objCurrentCont(intIndex - 2).Focus()
 							Else
@@ -134,7 +134,7 @@ Partial Friend Class frmAutoSet
 					' and the caller keeps going.
 					If CBool(intIndex = mintShowMaxLine Or mintCurrentIndex = 1) = True Then Exit Function 'D[980908]
 					' Shift+Down moves two rows only while two rows remain below.
-					If intShift = 1 And intIndex < mintShowMaxLine - 2 Then
+					If intShift = 1 And intIndex <= mintShowMaxLine - 2 Then
 						If objCurrentCont(intIndex + 2).Enabled = True Then
 							objCurrentCont(intIndex + 2).Focus()
 						Else
@@ -271,6 +271,7 @@ Partial Friend Class frmAutoSet
 									gintResult = MsgBox(mMsg, MsgBoxStyle.Exclamation, "blnChannelSet")
 									txtFrequency(0).Focus()
 									blnChannelSet = False '偶数Chに転送する直前にエラーと判定
+									gblnAutoSet = False
 									Exit Function
 								End If
 								tmpStringValue = CStr(dblValue(intIndex2))
