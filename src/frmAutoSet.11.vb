@@ -162,10 +162,10 @@ Partial Friend Class frmAutoSet
 		' HScrollBar1.Value to Value + Panel1.Width. Setting Value outside Minimum to Maximum
 		' raises ArgumentOutOfRangeException, so the step must keep it in range.
 		If HScrollBar1.Value + Panel1.Width < txtDigiAna(Index).Left + txtDigiAna(Index).Width Then
-			HScrollBar1.Value = HScrollBar1.Value + mintDeltaScroll
+			HScrollBar1.Value = Math.Min(HScrollBar1.Value + mintDeltaScroll, HScrollBar1.Maximum)
 			Panel2.Left = -HScrollBar1.Value
 		ElseIf txtDigiAna(Index).Left < HScrollBar1.Value Then 
-			HScrollBar1.Value = HScrollBar1.Value - mintDeltaScroll
+			HScrollBar1.Value = Math.Max(HScrollBar1.Value - mintDeltaScroll, HScrollBar1.Minimum)
 			Panel2.Left = -HScrollBar1.Value
 		End If
 	End Sub
@@ -471,10 +471,10 @@ Partial Friend Class frmAutoSet
 		End If
 		mintKeyDownSelPos = txtNAC(Index).SelectionStart
 		If HScrollBar1.Value + Panel1.Width < txtNAC(Index).Left + txtNAC(Index).Width Then
-			HScrollBar1.Value = HScrollBar1.Value + mintDeltaScroll
+			HScrollBar1.Value = Math.Min(HScrollBar1.Value + mintDeltaScroll, HScrollBar1.Maximum)
 			Panel2.Left = -HScrollBar1.Value
 		ElseIf txtNAC(Index).Left < HScrollBar1.Value Then 
-			HScrollBar1.Value = HScrollBar1.Value - mintDeltaScroll
+			HScrollBar1.Value = Math.Max(HScrollBar1.Value - mintDeltaScroll, HScrollBar1.Minimum)
 			Panel2.Left = -HScrollBar1.Value
 		End If
 	End Sub
@@ -616,7 +616,7 @@ Partial Friend Class frmAutoSet
 			gobjCurrentCont = Nothing
 			gobjBeforeCont = Nothing
 			gobjAfterCont = Nothing
-		ElseIf KeyCode = System.Windows.Forms.Keys.Right And txtNAC(Index).SelectionStart = Len(txtNAC(Index).Text) Then 
+		ElseIf KeyCode = System.Windows.Forms.Keys.Right And mintKeyDownSelPos = Len(txtNAC(Index).Text) Then 
 			gobjCurrentCont = txtNAC(Index)
 			gobjAfterCont = blnValidControl(Index, txtNAC(Index).Tag, 1)
 			gobjAfterCont(Index).Focus()
