@@ -37,10 +37,9 @@ Partial Friend Class frmAutoSet
         If txtNAC2(Index).Text = "" Then
             mstrDecNAC(Index) = ""
 
-        Else
-            ' Keeps all but the last six characters as the stored decimal value. Mid raises an
-            ' error if the text is shorter than six characters, so a non-empty field must already
-            ' be in the formatted layout.
+        ElseIf Len(txtNAC2(Index).Text) >= 6 Then
+            ' Keeps all but the last six characters as the stored decimal value. Text shorter
+            ' than six characters is not in the formatted layout, so the stored value is kept.
             mstrDecNAC(Index) = Mid(txtNAC2(Index).Text, 1, Len(txtNAC2(Index).Text) - 6)  'add 080302
         End If
 
