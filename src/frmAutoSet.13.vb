@@ -45,10 +45,10 @@ Partial Friend Class frmAutoSet
             ' edge is before it. Panel2 is shifted by the same amount so the grid follows the bar.
             ' Value must stay within the bar's Minimum to Maximum, or the assignment throws.
             If HScrollBar1.Value + Panel1.Width < txtTGIDName(Index).Left + txtTGIDName(Index).Width Then
-                HScrollBar1.Value = HScrollBar1.Value + mintDeltaScroll
+                HScrollBar1.Value = Math.Min(HScrollBar1.Value + mintDeltaScroll, HScrollBar1.Maximum)
                 Panel2.Left = -HScrollBar1.Value
             ElseIf txtTGIDName(Index).Left < HScrollBar1.Value Then
-                HScrollBar1.Value = HScrollBar1.Value - mintDeltaScroll
+                HScrollBar1.Value = Math.Max(HScrollBar1.Value - mintDeltaScroll, HScrollBar1.Minimum)
                 Panel2.Left = -HScrollBar1.Value
             End If
         End If
