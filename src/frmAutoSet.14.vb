@@ -78,6 +78,7 @@ Partial Friend Class frmAutoSet
 		fraTxPower.Visible = False
 		fraPMFM.Visible = False
 		fraINV.Visible = False
+		fraSH.Visible = False
 		fraSR.Visible = False
 		fraReference.Visible = False
 		' CShort needs gstrRadioSelect to hold a number, or the conversion throws before any
@@ -477,8 +478,8 @@ OutOfCase:
 							strMsg = VB6.LoadResString(10081)
 
 							gintResult = MsgBox(strMsg, MsgBoxStyle.Exclamation, "optEncryptionOnly_CheckedChanged")
-							txtEncryptionOnly(0).Text = mstrEncryptionOnly
-							txtEncryptionOnly(0).Focus()
+							txtEncryptionOnly(Index).Text = mstrEncryptionOnly
+							txtEncryptionOnly(Index).Focus()
 							' Exiting here leaves the option untouched, so the refused choice
 							' never reaches the field through CheckedChanged.
 							Exit Sub
