@@ -410,6 +410,7 @@ Partial Class frmAutoSet
 		gfrmChannel.fraHelp.Visible = False
 		gfrmChannel.picShadow.Visible = False 
 		fraDigiAna.Visible = False
+		fraThrough.Visible = False
 		fraALGID.Visible = False
 		fraEncryption.Visible = False
 		fraEncryptionOnly.Visible = False
