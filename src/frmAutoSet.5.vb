@@ -44,9 +44,14 @@ Partial Friend Class frmAutoSet
 			txtCTCSS(Index).SelectionStart = 0
 			txtCTCSS(Index).SelectionLength = Len(txtCTCSS(Index).Text)
 			
-			' When the box lies left of the visible area, scroll back by one step only. The panel
-			' is moved opposite to the scroll value.
-			If txtCTCSS(Index).Left < HScrollBar1.Value Then
+			' When the box lies right of the visible area, step right until it shows; when it lies
+			' left, scroll back by one step only. The panel is moved opposite to the scroll value.
+			If HScrollBar1.Value + Panel1.Width < txtCTCSS(Index).Left + txtCTCSS(Index).Width Then
+				Do 
+					HScrollBar1.Value = HScrollBar1.Value + mintDeltaScroll
+					Panel2.Left = -HScrollBar1.Value
+				Loop Until HScrollBar1.Value + Panel1.Width >= txtCTCSS(Index).Left + txtCTCSS(Index).Width
+			ElseIf txtCTCSS(Index).Left < HScrollBar1.Value Then 
 				HScrollBar1.Value = HScrollBar1.Value - mintDeltaScroll
 				Panel2.Left = -HScrollBar1.Value
 			End If
