@@ -108,7 +108,7 @@ Partial Friend Class frmAutoSet
                 optINV(1).Checked = False
             ElseIf txtINV(mintCurrentIndex).Text = "ON" Then
                 optINV(0).Checked = True
-            ElseIf txtINV(mintCurrentIndex).Text = "" Then
+            ElseIf txtINV(mintCurrentIndex).Text = "OFF" Then
                 optINV(1).Checked = True
             End If
         ElseIf fraSH.Visible Then
@@ -117,7 +117,7 @@ Partial Friend Class frmAutoSet
                 optSH(1).Checked = False
             ElseIf txtSH(mintCurrentIndex).Text = "ON" Then
                 optSH(0).Checked = True
-            ElseIf txtSH(mintCurrentIndex).Text = "" Then
+            ElseIf txtSH(mintCurrentIndex).Text = "OFF" Then
                 optSH(1).Checked = True
             End If
         ElseIf fraSR.Visible Then
@@ -126,7 +126,7 @@ Partial Friend Class frmAutoSet
                 optSR(1).Checked = False
             ElseIf txtSR(mintCurrentIndex).Text = "ON" Then
                 optSR(0).Checked = True
-            ElseIf txtSR(mintCurrentIndex).Text = "" Then
+            ElseIf txtSR(mintCurrentIndex).Text = "OFF" Then
                 optSR(1).Checked = True
             End If
         ElseIf fraDigiAna.Visible Then
