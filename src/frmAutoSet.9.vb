@@ -30,9 +30,9 @@ Partial Friend Class frmAutoSet
         ' The product on the Else branch is computed in Single, which keeps only about seven
         ' significant digits. So 73.35 * 1000000 would land a few hertz off 73350000, and the two
         ' common offsets are set exactly instead.
-        If sngIF = 73.35 Then
+        If sngIF = 73.35F Then
             mdblIfFreq = 73350000
-        ElseIf sngIF = -73.35 Then
+        ElseIf sngIF = -73.35F Then
             mdblIfFreq = -73350000
         Else
             ' CLng rounds to the nearest whole hertz, e.g. 45 gives 45000000.
