@@ -505,8 +505,8 @@ Partial Friend Class frmAutoSet
         
         intIndex = txtINV.GetIndex(eventSender)
         
-        ' Anything other than "1" or an empty cell is put back to the text saved on entry.
-        If txtINV(intIndex).Text <> "1" And txtINV(intIndex).Text <> "" Then
+        ' Anything other than "ON" or an empty cell is put back to the text saved on entry.
+        If txtINV(intIndex).Text <> "ON" And txtINV(intIndex).Text <> "" Then
             txtINV(intIndex).Text = mstrINV
         End If
 	End Sub
