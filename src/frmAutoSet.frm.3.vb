@@ -356,15 +356,16 @@ Partial Friend Class frmAutoSet
 					End If
 					
 					If Not strCalcCounter(intCurrentLine, lngTempFreq, intPrescaler) Then
-						If gstrChanPara(intCurrentLine, 1) = "6.25" Then
-							lngTempFreq = (gstrChanPara(intCurrentLine, 2) * 1000000#) + 50
+						If txtReference(intCurrentLine).Text = "6.25" Then
+							lngTempFreq = lngTempFreq + 50
 							If strCalcCounter(intCurrentLine, lngTempFreq, intPrescaler) Then
 								blnMatch = True
 							Else
 								blnMatch = False
 							End If
+						Else
+							blnMatch = False
 						End If
-						blnMatch = False
 					Else
 						blnMatch = True
 					End If
@@ -464,7 +465,7 @@ Partial Friend Class frmAutoSet
 		dblReference = CDbl(gstrChanPara(intCalcLine, 1)) * 1000#
 		
 		dbltmp = dblFrequency + NEARLY_1k
-		lngWorkFreq = dblModData(dbltmp, dblFrequency)
+		lngWorkFreq = dblModData(dbltmp, dblReference)
 		
 		If lngWorkFreq < 0.5 Then
 			'2004/11/17
@@ -521,7 +522,7 @@ Partial Friend Class frmAutoSet
 			txtALGID(intCurrentLine).Text = ""
 			txtKEYID(intCurrentLine).Text = ""
 			txtEncryption(intCurrentLine).Text = ""
-			txtEncryption(mintCurrentIndex).BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
+			txtEncryption(intCurrentLine).BackColor = System.Drawing.ColorTranslator.FromOle(&HC0C0C0)
 			txtEncryptionOnly(intCurrentLine).Text = ""
 		End If
 		
