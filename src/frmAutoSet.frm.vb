@@ -282,7 +282,7 @@ TextChanged_Exit:
                     strSoundFile = gstrMediaPath & gstrAttention
                     glngPlaySoundA = sndPlaySound(strSoundFile, 2)
                 End If
-                strErrMsg = VB6.LoadResString(10032)
+                strErrMsg = VB6.LoadResString(10031)
                 gintResult = MsgBox(strErrMsg, MsgBoxStyle.Exclamation, "txtWideNarrow_LostFocus")
                 txtFrequency(Index).Text = mstrOverWr
                 txtFrequency(Index).Focus()
@@ -402,9 +402,11 @@ TextChanged_Exit:
                         ' The option is cleared and then set so that CheckedChanged fires even
                         ' when it was already checked. Digit 1 picks option 0 and digit 2 picks
                         ' option 1.
-                        optWideNarrow((CDbl(txtWideNarrow(Index).Text) - 1)).Checked = False
-                        optWideNarrow((CDbl(txtWideNarrow(Index).Text) - 1)).Checked = True
-                        Exit Sub
+                        If optWideNarrow((CDbl(txtWideNarrow(Index).Text) - 1)).Enabled Then
+                            optWideNarrow((CDbl(txtWideNarrow(Index).Text) - 1)).Checked = False
+                            optWideNarrow((CDbl(txtWideNarrow(Index).Text) - 1)).Checked = True
+                            Exit Sub
+                        End If
                 End Select
 
             Else
