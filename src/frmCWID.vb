@@ -382,6 +382,9 @@ InputDataCheck_Error:
 						Exit For
 					End If
 				Next bytCWIDCharacterTemp
+				If bytCWIDCodeTemp < 866 + mGROUP_DATA * intGroupIndex And bytCWIDCharacterTemp > 11 Then
+					gbytMemoryMap(bytCWIDCodeTemp + bytCWIDCharacterTemp) = &HFFs
+				End If
 				
 				'CWID Interval
 				gbytMemoryMap(880 + mGROUP_DATA * intGroupIndex) = mtypCWID_RM71BS(intGroupIndex).M_CWIDInterval
