@@ -864,7 +864,7 @@ Partial Class frmChannel
         Me._txtSR_12.Name = "_txtSR_12"
         Me._txtSR_12.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._txtSR_12.Size = New System.Drawing.Size(36, 20)
-        Me._txtSR_12.TabIndex = 129
+        Me._txtSR_12.TabIndex = 1209
         Me._txtSR_12.Tag = "12"
         Me._txtSR_12.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ToolTip1.SetToolTip(Me._txtSR_12, "1:ON   2:OFF")
