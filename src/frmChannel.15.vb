@@ -370,15 +370,15 @@ Partial Friend Class frmChannel
         'プログラマブルカウンタ値、スワロカウンタ値の計算
         If strCalcCounter(CShort(intCurrentLine), sngData, CShort(lngCalcData)) = False Then
             '06/25 Ｒ設定値
+            b = False
             If gstrChanPara(intCurrentLine + gintChannelNo, 1) = "6.25" Then
-                sngData = (gstrChanPara(intCurrentLine, 2) * 1000000) + 50
+                sngData = (Val(gstrChanPara(intCurrentLine + gintChannelNo, 2)) * 1000000) + 50
                 If strCalcCounter(CShort(intCurrentLine), sngData, CShort(lngCalcData)) = True Then
                     b = True
                 Else
                     b = False
                 End If
             End If
-            b = False
         Else
             b = True
         End If
@@ -500,7 +500,7 @@ Partial Friend Class frmChannel
 		
 		'100Hz刻みの余剰を計算
 		dblReminderData = dblFrequency + 0.1
-		sngResult = dblModData(dblReminderData, dblFrequency)
+		sngResult = dblModData(dblReminderData, sngReference)
 		
 		If sngResult < 0.5 Then
 			'余剰の戻り値が１以下の場合
