@@ -209,7 +209,7 @@ Partial Friend Class frmChannel
                     ' then 146006300. The retry result goes only to gblnResult, and typCounter is
                     ' encoded either way.
                     If Not strReCalcCounter(i * 2, Fstr10HZ) AndAlso gstrChanPara(i * 2, 1) = "6.25" Then
-                        Fstr10HZ = CDbl(gstrChanPara(i * 2, 2)) * 1000000 + 50
+                        Fstr10HZ = Val(gstrChanPara(i * 2, 2)) * 1000000 + 50
                         gblnResult = strReCalcCounter(i * 2, Fstr10HZ)
                     End If
                     ' Byte 0 packs bit 0 for the "64" option, bit 1 for Flat, bit 2 for DCS, bits
@@ -495,6 +495,8 @@ Partial Friend Class frmChannel
                         MaskforChanMode = 1
                         RX_TXModeAdd16 = 1824
                         RX_TXModeAdd19 = 1838
+                        gbytMemoryMap(RX_TXModeAdd16) = 0
+                        gbytMemoryMap(RX_TXModeAdd19) = 0
                     End If
                     ' Entries below MaskforChanMode10Hz take 4 bytes each from address 0, and the
                     ' rest continue at 1024. In the 400-entry model 1 layout, entry 199 is at 796
