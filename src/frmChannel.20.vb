@@ -64,7 +64,7 @@ Partial Friend Class frmChannel
             ' FR9000 Radio Code
             If gstrRadioSelect = 0 Then
                 ' Note even/odd address share 1 bit.
-                If i \ 2 = 0 Then
+                If i Mod 2 = 0 Then
                     intIniDCSChanPtr = i * 24 + gIniStart
                 Else
                     intIniDCSChanPtr = (i - 1) * 24 + gIniStart + 8
@@ -441,7 +441,7 @@ Partial Friend Class frmChannel
                         If gstrChanParaTxRx(i) = "RX" Then
                             ' The RX row reads sHIni2 and the TX row reads sHIni3, with the same
                             ' intA mask as column 13.
-                            Select Case gbytMemoryMap(sHIni2) And intA
+                            Select Case (gbytMemoryMap(sHIni2) And intA) \ intA
                                 Case 0
                                     gstrChanPara(i, 9) = "Norm"
                                 Case 1
@@ -450,7 +450,7 @@ Partial Friend Class frmChannel
                                     gstrChanPara(i, 9) = "" ' Case 3 I don't know which one is suited this leave it there just for future
                             End Select
                         ElseIf gstrChanParaTxRx(i) = "TX" Then ' Translate like Rx
-                            Select Case gbytMemoryMap(sHIni3) And intA
+                            Select Case (gbytMemoryMap(sHIni3) And intA) \ intA
                                 Case 0
                                     gstrChanPara(i, 9) = "Norm"
                                 Case 1
