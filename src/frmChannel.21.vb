@@ -160,6 +160,7 @@ Partial Class frmChannel
                 gstrChanPara(vscChanPara.Value + Index + 1, 14) = ""
                 gstrChanPara(vscChanPara.Value + Index + 1, 15) = ""
                 gstrChanPara(vscChanPara.Value + Index + 1, 16) = ""
+                gstrChanPara(vscChanPara.Value + Index + 1, 17) = ""
                 gstrChanPara(vscChanPara.Value + Index + 1, 26) = ""
                 gstrChanPara(vscChanPara.Value + Index + 1, 18) = ""
                 gstrChanPara(vscChanPara.Value + Index + 1, 19) = ""
