@@ -481,6 +481,9 @@ Partial Friend Class frmChannel
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		Dim Index As Short = txtNAC2.GetIndex(eventSender)
 		
+		If KeyCode = System.Windows.Forms.Keys.PageUp Or KeyCode = System.Windows.Forms.Keys.PageDown Or KeyCode = System.Windows.Forms.Keys.End Or KeyCode = System.Windows.Forms.Keys.Home Or KeyCode = System.Windows.Forms.Keys.Down Then
+			txtNAC2_Leave(txtNAC2.Item(Index), New System.EventArgs())
+		End If
 		
 		gobjCurrentCont = txtNAC2
 		
