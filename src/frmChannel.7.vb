@@ -353,6 +353,7 @@ Partial Friend Class frmChannel
         mstrCTCSS = txtCTCSS.Item(mintCurrentIndex).Text
         mstrDCS = txtDCS.Item(mintCurrentIndex).Text
         mstrINV = txtINV.Item(mintCurrentIndex).Text
+        mstrPMFM = txtPMFM.Item(mintCurrentIndex).Text
         mstrSH = txtSH.Item(mintCurrentIndex).Text
         mstrSR = txtSR.Item(mintCurrentIndex).Text
         mstrThrough = txtThrough.Item(mintCurrentIndex).Text
