@@ -549,14 +549,13 @@ Partial Friend Class frmChannel
 						gintResult = MsgBox(strMsg, MsgBoxStyle.Exclamation, "txtFrequency_KeyUp")
 						
 						txtFrequency(Index).Text = mstrOverWr
+						txtFrequency(Index).Focus()
 						
 					End If
 					
 					' Records the last accepted text, or the restored one after a rejection, as
 					' the value a later rejection returns to.
 					mstrOverWr = txtFrequency(Index).Text
-					
-					txtFrequency(Index).Focus()
 					
 				End If
 				
