@@ -122,11 +122,11 @@ Partial Friend Class frmChannel
 		End If
 		
 		
-		' Through on a TX row depends on the NAC in the row above it. This needs Index - 1 to
-		' exist, so a TX row is assumed never to be at Index 0.
+		' Through on a TX row depends on the NAC in the row above it. At Index 0 that row is
+		' scrolled out of view, so its saved NAC is used instead.
 		If labChanParaTxRx(Index).Text = "TX" And txtThrough(Index).Text = "" Then
 			'Set DEFault Value for Through Field
-			If txtNAC(Index - 1).Text = "3967($F7F)" Then
+			If (Index > 0 AndAlso txtNAC(Index - 1).Text = "3967($F7F)") OrElse (Index = 0 AndAlso gstrChanPara(vscChanPara.Value - 1, 16) = "3967") Then
 				txtThrough(Index).Text = "ON"
 			Else
 				txtThrough(Index).Text = "OFF"
@@ -264,9 +264,11 @@ Partial Friend Class frmChannel
 						' The digit string is converted implicitly to a number under Option Strict
 						' Off, so "1" selects option 0. Unchecking first makes CheckedChanged fire
 						' even when the option is already checked.
-						optWideNarrow(strFirstChar - 1).Checked = False
-						optWideNarrow(strFirstChar - 1).Checked = True
-						Exit Sub
+						If optWideNarrow(strFirstChar - 1).Enabled Then
+							optWideNarrow(strFirstChar - 1).Checked = False
+							optWideNarrow(strFirstChar - 1).Checked = True
+							Exit Sub
+						End If
 				End Select
 			Else
 				Select Case strFirstChar
@@ -620,7 +622,7 @@ Partial Friend Class frmChannel
 						' the TX half of the pair.
 						txtThrough(mintCurrentIndex + 1).Text = "OFF"
 						txtNAC(mintCurrentIndex).Text = "3967($F7F)"
-						gstrChanPara(mintCurrentIndex, 16) = "3967" ' Save the Nac($F7F) to global array
+						gstrChanPara(vscChanPara.Value + mintCurrentIndex, 16) = "3967" ' Save the Nac($F7F) to global array
 					End If
 				End If
 			Else
@@ -628,11 +630,11 @@ Partial Friend Class frmChannel
 					If txtNAC(mintCurrentIndex).Text = "3967($F7F)" And txtThrough(mintCurrentIndex + 1).Text = "ON" Then
 						txtNAC(mintCurrentIndex).Text = "659($293)"
 						txtThrough(mintCurrentIndex + 1).Text = "OFF"
-						gstrChanPara(mintCurrentIndex, 16) = "659" 'Save the default Nac($293) to global array
+						gstrChanPara(vscChanPara.Value + mintCurrentIndex, 16) = "659" 'Save the default Nac($293) to global array
 					ElseIf txtNAC(mintCurrentIndex).Text = "3967($F7F)" And txtThrough(mintCurrentIndex + 1).Text = "OFF" Then
 						txtNAC(mintCurrentIndex).Text = "3966($F7E)"
 						txtThrough(mintCurrentIndex + 1).Text = "OFF"
-						gstrChanPara(mintCurrentIndex, 16) = "3966" 'Save the nac($F7E)to global array
+						gstrChanPara(vscChanPara.Value + mintCurrentIndex, 16) = "3966" 'Save the nac($F7E)to global array
 					End If
 				End If
 			End If
