@@ -314,7 +314,11 @@ Friend Class frmChannelSteering
 				If KeyCode = System.Windows.Forms.Keys.Enter Then
 					If InputDataCheck(Index, i) Then
 						If gstrRadioSelect = 0 Then
-							mtypChannelSteeringRM71BS.NAC_MoveCh(Int(Index / 2)).Ch = txtArrayNACMoveChannel(Index).Text
+							If txtArrayNACMoveChannel(Index).Text = "" Then
+								mtypChannelSteeringRM71BS.NAC_MoveCh(Int(Index / 2)).Ch = "0"
+							Else
+								mtypChannelSteeringRM71BS.NAC_MoveCh(Int(Index / 2)).Ch = txtArrayNACMoveChannel(Index).Text
+							End If
 							If Index < 39 Then
 								txtArrayNACMoveChannel(Index + 1).Focus()
 							Else
