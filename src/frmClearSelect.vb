@@ -190,7 +190,7 @@ Friend Class frmClearSelect
             glngPlaySoundA = sndPlaySound(gstrMediaPath & gstrInformation, 2)
         End If
         strMessage = VB6.LoadResString(10063) 'Data was cleared.
-        gintResult = MsgBox(strMessage, MsgBoxStyle.Information, "cmdAllDataClear_Click")
+        gintResult = MsgBox(strMessage, MsgBoxStyle.Information, "cmdChannelClear_Click")
     End Sub
     Private Sub cmdAllDataClear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAllDataClear.Click
         Dim strMessage As String
