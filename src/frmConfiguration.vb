@@ -1909,7 +1909,7 @@ HELPERR:
         ' Clears any earlier error, so only a failure in this probe counts.
         Err.Clear()
 
-        MSComm1.Settings = typCommSet.SET_BAUDRATE & typCommSet.SET_PARITYBIT & typCommSet.SET_SIZE & typCommSet.SET_STOPBIT
+        MSComm1.Settings = typCommSet.SET_BAUDRATE & "," & typCommSet.SET_PARITYBIT & "," & typCommSet.SET_SIZE & "," & typCommSet.SET_STOPBIT
         MSComm1.CommPort = CShort(typCommSet.SET_PORT)
         MSComm1.PortOpen = True
 
