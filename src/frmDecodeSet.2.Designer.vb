@@ -400,7 +400,7 @@ Partial Friend Class frmDecodeSet
         Me._lblDecodeSetting_20.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me._lblDecodeSetting_20.ForeColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.lblDecodeSetting.SetIndex(Me._lblDecodeSetting_20, CType(20, Short))
-        Me._lblDecodeSetting_20.Location = New System.Drawing.Point(mGROUP_DATA, 95)
+        Me._lblDecodeSetting_20.Location = New System.Drawing.Point(384, 95)
         Me._lblDecodeSetting_20.Name = "_lblDecodeSetting_20"
         Me._lblDecodeSetting_20.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me._lblDecodeSetting_20.Size = New System.Drawing.Size(62, 15)
