@@ -13,7 +13,7 @@ Partial Friend Class frmDecodeSet
 #Region "ビープ"
     Private Sub cboBeepTime_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboBeepTime.SelectedIndexChanged
         ' Changes made while the form is being filled are not written back.
-        If mblnInitializing = True Then Exit Sub
+        If mblnInitializing = True OrElse mblnActionFlg = True Then Exit Sub
 
         ' This checks the auto-reset time text, not the beep value. If it is out of range, the
         ' beep choice is not stored and SetCondition redisplays the stored settings, undoing the
