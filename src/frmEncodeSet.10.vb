@@ -29,11 +29,10 @@ Partial Friend Class frmEncodeSet
             Next i
             For i = 0 To 9
                 'default for group name
-                mtypEncodeSet.E_EncodeMenu = CStr(7)
+                mtypEncodeSetRM71BS(i).E_EncodeMenu = CStr(7)
 
-                ' Stored codes 0 to 4 pick menu option 7, 0, 2, 4 or 6. Any other value leaves
-                ' E_EncodeMenu as it was, and the later CDbl tests and option button use that
-                ' older value.
+                ' Stored codes 0 to 4 pick menu option 7, 0, 2, 4 or 6. Any other value keeps
+                ' the default menu option 7 set just above.
                 Select Case gbytMemoryMap(560 + mGROUP_DATA * i)
                     Case 0 : mtypEncodeSetRM71BS(i).E_EncodeMenu = CStr(7) 'default
                     Case 1 : mtypEncodeSetRM71BS(i).E_EncodeMenu = CStr(0)
