@@ -511,7 +511,7 @@ Partial Friend Class frmEncodeSet
 				End If
 				gEncode.Enc_EmergencyTime = GetItemString(cboEmergencyTime, gbytMemoryMap(829) And &HF)
 				gEncode.Enc_EmergencyAlarm = GetItemString(cboEmergencyAlarm, (gbytMemoryMap(849) And &HC) / 4)
-				gEncode.Enc_CallRepeaterNo = GetItemString(updCallRepeaterNo, gbytMemoryMap(935) And &H19)
+				gEncode.Enc_CallRepeaterNo = GetItemString(updCallRepeaterNo, gbytMemoryMap(935) And &H1)
 				If gbytMemoryMap(936) = &HFF Then
 					gEncode.Enc_TransferChannel = ""
 				Else
