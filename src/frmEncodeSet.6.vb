@@ -622,6 +622,8 @@ Partial Friend Class frmEncodeSet
 			Else
 				mtypEncodeSet.E_EmergencyNo = txtEmergencyNo.Text
 			End If
+			
+			txtEndForcus.Text = ""
 		Else
 			SetCondition()
 			txtEmergencyNo.Focus()
