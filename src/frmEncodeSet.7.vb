@@ -12,6 +12,7 @@ Partial Friend Class frmEncodeSet
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 	Dim intKeyCode As Short
 	Dim intKey As Short
+	mblnInvalidData = False
 	
 	' This mapping is repeated in txtTranferNo_KeyUp. Both copies must stay identical, or KeyDown
 	' and KeyUp will classify the same key differently.
