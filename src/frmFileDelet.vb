@@ -177,6 +177,8 @@ HandlerHDD:
 
         Select Case Index
             Case 0
+                If filSetUpFile.SelectedIndex < 0 Then Exit Sub
+                strTargetFileName = filSetUpFile.FileName
                 If strTargetFileName = "" Then Exit Sub
                 If gintSoundOnOff Then
                     glngPlaySoundA = sndPlaySound(gstrMediaPath & gstrInquiry, 2)
