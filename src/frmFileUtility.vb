@@ -99,6 +99,7 @@ Friend Class frmFileUtility
                 Dim frmDelete As New frmFileDelet
 
                 frmDelete.ShowDialog()
+                frmDelete.Dispose()
 
 		End Select
         ' Resets the current drive to the application's drive after any dialog may have changed
