@@ -144,11 +144,13 @@ Friend Class frmMemoryEncode
 				If txtMemory(Index).SelectionStart < 15 Then
 					txtMemory(Index).SelectionStart = txtMemory(Index).SelectionStart + 1
 				End If
+				eventArgs.Handled = True
 				
 			Case System.Windows.Forms.Keys.Left 'LEFTキーが押された時の処理 *
 				If txtMemory(Index).SelectionStart > 0 Then
 					txtMemory(Index).SelectionStart = txtMemory(Index).SelectionStart - 1
 				End If
+				eventArgs.Handled = True
 				
 		End Select
 		
