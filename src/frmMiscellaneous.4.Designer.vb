@@ -4,8 +4,8 @@ Partial Class frmMiscellaneous
 #Region "Memory to Form"
     Private Sub ReadMemoryMap()
 
-        Dim Index As Short
-        Dim Grp As Short
+        Dim Index As Integer
+        Dim Grp As Integer
         Dim i As Short
 
         If gstrRadioSelect = CStr(0) Then
@@ -168,7 +168,7 @@ Partial Class frmMiscellaneous
                     Index = (Val(mtypMiscellRM71BS(i).M_StartingChannel) - 1) * 48
                     Grp = &H1200 + Index
 
-                    If gbytMemoryMap(Grp + 0) = 0 And gbytMemoryMap(Grp + 1) = 0 Then
+                    If Grp + 1 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(Grp + 0) = 0 And gbytMemoryMap(Grp + 1) = 0) Then
                         mtypMiscellRM71BS(i).M_StartingChannel = ""
                         gbytMemoryMap(634 + mGROUP_DATA * i) = 0
                         gbytMemoryMap(635 + mGROUP_DATA * i) = 0
@@ -226,17 +226,17 @@ Partial Class frmMiscellaneous
             Next i
 
             For i = 0 To 9
-                mtypMiscell.M_CTCSSdeviationWide = CStr(0)                                                             'data all not set
+                mtypMiscellRM71BS(i).M_CTCSSdeviationWide = CStr(0)                                                             'data all not set
                 If ((gbytMemoryMap(35) And 224) / 32) < CboCTCSSdeviation(0).Items.Count Then
                     mtypMiscellRM71BS(i).M_CTCSSdeviationWide = CStr((gbytMemoryMap(35) And 224) / 32)
                 End If
 
-                mtypMiscell.M_CTCSSdeviationNarrow = CStr(0)                                                           'data all not set
+                mtypMiscellRM71BS(i).M_CTCSSdeviationNarrow = CStr(0)                                                           'data all not set
                 If ((gbytMemoryMap(37) And 224) / 32) < CboCTCSSdeviation(1).Items.Count Then
                     mtypMiscellRM71BS(i).M_CTCSSdeviationNarrow = CStr((gbytMemoryMap(37) And 224) / 32)
                 End If
 
-                mtypMiscell.M_CTCSSdeviation4KHz = CStr(0)                                                             'data all not set
+                mtypMiscellRM71BS(i).M_CTCSSdeviation4KHz = CStr(0)                                                             'data all not set
                 If ((gbytMemoryMap(39) And 224) / 32) < CboCTCSSdeviation(2).Items.Count Then
                     mtypMiscellRM71BS(i).M_CTCSSdeviation4KHz = CStr((gbytMemoryMap(39) And 224) / 32)
                 End If
