@@ -205,6 +205,10 @@ Partial Friend Class frmMiscellaneous
     '*** Dismiss VOX Reset Time combo box property change ***
     Private Sub txtVOXResetTime_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtVOXResetTime.Leave
 
+        If txtVOXResetTime.Text = "" Then
+            txtVOXResetTime.Text = "0.0"
+        End If
+
         If InputDataCheck() Then
 
             If gstrRadioSelect = 0 Then
@@ -220,8 +224,8 @@ Partial Friend Class frmMiscellaneous
             txtEndForcus.Text = "1"
 
         End If
-        ' The store step above has already run, so a blank entry is stored as typed. Only the box
-        ' is refilled with "0.0".
+        ' A blank entry is refilled with "0.0" before the store step above, so the stored value
+        ' matches the box.
         If txtVOXResetTime.Text = "" Then
             txtVOXResetTime.Text = "0.0"
         End If
