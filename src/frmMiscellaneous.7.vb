@@ -27,7 +27,7 @@ Partial Friend Class frmMiscellaneous
                     gMiscelRM71BS(ibytLoopc).Mis_SquelchSetFix = VB6.GetItemString(cboSquelchSetFix, mtypMiscellRM71BS(ibytLoopc).M_SquelchSetFix)
                 Else
                     gMiscelRM71BS(ibytLoopc).Mis_SquelchSetFix = ""
-                    gMiscelRM71BS(ibytLoopc).Mis_SquelchSetVar = ""
+                    gMiscelRM71BS(ibytLoopc).Mis_SquelchSetVar = VB6.GetItemString(cboSquelchSetVer, mtypMiscellRM71BS(ibytLoopc).M_SquelchSetVar)
                 End If
                 ' TtlTime, StartingChannel and StartingMessage are copied as stored, with no list
                 ' lookup.
