@@ -860,7 +860,7 @@ ErrHandler:
 
         mtypPriorityChSet.P_ScanPriorityCHHIGH = ""
 
-        If txtScanPriorityCHLOW.Enabled And Not ((gbytMemoryMap(805) And &HF0) = &HF0) Then
+        If txtScanPriorityCHHIGH.Enabled And Not ((gbytMemoryMap(805) And &HF0) = &HF0) Then
             If gbytMemoryMap(805) > mintReplaceAddr Then
                 If (((gbytMemoryMap(801) And 2) = 2) And gbytMemoryMap(805) > 100) Then
                     mtypPriorityChSet.P_ScanPriorityCHHIGH = ""
@@ -973,7 +973,7 @@ ErrHandler:
 
         gPriorityChSet.PRI_ScanPriorityCHHIGH = ""
 
-        If txtScanPriorityCHLOW.Enabled And Not ((gbytMemoryMap(805) And &HF0) = &HF0) Then
+        If txtScanPriorityCHHIGH.Enabled And Not ((gbytMemoryMap(805) And &HF0) = &HF0) Then
             gPriorityChSet.PRI_ScanPriorityCHHIGH = CStr(gbytMemoryMap(805))
         End If
 
