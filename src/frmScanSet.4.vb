@@ -418,7 +418,7 @@ Partial Friend Class frmScanSet
 				
 			Else
 				
-				If txtPrgScanPchLOW.Enabled = True And (gbytMemoryMap(805) And &HF0s) <> &HF0s Then
+				If txtPrgScanPchHIGH.Enabled = True And (gbytMemoryMap(805) And &HF0s) <> &HF0s Then
 					
 					If gbytMemoryMap(805) > mintReplaceAddr Then
 						If gbytMemoryMap(1024 + (gbytMemoryMap(805) - (mintReplaceAddr + 1)) * 8) = &HFFs Then
