@@ -71,7 +71,7 @@ Partial Friend Class frmScanSet
 
                 '   SCAN Prg Scan Pch HIGH
                 gScanRM71BS(bytNo).SCAN_PrgScanPchHIGH = ""
-                If txtPrgScanPchLOW.Enabled = True Then
+                If txtPrgScanPchHIGH.Enabled = True Then
                     If gbytMemoryMap(&H276 + mGROUP_DATA * bytNo) <> 0 Or gbytMemoryMap(&H277 + mGROUP_DATA * bytNo) <> 0 Then
                         gScanRM71BS(bytNo).SCAN_PrgScanPchHIGH = CStr(gbytMemoryMap(&H276 + mGROUP_DATA * bytNo) * 256 + gbytMemoryMap(&H277 + mGROUP_DATA * bytNo))
                     End If
@@ -181,7 +181,7 @@ Partial Friend Class frmScanSet
 
             '   SCAN Prg Scan Pch HIGH
             gScan.SCAN_PrgScanPchHIGH = ""
-            If txtPrgScanPchLOW.Enabled = True Then
+            If txtPrgScanPchHIGH.Enabled = True Then
                 If gstrRadioSelect = 0 Then
                     If gbytMemoryMap(&H25) <> 0 Then
                         gScan.SCAN_PrgScanPchHIGH = CStr(gbytMemoryMap(&H25))
