@@ -318,8 +318,8 @@ Partial Class frmStartUp
         '
         'HelpProvider1
         '
-        Me.HelpProvider1.HelpNamespace = "C:\Projects\P25 Repeater SW\FR9000\FR9000 V1.0.x source code\FR9000_HTML" & _
-            "Help.chm"
+        Me.HelpProvider1.HelpNamespace = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "FR9000_HTML" & _
+            "Help.chm")
         '
         'frmStartUp
         '
