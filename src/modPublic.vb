@@ -808,7 +808,7 @@ Module modPublic
 
         intBlock = &H1AE7
         If intBlock > intChFull Then
-            For intAddr = intChFull To intBlock
+            For intAddr = intChFull + 1 To intBlock
                 gbytReadMemoryMap(intAddr) = &H0
             Next intAddr
         End If
@@ -836,18 +836,19 @@ Module modPublic
             ' The relative name places the dump in the current directory, and each call appends a
             ' new block.
             FileOpen(intDumpFile, "p-kgprg.dmp", OpenMode.Append)
+            Try
 
             strDate = VB6.Format(Today, "yyyy-mm-dd")
             strTime = VB6.Format(TimeOfDay, "h:nn:ss")
             PrintLine(intDumpFile, "Start of subDataDump:  " & strDate, SPC(1), strTime)
 
 
-            ' The / division is floating point, and storing into a Short rounds the result. A size
-            ' of 16 gives 3, so the loop prints 4 rows of 8 bytes, covering addresses intDumpAddr
-            ' to intDumpAddr + 31. The array must reach that far or indexing fails.
-            intDumpByte = (intDumpSize / 8) + 1
+            ' The size is rounded up to whole rows of 8 bytes. A size of 16 gives 2, so the loop
+            ' prints 2 rows of 8 bytes, covering addresses intDumpAddr to intDumpAddr + 15. The
+            ' array must reach the end of the last row or indexing fails.
+            intDumpByte = (intDumpSize + 7) \ 8
 
-            For i = intDumpAddr To (intDumpByte * 8) + intDumpAddr Step 8
+            For i = intDumpAddr To ((intDumpByte - 1) * 8) + intDumpAddr Step 8
 
                 PrintLine(intDumpFile, "Address=" & Hex(i) & "  Data=" & Hex(bytDumpData(i)), SPC(1), Hex(bytDumpData(i + 1)), SPC(1), Hex(bytDumpData(i + 2)), SPC(1), Hex(bytDumpData(i + 3)), SPC(1), Hex(bytDumpData(i + 4)), SPC(1), Hex(bytDumpData(i + 5)), SPC(1), Hex(bytDumpData(i + 6)), SPC(1), Hex(bytDumpData(i + 7)))
 
@@ -857,7 +858,9 @@ Module modPublic
             strTime = VB6.Format(TimeOfDay, "h:nn:ss")
             PrintLine(intDumpFile, "End of subDataDump:  " & strDate, SPC(1), strTime)
 
+            Finally
             FileClose(intDumpFile)
+            End Try
         End If
     End Sub
 
