@@ -355,13 +355,13 @@ Partial Friend Class frmAutoSet
 								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 10) = txtDCS(intIndex2).Text
 								gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 8) = txtCTCSS2(intIndex2).Text
 								'/* add start 2006.5.10 */
-								If txtNAC(intIndex2).Text <> "" Then
+								If Len(txtNAC(intIndex2).Text) > 6 Then
 									' Keeps all but the last six characters and stores them as an
-									' integer. The text must be longer than six characters and
-									' start with a number, or Mid or CInt raises.
+									' integer. Shorter text is not in the formatted layout, and the
+									' stored value is kept.
 									gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 16) = CStr(CInt(Mid(txtNAC(intIndex2).Text, 1, Len(txtNAC(intIndex2).Text) - 6)))
 								End If
-								If txtNAC2(intIndex2).Text <> "" Then
+								If Len(txtNAC2(intIndex2).Text) > 6 Then
 									gstrChanPara(intChanIndex + gfrmChannel.vscChanPara.Value, 17) = CStr(CInt(Mid(txtNAC2(intIndex2).Text, 1, Len(txtNAC2(intIndex2).Text) - 6)))
 								End If
 								'/* add end 2006.5.10 */

@@ -463,10 +463,10 @@ Partial Friend Class frmAutoSet
 		
 		If txtNAC(Index).Text = "" Then
 			mstrDecNAC(Index) = ""
-		Else
-			' Non-empty text is taken to end in a six-character tail, which is dropped here; a
-			' 9-character text keeps its first 3 characters. Text shorter than six characters
-			' gives Mid a negative length, which raises ArgumentException.
+		ElseIf Len(txtNAC(Index).Text) >= 6 Then
+			' Formatted text ends in a six-character tail, which is dropped here; a 9-character
+			' text keeps its first 3 characters. Text shorter than six characters is not in the
+			' formatted layout, so the stored value is kept.
 			mstrDecNAC(Index) = Mid(txtNAC(Index).Text, 1, Len(txtNAC(Index).Text) - 6)
 		End If
 		mintKeyDownSelPos = txtNAC(Index).SelectionStart

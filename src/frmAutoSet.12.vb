@@ -178,7 +178,7 @@ Partial Friend Class frmAutoSet
             gobjBeforeCont = Nothing
             gobjAfterCont = Nothing
 
-        ElseIf intKeyCode = System.Windows.Forms.Keys.Right And txtNAC2(Index).SelectionStart = Len(txtNAC2(Index).Text) Then
+        ElseIf intKeyCode = System.Windows.Forms.Keys.Right And mintKeyDownSelPos = Len(txtNAC2(Index).Text) Then
             '// The [Right] key
             gobjCurrentCont = txtNAC2(Index)
             gobjAfterCont = blnValidControl(Index, txtNAC2(Index).Tag, 1)
