@@ -331,8 +331,7 @@ Partial Class frmChannel
         Me._Label1_27.TabIndex = 474
         Me._Label1_27.Text = "2"
         Me._Label1_27.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.HelpProvider1.HelpNamespace = "C:\Projects\Zaldetia P25 Repeater SW\FR9000\FR9000 V1.0.x source code\FR9000_HTML" & _
-            "Help.chm"
+        Me.HelpProvider1.HelpNamespace = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "FR9000_HTMLHelp.chm")
         Me.fraEncryptionOnly.BackColor = System.Drawing.Color.RoyalBlue
         Me.fraEncryptionOnly.Controls.Add(Me._Label1_31)
         Me.fraEncryptionOnly.Controls.Add(Me._Label1_29)

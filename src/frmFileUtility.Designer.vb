@@ -163,8 +163,7 @@ Partial Class frmFileUtility
 		'
 		'HelpProvider1
 		'
-		Me.HelpProvider1.HelpNamespace = "C:\Projects\Northwind P25 Repeater SW\FR9000\FR9000 V1.0.x source code\FR9000_HTMLH" & _
-		"elp.chm"
+		Me.HelpProvider1.HelpNamespace = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "FR9000_HTMLHelp.chm")
 		'
 		'frmFileUtility
 		'

@@ -1519,8 +1519,7 @@ Friend Partial Class frmMiscellaneous
 		'
 		'HelpProvider1
 		'
-		Me.HelpProvider1.HelpNamespace = "C:\Projects\Contoso P25 Repeater SW\FR9000\FR9000 V1.0.x source code\FR9000_HTMLHe" & _
-			"lp.chm"
+		Me.HelpProvider1.HelpNamespace = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "FR9000_HTMLHelp.chm")
 		'
 		'frmMiscellaneous
 		'
