@@ -153,8 +153,8 @@ Partial Friend Class frmProgramming
 	'**HPR004 Add -S
 	Private Structure COMM_SET_
 		''' <summary>
-		''' SET_BAUDRATE, SET_PARITYBIT, SET_SIZE and SET_STOPBIT are joined in that order into
-		''' MSComm1.Settings on every open.
+		''' SET_BAUDRATE, SET_PARITYBIT, SET_SIZE and SET_STOPBIT are joined in that order, with commas,
+		''' into MSComm1.Settings on every open.
 		''' </summary>
 		Dim SET_PORT As String
 		Dim SET_BAUDRATE As String
@@ -2903,7 +2903,7 @@ ErrHand:
 		' caller stores this function's result.
 		usrErrStatus = usrPortClose()
 		Err.Clear()
-		MSComm1.Settings = typCommSet.SET_BAUDRATE & typCommSet.SET_PARITYBIT & typCommSet.SET_SIZE & typCommSet.SET_STOPBIT
+		MSComm1.Settings = typCommSet.SET_BAUDRATE & "," & typCommSet.SET_PARITYBIT & "," & typCommSet.SET_SIZE & "," & typCommSet.SET_STOPBIT
 		MSComm1.CommPort = CType(typCommSet.SET_PORT, Short)
 		MSComm1.PortOpen = True
 
@@ -2929,7 +2929,7 @@ ErrHand:
 
 		usrErrStatus = usrPortClose()
 		Err.Clear()
-		MSComm1.Settings = typCommSet.SET_BAUDRATE & typCommSet.SET_PARITYBIT & typCommSet.SET_SIZE & typCommSet.SET_STOPBIT
+		MSComm1.Settings = typCommSet.SET_BAUDRATE & "," & typCommSet.SET_PARITYBIT & "," & typCommSet.SET_SIZE & "," & typCommSet.SET_STOPBIT
 		MSComm1.CommPort = CType(typCommSet.SET_PORT, Short)
 		MSComm1.PortOpen = True
 

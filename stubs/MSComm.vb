@@ -24,8 +24,19 @@ Namespace Global.AxMSCommLib
         Private ReadOnly mInBuffer As New Queue(Of Byte)
 
         Public Property CommPort As Short = 1
-        ' Baud rate, parity, data bits and stop bits, as "38400n81" or "9600,n,8,1".
-        Public Property Settings As String = "9600,n,8,1"
+        Private mSettings As String = "9600,n,8,1"
+
+        ' Baud rate, parity, data bits and stop bits, as "9600,n,8,1"; a value in another form is
+        ' refused, as the control refuses it (error 380, invalid property value).
+        Public Property Settings As String
+            Get
+                Return mSettings
+            End Get
+            Set(ByVal value As String)
+                If value.Split(","c).Length <> 4 Then Err.Raise(380)
+                mSettings = value
+            End Set
+        End Property
         Public Property CommEvent As Short
         Public Property SThreshold As Short
         Public Property RThreshold As Short
