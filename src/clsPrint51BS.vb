@@ -259,7 +259,9 @@ Friend Class clsPrint51BS
                 ' On the printer the rule is drawn at the current Y without moving it, and the
                 ' blank line printed next moves past it. In text mode 76 dashes are written as
                 ' their own line.
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 4
                     Exit Function
@@ -385,7 +387,9 @@ Friend Class clsPrint51BS
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
 
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 9
                     Exit Function
@@ -1305,7 +1309,9 @@ Friend Class clsPrint51BS
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
 
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 62
                     Exit Function
@@ -1340,6 +1346,8 @@ Friend Class clsPrint51BS
                     strPrint = "Encode=" & Compatibility.VB6.LoadResString(503)
                 Case 7
                     strPrint = "Encode=" & Compatibility.VB6.LoadResString(504)
+                Case Else
+                    strPrint = "Encode="
             End Select
 
             PrintString(strPrint, mintLeftMargin, intSelectText, e)
@@ -1530,7 +1538,9 @@ Friend Class clsPrint51BS
                 strPrint = New String("-", 76)
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 71
                     Exit Function
@@ -1914,7 +1924,9 @@ Friend Class clsPrint51BS
                     strPrint = New String("-", 76)
                     PrintString(strPrint, mintLeftMargin, intSelectText, e)
                 Else
-                    e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                        e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    End Using
                     If e.HasMorePages = True Then
                         mintPos = 95
                         Exit Function
@@ -2238,9 +2250,11 @@ Friend Class clsPrint51BS
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
-                ' The double rule is two lines one unit apart.
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY + 1, mlngPrnW, mintCurrentY + 1)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    ' The double rule is two lines one unit apart.
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY + 1, mlngPrnW, mintCurrentY + 1)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 108
                     Exit Function
@@ -2399,7 +2413,9 @@ ErrorHandler:
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
                 System.Windows.Forms.Application.DoEvents()
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                End Using
             End If
             If intSelectText = 0 Then
                 If e.HasMorePages = True Then
@@ -2495,6 +2511,8 @@ ErrorHandler:
                     strPrint = "Encode=" & VB6.LoadResString(503)
                 Case 7
                     strPrint = "Encode=" & VB6.LoadResString(504)
+                Case Else
+                    strPrint = "Encode="
             End Select
 
             PrintString(strPrint, mintLeftMargin, intSelectText, e)
@@ -2593,8 +2611,10 @@ ErrorHandler:
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
                 PrintString(strPrint, mintLeftMargin, intSelectText, e)
             Else
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
-                e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY + 1, mlngPrnW, mintCurrentY + 1)
+                Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                    e.Graphics.DrawLine(penRule, 10, mintCurrentY + 1, mlngPrnW, mintCurrentY + 1)
+                End Using
                 If e.HasMorePages = True Then
                     mintPos = 13
                     Exit Function
@@ -2676,7 +2696,9 @@ ErrorHandler:
                             strPrint = New String("-", 76)
                             PrintString(strPrint, mintLeftMargin, intSelectText, e)
                         Else
-                            e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                            Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                                e.Graphics.DrawLine(penRule, 10, mintCurrentY, mlngPrnW, mintCurrentY)
+                            End Using
                             If e.HasMorePages = True Then
                                 mintPosSub_2 = 2
                                 Exit For
@@ -3428,6 +3450,7 @@ ErrorHandler:
                     NewPage(e)
                     'INITする場合と、がぶんは改ページが続くよう
                     mblnNoInit = True
+                    fontRes.Dispose()
                     Exit Sub
                 End If
                 For intCnt = 1 To Len(strLine)
@@ -3517,7 +3540,9 @@ ErrorHandler:
             mintCurrentX = mlngPrnW - e.Graphics.MeasureString(mintPageNum & "Page", fontRes).Width / frmPrintOut.PrintTextUnit
             mintCurrentY = mlngFonH
             e.Graphics.DrawString(mintPageNum & "Page", fontRes, System.Drawing.Brushes.Black, mintCurrentX * frmPrintOut.PrintTextUnit, mintCurrentY * frmPrintOut.PrintTextUnit)
-            e.Graphics.DrawLine(New System.Drawing.Pen(System.Drawing.Color.Black, 0.2), 10, mlngFonH * 2, mlngPrnW, mlngFonH * 2)
+            Using penRule As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
+                e.Graphics.DrawLine(penRule, 10, mlngFonH * 2, mlngPrnW, mlngFonH * 2)
+            End Using
             ' The body starts two pitches down, and the blank row that follows moves past the
             ' rule.
             mintCurrentY = mlngFonH * 2

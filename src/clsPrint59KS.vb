@@ -4745,6 +4745,7 @@ L0:
                             If Len(strTitle) = 0 Then
                                 intDif = intDif + 5
                             Else
+                                If Len(strTitle) = 2 Then strTitle = strTitle & " "
                                 PrintString(strTitle, intDif + 2, intSelectText, e)
                                 intDif = 0
                             End If

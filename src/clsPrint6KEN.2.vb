@@ -1515,6 +1515,7 @@ Partial Friend Class clsPrint6KEN
                             If Len(strPrint) = 0 Then
                                 intBlankCnt = intBlankCnt + 5
                             Else
+                                If Len(strPrint) = 2 Then strPrint = strPrint & " "
                                 Call PrintString(strPrint, intBlankCnt + 2, intSelectText, e)
                                 intBlankCnt = 0
                             End If
@@ -1713,7 +1714,7 @@ Partial Friend Class clsPrint6KEN
 
         If cintPos < 67 Then
             ' The low three bits of byte 810 pick the encode text for 0, 2, 4, 6 and 7. For 1, 3
-            ' or 5 no case matches and strPrint is not set here.
+            ' or 5 only "Encode=" is printed.
             Select Case (gbytMemoryMap(810) And &H7)
                 Case 0
                     strPrint = "Encode=" & VB6.LoadResString(500)
@@ -1725,6 +1726,8 @@ Partial Friend Class clsPrint6KEN
                     strPrint = "Encode=" & VB6.LoadResString(503)
                 Case 7
                     strPrint = "Encode=" & VB6.LoadResString(504)
+                Case Else
+                    strPrint = "Encode="
             End Select
             Call PrintString(strPrint, cintLeftMargin, intSelectText, e)
             System.Windows.Forms.Application.DoEvents()

@@ -43,6 +43,7 @@ Partial Friend Class clsPrint6KEN
                     (cintCurrentY + clngFonH) > (clngFonH * (clngMaxLine - 4)) Then
                     NewPage(e)
                     cblnNoInit = True
+                    font.Dispose()
                     Exit Sub
                 End If
 
@@ -135,7 +136,9 @@ Partial Friend Class clsPrint6KEN
             e.Graphics.DrawString(CStr(cintPageNum) & "Page", font, Brushes.Black, cintCurrentX * frmPrintOut.PrintTextUnit, cintCurrentY * frmPrintOut.PrintTextUnit)
 
             ' A rule two line heights from the top, starting at x = 10.
-            e.Graphics.DrawLine(New Pen(Color.Black, 0.2), 10, clngFonH * 2, clngPrnW, clngFonH * 2)
+            Using penRule As New Pen(Color.Black, 0.2)
+                e.Graphics.DrawLine(penRule, 10, clngFonH * 2, clngPrnW, clngFonH * 2)
+            End Using
 
             cintCurrentY = clngFonH * 2
             strOutString = " "
