@@ -225,9 +225,9 @@ mnuHelp_Click_Error:
         msngIfFreq = sngIF
         ' The values ±73.35 are set exactly here because 73.35 has no exact Single form. Other
         ' values are scaled by 1000000 and rounded by CLng. For example, 21.4 gives 21400000.
-        If sngIF = 73.35 Then
+        If sngIF = 73.35F Then
             mdblIfFreq = 73350000
-        ElseIf sngIF = -73.35 Then
+        ElseIf sngIF = -73.35F Then
             mdblIfFreq = -73350000
         Else
             mdblIfFreq = CLng(msngIfFreq * 1000000)

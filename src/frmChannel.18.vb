@@ -387,7 +387,7 @@ Partial Friend Class frmChannel
 
                     Fstr10HZ = Val(gstrChanPara(i * 2 + 1, 2)) * 1000000
                     If Not strReCalcCounter(i * 2 + 1, Fstr10HZ) AndAlso gstrChanPara(i * 2 + 1, 1) = "6.25" Then
-                        Fstr10HZ = CDbl(gstrChanPara(i * 2 + 1, 2)) * 1000000 + 50
+                        Fstr10HZ = Val(gstrChanPara(i * 2 + 1, 2)) * 1000000 + 50
                         gblnResult = strReCalcCounter(i * 2 + 1, Fstr10HZ)
                     End If
                     gbytMemoryMap(ChanStartAdd + 8) = gbytMemoryMap(ChanStartAdd + 8) + (typCounter(i * 2 + 1).PROGRAMBLE And 1792) / 256 * 32
@@ -642,7 +642,7 @@ Partial Friend Class frmChannel
 
                     Fstr10HZ = Val(gstrChanPara(i, 2)) * 1000000
                     If Not strReCalcCounter(i, Fstr10HZ) AndAlso gstrChanPara(i, 1) = "6.25" Then
-                        Fstr10HZ = CDbl(gstrChanPara(i, 2)) * 1000000 + 50
+                        Fstr10HZ = Val(gstrChanPara(i, 2)) * 1000000 + 50
                         gblnResult = strReCalcCounter(i, Fstr10HZ)
                     End If
 
