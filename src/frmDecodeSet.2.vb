@@ -83,7 +83,7 @@ Partial Friend Class frmDecodeSet
 
 		' A failed check puts back the previous index. The skip flag stops the event raised by
 		' that assignment from checking it again.
-		If mblnEventSkip = False Then
+		If mblnEventSkip = False And mblnActionFlg = False Then
 			If InputDataCheck() = False Then
 				Call SetCondition()
 				mblnEventSkip = True

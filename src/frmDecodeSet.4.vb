@@ -449,6 +449,7 @@ Partial Friend Class frmDecodeSet
 	Private Sub cboAnswerTime_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboAnswerTime.SelectedIndexChanged
 
 		If mblnInitializing Then Exit Sub
+		If mblnActionFlg Then Exit Sub
 
 		If InputDataCheck = True Then
 			If gstrRadioSelect = 0 Then
@@ -604,6 +605,7 @@ Partial Friend Class frmDecodeSet
 	Private Sub cboGroupDigit_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboGroupDigit.SelectedIndexChanged
 
 		If mblnInitializing Then Exit Sub
+		If mblnActionFlg Then Exit Sub
 
 		If InputDataCheck = True Then
 			If gstrRadioSelect = 0 Then
@@ -648,6 +650,7 @@ Partial Friend Class frmDecodeSet
 	Private Sub cboMonitorOutMode_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboMonitorOutMode.SelectedIndexChanged
 
 		If mblnInitializing Then Exit Sub
+		If mblnActionFlg Then Exit Sub
 
 		If InputDataCheck = True Then
 			If gstrRadioSelect = 0 Then
