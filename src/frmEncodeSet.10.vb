@@ -15,7 +15,7 @@ Partial Friend Class frmEncodeSet
 	''' </summary>
 	Private Sub ReadMemoryMap()
 		Dim i As Short
-        Dim j As Short
+        Dim j As Integer
         Dim k As Short
         Dim end_a As Short
         Dim start_a As Short
@@ -194,11 +194,11 @@ Partial Friend Class frmEncodeSet
                     mtypEncodeSetRM71BS(i).E_EmergencyChannel = ""
                 Else
                     ' Channel n has a 48-byte record at &H1200 + (n - 1) * 48, so bytes 1 and 2 give
-                    ' channel 258 at 4608 + 257 * 48 = 16944. j is a Short, so any channel above
-                    ' 587 pushes the address past 32767 and the assignment overflows.
+                    ' channel 258 at 4608 + 257 * 48 = 16944.
                     j = &H1200 + (gbytMemoryMap(632 + mGROUP_DATA * i) * 256 + gbytMemoryMap(633 + mGROUP_DATA * i) - 1) * 48
-                    ' A record whose first two bytes are zero counts as an unused channel.
-                    If (gbytMemoryMap(j + 0) = &H0 And gbytMemoryMap(j + 1) = &H0) Then
+                    ' A record whose first two bytes are zero, or that would lie past the end of the
+                    ' map, counts as an unused channel.
+                    If j + 1 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(j + 0) = &H0 And gbytMemoryMap(j + 1) = &H0) Then
                         mtypEncodeSetRM71BS(i).E_EmergencyChannel = ""
                     Else
                         mtypEncodeSetRM71BS(i).E_EmergencyChannel = CStr(gbytMemoryMap(632 + mGROUP_DATA * i) * 256 + gbytMemoryMap(633 + mGROUP_DATA * i))

@@ -114,8 +114,8 @@ Partial Friend Class frmScanSet
 		' and radio type 1 fills in missing times.
 		Dim I As Short
 		
-		Dim wAddr40 As Short
-		Dim wAddr42 As Short
+		Dim wAddr40 As Integer
+		Dim wAddr42 As Integer
 		
 		
 		' 変更操作開始
@@ -135,16 +135,15 @@ Partial Friend Class frmScanSet
 				' stays empty.
 				If txtAllScanPchLOW.Enabled = True And (gbytMemoryMap(&H270 + I * mGROUP_DATA) <> &H0s Or gbytMemoryMap(&H271 + I * mGROUP_DATA) <> &H0s) Then
 					' Channel records are 48 bytes from 0x1200 and numbered from 1, so channel 3
-					' gives (3 - 1) * 48 = 96 and a record at 0x1260. wAddr40 and wAddr42 are
-					' Short, so channels above 587 push wAddr42 past 32767 and raise
-					' OverflowException.
+					' gives (3 - 1) * 48 = 96 and a record at 0x1260. A channel whose record would
+					' lie past the end of the map counts as unused.
 					wAddr40 = (gbytMemoryMap(&H270 + I * mGROUP_DATA) * &H100 + gbytMemoryMap(&H271 + I * mGROUP_DATA) - 1) * 48
 					wAddr42 = &H1200s + wAddr40
 					
 					' A record whose first two bytes are both zero is an unused channel. The
 					' stored range end is then cleared to 0 in the memory image itself, not only
 					' left out of the field.
-					If (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = &H0s) Then
+					If wAddr42 + &H1 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = &H0s) Then
 						gbytMemoryMap(&H270 + I * mGROUP_DATA) = &H0s
 						gbytMemoryMap(&H271 + I * mGROUP_DATA) = &H0s
 					Else
@@ -159,7 +158,7 @@ Partial Friend Class frmScanSet
 					wAddr40 = (gbytMemoryMap(&H272 + I * mGROUP_DATA) * &H100 + gbytMemoryMap(&H273 + I * mGROUP_DATA) - 1) * 48
 					wAddr42 = &H1200s + wAddr40
 					
-					If (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = 0) Then
+					If wAddr42 + &H1 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = 0) Then
 						gbytMemoryMap(&H272 + I * mGROUP_DATA) = &H0s
 						gbytMemoryMap(&H273 + I * mGROUP_DATA) = &H0s
 					Else
@@ -174,7 +173,7 @@ Partial Friend Class frmScanSet
 					wAddr40 = (gbytMemoryMap(&H274 + I * mGROUP_DATA) * &H100 + gbytMemoryMap(&H275 + I * mGROUP_DATA) - 1) * 48
 					wAddr42 = &H1200s + wAddr40
 					
-					If (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = 0) Then
+					If wAddr42 + &H4 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = 0) Then
 						gbytMemoryMap(&H274 + I * mGROUP_DATA) = &H0s
 						gbytMemoryMap(&H275 + I * mGROUP_DATA) = &H0s
 					ElseIf (gbytMemoryMap(wAddr42 + &H4) And &H20) = 0 Then
@@ -192,7 +191,7 @@ Partial Friend Class frmScanSet
 					wAddr40 = (gbytMemoryMap(&H276 + I * mGROUP_DATA) * &H100 + gbytMemoryMap(&H277 + I * mGROUP_DATA) - 1) * 48
 					wAddr42 = &H1200s + wAddr40
 					
-					If (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = &H0s) Then
+					If wAddr42 + &H4 > UBound(gbytMemoryMap) OrElse (gbytMemoryMap(wAddr42 + &H0) = &H0s And gbytMemoryMap(wAddr42 + &H1) = &H0s) Then
 						gbytMemoryMap(&H276 + I * mGROUP_DATA) = &H0s
 						gbytMemoryMap(&H277 + I * mGROUP_DATA) = &H0s
 					ElseIf (gbytMemoryMap(wAddr42 + &H4) And &H20) = &H0s Then
