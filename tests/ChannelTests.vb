@@ -51,7 +51,7 @@ Public Class ChannelTests
     ''' <summary>Main menu button 0 again; the editor is shown modally.</summary>
     Private Shared Function Reopen() As frmChannel
         Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
-        menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(0).PerformClick()))
+        Ui.PostClick(menu.cmdMainMenu(0))
         Ui.WaitFor(Function() Ui.Open(Of frmChannel)() IsNot Nothing, "the channel editor")
         mShown.Add(Ui.Open(Of frmChannel)())
         Return CType(mShown.Last(), frmChannel)
@@ -262,12 +262,12 @@ Public Class ChannelTests
             Ui.Run(Sub() config.CmdAction(0).PerformClick())
             Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
             Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
-            menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(8).PerformClick()))
+            Ui.PostClick(menu.cmdMainMenu(8))
             Ui.WaitFor(Function() Ui.Open(Of frmFileUtility)() IsNot Nothing, "the File Utility")
             Dim utility As frmFileUtility = Ui.Open(Of frmFileUtility)()
             Ui.Answer(IO.Path.Combine(folder, "a.7KB"))
             Ui.Run(Sub() utility.comReadWrite(1).PerformClick())
-            utility.BeginInvoke(New MethodInvoker(Sub() utility.comReadWrite(2).PerformClick()))
+            Ui.PostClick(utility.comReadWrite(2))
             Ui.WaitFor(Function() Ui.Open(Of frmFileDelet)() IsNot Nothing, "File Delete")
             Dim delete As frmFileDelet = Ui.Open(Of frmFileDelet)()
             Assert.Equal({"a.7KB"}, Ui.Get(Function() delete.filSetUpFile.Items.Cast(Of String)().ToArray()))

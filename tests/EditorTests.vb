@@ -56,7 +56,7 @@ Public Class EditorTests
 
     ''' <summary>Clicks the editor's Exit button and waits until the main menu has it back.</summary>
     Private Sub CloseEditor(ByVal editor As Form, ByVal exitButton As Button)
-        editor.BeginInvoke(New MethodInvoker(Sub() exitButton.PerformClick()))
+        Ui.PostClick(exitButton)
         Ui.WaitFor(Function() Ui.PendingClicks = 0, "the editor to close")
     End Sub
 

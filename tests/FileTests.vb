@@ -43,7 +43,7 @@ Public Class FileTests
     ' Clicks a button that opens a modal form: the click is posted, so the test goes on while the
     ' form runs.
     Private Shared Function OpenModal(Of T As Form)(ByVal button As Button) As T
-        button.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+        Ui.PostClick(button)
         Ui.WaitFor(Function() Ui.Open(Of T)() IsNot Nothing, GetType(T).Name)
         Return Ui.Open(Of T)()
     End Function

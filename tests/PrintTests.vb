@@ -23,7 +23,7 @@ Public Class PrintTests
 
     ''' <summary>A main menu button; its dialog is shown modally.</summary>
     Private Shared Function Open(Of T As Form)(ByVal menu As frmMainMenu, ByVal button As Short) As T
-        menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(button).PerformClick()))
+        Ui.PostClick(menu.cmdMainMenu(button))
         Ui.WaitFor(Function() Ui.Open(Of T)() IsNot Nothing, GetType(T).Name)
         Return Ui.Open(Of T)()
     End Function

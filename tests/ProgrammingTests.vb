@@ -43,7 +43,7 @@ Public Class ProgrammingTests
     ''' </summary>
     Private Shared Function Click(ByVal prog As frmProgramming, ByVal index As Short) As List(Of String)
         Dim before As Integer = Ui.Get(Function() Ui.Messages.Count)
-        prog.BeginInvoke(New MethodInvoker(Sub() prog.comReadWrite(index).PerformClick()))
+        Ui.PostClick(prog.comReadWrite(index))
         Dim deadline As Date = Now.AddSeconds(180)
         Do Until Ui.Get(Function() Ui.Messages.Count > before AndAlso CStr(prog.comExit.Tag) <> "1" AndAlso prog.comReadWrite(0).Enabled)
             If Now > deadline Then Throw New TimeoutException("transfer; messages: " & String.Join(" | ", Ui.Messages))
@@ -98,7 +98,6 @@ Public Class ProgrammingTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Dim prog As frmProgramming = Ui.Open(Of frmProgramming)()
         If prog IsNot Nothing Then Ui.Run(Sub() prog.comExit.PerformClick())
-        Ui.WaitFor(Function() Ui.PendingClicks = 0, "the programming dialog to close")
         Ui.CloseAll()
         ' The settings go back to their defaults for the tests that follow.
         SaveSetting("FR9000 Programmer", "STARTUP", "RadioSelect", "0")

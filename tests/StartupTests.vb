@@ -56,7 +56,7 @@ Public Class StartupTests
         Ui.WaitFor(Function() Ui.Open(Of frmMainMenu)() IsNot Nothing, "the main menu")
         Dim menu As frmMainMenu = Ui.Open(Of frmMainMenu)()
         Ui.Run(Sub() menu.mnuHelp.PerformClick())
-        menu.BeginInvoke(New MethodInvoker(Sub() menu.cmdMainMenu(2).PerformClick()))
+        Ui.PostClick(menu.cmdMainMenu(2))
         Ui.WaitFor(Function() Ui.Open(Of frmEncodeSet)() IsNot Nothing, "the encode settings")
         Dim encode As frmEncodeSet = Ui.Open(Of frmEncodeSet)()
 
@@ -188,7 +188,7 @@ Public Class StartupTests
                    Next
                End Sub)
 
-        config.BeginInvoke(New MethodInvoker(Sub() config.CmdAction(2).PerformClick()))
+        Ui.PostClick(config.CmdAction(2))
         Ui.WaitFor(Function() Ui.Open(Of frmClearSelect)() IsNot Nothing, "the clear dialog")
         Dim clear As frmClearSelect = Ui.Open(Of frmClearSelect)()
         Ui.Run(Sub() clear.cmdChannelClear.PerformClick())

@@ -123,7 +123,8 @@ Public NotInheritable Class Ui
 
     ''' <summary>
     ''' Closes every form the program left open, for the next test: modal boxes first, as Cancel
-    ''' does, so that the code waiting on them goes on; then the rest.
+    ''' does, so that the code waiting on them goes on and the handlers that opened them return
+    ''' (a main menu's reads the map of the family it was opened for); then the rest.
     ''' </summary>
     Public Shared Sub CloseAll()
         For attempt As Integer = 1 To 50
@@ -132,6 +133,7 @@ Public NotInheritable Class Ui
             Run(Sub() modal.DialogResult = DialogResult.Cancel)
             Thread.Sleep(50)
         Next
+        WaitFor(Function() PendingClicks = 0, "the clicked buttons' handlers to return")
         Run(Sub()
                 For Each f As Form In OpenForms()
                     If f IsNot mHost Then f.Dispose()
