@@ -168,6 +168,25 @@ Public Class ChannelTests
         Assert.Equal(New Byte() {0, 0}, Bytes(map, 4704, 2))
     End Sub
 
+    ' The rows dragged down by one (the scroll bar's arrows and pages move two and four rows) put
+    ' channel 1's TX row at the top; a frequency typed there is kept as the TX half of the record
+    ' (bytes 8 on): 151 MHz = 12080 x 12.5 kHz = 188 x 64 + 48.
+    <Fact>
+    Public Sub FrequencyTypedIntoATopTxRowIsKept()
+        Dim ch As frmChannel = Editor(0)
+        Ui.Run(Sub()
+                   ch.vscChanPara.Value = 1
+                   GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ch.vscChanPara, New Object() {New ScrollEventArgs(ScrollEventType.EndScroll, 1)})
+               End Sub)
+        Assert.Equal("TX", Ui.Get(Function() ch.labChanParaTxRx(0).Text))
+        Program.Type(ch.txtFrequency(0), "151", ch.txtFrequency(2))
+        Assert.Empty(Ui.Messages)
+
+        Dim map As Byte() = ExitEditor(ch)
+        Assert.Equal(New Byte() {0, 0}, Bytes(map, 4608, 2))
+        Assert.Equal(New Byte() {&H1, 188, 48}, Bytes(map, 4616, 3))
+    End Sub
+
     ' J8. Auto Set fills channels 5 to 7 from an RX start of 153 MHz with CTCSS 100.0 and a TX start
     ' of 155 MHz with DCS 754, 50 kHz apart. 100.0 is CTCSS index 14 (inner code 212) of family 0
     ' and 18 of families 1 and 2; 754 is the last DCS code, stored as 83 by family 0 and as index

@@ -365,6 +365,21 @@ Public Class EditorTests
         Assert.Equal(0, Map(880))
     End Sub
 
+    <Fact>
+    Public Sub CwidEndsATwelveCharacterCodeWithADoubleSpaceAfterItsLastCharacter()
+        Dim menu As frmMainMenu = MainMenu(0)
+        Dim cwid As frmCWID = OpenEditor(Of frmCWID)(menu, 12)
+        Program.Type(cwid.txtCWIDCode, "AB  CDEFGHIJ", cwid.txtHoldOffTimer)
+        CloseEditor(cwid, cwid.CmdAction(1))
+
+        Assert.Equal({65, 66, 32, 67}, Enumerable.Range(866, 4).Select(AddressOf Map).ToArray())
+        Assert.Equal({74, &HFF}, {Map(876), Map(877)})
+        cwid = OpenEditor(Of frmCWID)(menu, 12)
+        Assert.Equal("AB CDEFGHIJ", Ui.Get(Function() cwid.txtCWIDCode.Text))
+        CloseEditor(cwid, cwid.CmdAction(1))
+        Assert.Empty(Ui.Messages)
+    End Sub
+
     ' ----- Channel Steering (J16) -----
 
     <Fact>
@@ -397,6 +412,27 @@ Public Class EditorTests
         Assert.Equal(0, Ui.Get(Function() steer.cboChannelSteeringMode.SelectedIndex))
         CloseEditor(steer, steer._CmdAction_0)
         Assert.Equal(0, Map(&H1100))
+    End Sub
+
+    <Fact>
+    Public Sub ChannelSteeringRefusesToCloseWhenTheLastChannelIsClearedWithEnter()
+        Dim steer As frmChannelSteering = OpenEditor(Of frmChannelSteering)(MainMenu(0), 13)
+        Program.Type(steer.txtBaseStationUnitID, "500", steer.cboChannelSteeringMode)
+        Ui.Run(Sub() steer.cboChannelSteeringMode.SelectedIndex = 1)
+        Program.Type(steer._txtNAC_19, "293", steer._txtMoveChannel_19)
+        Program.Type(steer._txtMoveChannel_19, "5", steer._txtNAC_19)
+        Ui.Run(Sub()
+                   steer._txtMoveChannel_19.Focus()
+                   steer._txtMoveChannel_19.Text = ""
+                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(steer._txtMoveChannel_19, New Object() {New KeyEventArgs(Keys.Enter)})
+               End Sub)
+        Ui.Run(Sub() steer._CmdAction_0.PerformClick())
+        Assert.Equal({Text(10094)}, Ui.Messages)
+        Assert.True(Ui.Get(Function() steer.Visible))
+
+        Program.Type(steer._txtMoveChannel_19, "7", steer._txtNAC_0)
+        CloseEditor(steer, steer._CmdAction_0)
+        Assert.Equal({1, 37, 0, 7}, Enumerable.Range(4444, 4).Select(AddressOf Map).ToArray())
     End Sub
 
     <Theory>
