@@ -45,8 +45,8 @@ Partial Public Class clsPrint71BS
         If mbytP25Pos < 4 Then
             strDispLine = "  1 MFID"
 
-            ' The value column is padded to the width intSpaceText. With a width of 30, "  1 MFID"
-            ' (8 characters) gives Space = 22. A label as long as or longer than the width still
+            ' The value column is padded to the width intSpaceText. With a width of 40, "  1 MFID"
+            ' (8 characters) gives Space = 32. A label as long as or longer than the width still
             ' gets a gap of 1.
             If Len(strDispLine) < intSpaceText Then
                 Space = intSpaceText - Len(strDispLine)
