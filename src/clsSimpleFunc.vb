@@ -17,7 +17,7 @@ Friend Class clsSimpleFunc
 		Select Case UCase(strData)
 			Case "A", "B", "C", "D", "E", "F"
 				blnHexCheck = True
-			Case "0", "1", "2", "3", "4", "5", "6", "7", "8", "9"
+			Case 0 To 9
 				blnHexCheck = True
 			Case Else
 				blnHexCheck = False
