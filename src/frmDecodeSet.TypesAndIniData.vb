@@ -128,7 +128,7 @@ Partial Friend Class frmDecodeSet
 				gDecodeRM71BS(index).Dec_ResetNo = VB6.GetItemString(cboResetNo, gbytMemoryMap(583 + mGROUP_DATA * index))
 				'デコード情報
 				'ディスプレイダイジットモード
-				gDecodeRM71BS(index).Dec_DisplayDigit = VB6.GetItemString(cboDisplayDigit, gbytMemoryMap(586 + mGROUP_DATA * index))
+				gDecodeRM71BS(index).Dec_DisplayDigit = VB6.GetItemString(cboDisplayDigit, gbytMemoryMap(585 + mGROUP_DATA * index))
 				'ファイキ＝ディスプレイダイジットナンバー
 				gDecodeRM71BS(index).Dec_FixDisplayDigit = ""
 				strWork = ""

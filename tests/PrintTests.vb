@@ -125,6 +125,25 @@ Public Class PrintTests
         Assert.Empty(Ui.Messages)
     End Sub
 
+    ' KG509, 5Tone Decode: the report's Display Digit is the group's byte 585 (here 5 Digits), the
+    ' ANI Display Digit its byte 586 (here 3 Digits), as the decode settings keep them.
+    <Fact>
+    Public Sub DecodePrintsDisplayDigitAndAniDisplayDigit()
+        Dim menu As frmMainMenu = Program.MainMenu(0)
+        ChangeChannelAndSetting(menu)
+        Ui.Run(Sub()
+                   gbytMemoryMap(585) = 5
+                   gbytMemoryMap(586) = 1
+               End Sub)
+        Dim print As frmPrintOut = Open(Of frmPrintOut)(menu, 10)
+
+        Dim report As String = TextReport(print, "report.txt")
+
+        Assert.Matches("\d " & Res(921) & " +\[5 Digits\]", report)
+        Assert.Matches("\d " & Res(926) & " +\[3 Digits\]", report)
+        Assert.Empty(Ui.Messages)
+    End Sub
+
     ' Cancel in the save dialog: no file, no job, no message, and the buttons come back.
     <Fact>
     Public Sub CancelInTheSaveDialogPrintsNothing()
