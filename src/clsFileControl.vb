@@ -82,6 +82,7 @@ Friend Class clsFileControl
         blnGetEEPROMData = True 'return data
         Exit Function
 ErrGetData:
+        FileClose(mintFreeFileNo)
         If (gintSoundOnOff <> 0) Then glngPlaySoundA = sndPlaySound((gstrMediaPath & gstrWorning), 2)
         Dim strErrMsg As String
         strErrMsg = LoadResString(10056) & Chr(13) & "File:" & mstrResultPathName
@@ -166,6 +167,7 @@ ErrGetData:
         blnPutBinaryData = True
         Exit Function
 PutBinaryData:
+        FileClose(mintFreeFileNo)
         If (gintSoundOnOff <> 0) Then glngPlaySoundA = sndPlaySound((gstrMediaPath & gstrWorning), 2)
         strErrMsg = LoadResString(10006) & Chr(13) & Chr(13) & "Path:" & strDirPath
         gintResult = MsgBox(strErrMsg, MsgBoxStyle.Critical, "blnPutBinaryData")

@@ -593,8 +593,8 @@ Module modPublic
         Dim y2 As Integer                       'bottom
     End Structure
 
-    Public Declare Function wu_GetDesktopWindow Lib "User32" Alias "GetDesktopWindow" () As Short
-    Public Declare Function wu_GetWindowRect Lib "User32" Alias "GetWindowRect" (ByVal hwin As Short, ByRef rectangle As gWU_RECT) As Short
+    Public Declare Function wu_GetDesktopWindow Lib "User32" Alias "GetDesktopWindow" () As IntPtr
+    Public Declare Function wu_GetWindowRect Lib "User32" Alias "GetWindowRect" (ByVal hwin As IntPtr, ByRef rectangle As gWU_RECT) As Short
 
 
     'Setting File
