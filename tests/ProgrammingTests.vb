@@ -79,7 +79,7 @@ Public Class ProgrammingTests
                        Case 0
                            Array.Clear(gbytMemoryMap, &H1200, 28608 - &H1200)
                        Case 1
-                           For i As Integer = 0 To 1023 Step 4
+                           For i As Integer = 0 To 799 Step 4
                                gbytMemoryMap(i) = &HFF
                                gbytMemoryMap(1024 + i) = &HFF
                            Next
